@@ -1,0 +1,16 @@
+Namespace App.Presentation
+  ''' <summary>
+  ''' TestView.xaml の相互作用ロジック
+  ''' </summary>
+  <ViewID("TestView")>
+  Public NotInheritable Class TestView
+
+    ''' <summary>
+    ''' InitializeComponent loads the XAML, which declares no content, so the window opens empty.
+    ''' </summary>
+    Public Sub New()
+      Me.InitializeComponent()
+    End Sub
+
+  End Class
+End Namespace

@@ -1,0 +1,20 @@
+Imports System.Windows.Interactivity
+
+Namespace App.Presentation
+''' <summary>
+''' Closes the associated window; the trigger parameter must be a DialogResultSource.
+''' </summary>
+Public NotInheritable Class WindowCloseAction
+    Inherits TriggerAction(Of System.Windows.Window)
+
+    Protected Overrides Sub Invoke(parameter As Object)
+        Dim wkice As DialogResultSource = DirectCast(parameter, DialogResultSource)
+        ' DialogResult can only be set on a window shown modally, so check modality first.
+        If System.Windows.Interop.ComponentDispatcher.IsThreadModal Then
+            Me.AssociatedObject.DialogResult = wkice.IsOKPressed
+        End If
+        Me.AssociatedObject.Close()
+    End Sub
+
+End Class
+End Namespace

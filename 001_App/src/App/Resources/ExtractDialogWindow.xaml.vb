@@ -1,0 +1,4 @@
+Namespace App.Resources
+Partial Public Class ExtractDialogWindow
+End Class
+End Namespace

@@ -1,0 +1,5 @@
+Namespace App.Resources
+Partial Public Class OpenDirWin
+
+End Class
+End Namespace

@@ -1,0 +1,5 @@
+Namespace App.Resources
+Partial Public Class AboutWindow2
+
+End Class
+End Namespace

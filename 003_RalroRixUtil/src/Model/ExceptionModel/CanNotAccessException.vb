@@ -1,0 +1,22 @@
+Namespace Model.ExceptionModel
+  ''' <summary>
+  ''' アクセスしましたが、ファイルフォルダがアクセス出来ない場合
+  ''' </summary>
+  ''' <remarks></remarks>
+  <Serializable()>
+  Public Class CanNotAccessException : Inherits NonFatalErrorException
+    ''' <summary>
+    ''' The message is looked up by the class-name key, with the path passed as given.
+    ''' </summary>
+    Public Sub New(ByVal filePath As String)
+      MyBase.New(Util.XmlMessageUtil.GetMessageAsAid("CanNotAccessException", filePath))
+    End Sub
+
+    ''' <summary>
+    ''' Lets the Serializable exception be rebuilt when deserialized.
+    ''' </summary>
+    Public Sub New(ByVal info As System.Runtime.Serialization.SerializationInfo, ByVal context As System.Runtime.Serialization.StreamingContext)
+      MyBase.New(info, context)
+    End Sub
+  End Class
+End Namespace

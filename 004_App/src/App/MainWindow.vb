@@ -1,0 +1,10 @@
+Imports System.Windows
+
+Namespace App
+    ''' <summary>
+    ''' Has no code; App.xaml opens this window through StartupUri.
+    ''' </summary>
+    Public NotInheritable Class MainWindow
+
+    End Class
+End Namespace

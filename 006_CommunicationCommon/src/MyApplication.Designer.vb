@@ -1,0 +1,4 @@
+Partial Friend Class MyApplication
+    Inherits Global.Microsoft.VisualBasic.ApplicationServices.ApplicationBase
+
+End Class
