@@ -1,0 +1,18 @@
+' Stand-in for the hidden-string decoder 'ResourceKeys' of this program: it decodes nothing. It returns the number
+' it is given as decimal text, so that every look-up yields a stable placeholder (see README).
+Imports System.Globalization
+
+Friend NotInheritable Class ResourceKeys
+
+    Friend Shared Function anv(id As Integer) As String
+        Return id.ToString(CultureInfo.InvariantCulture)
+    End Function
+
+    Friend Shared Function GetString(id As Integer) As String
+        Return id.ToString(CultureInfo.InvariantCulture)
+    End Function
+
+    Friend Shared Function GetKey(id As Integer) As String
+        Return id.ToString(CultureInfo.InvariantCulture)
+    End Function
+End Class

@@ -1,0 +1,14 @@
+' Stand-in for the hidden-string decoder 'ResourceStrings' of this program: it decodes nothing. It returns the number
+' it is given as decimal text, so that every look-up yields a stable placeholder (see README).
+Imports System.Globalization
+
+Friend NotInheritable Class ResourceStrings
+
+    Friend Shared Function anv(id As Integer) As String
+        Return id.ToString(CultureInfo.InvariantCulture)
+    End Function
+
+    Friend Shared Function GetString(id As Integer) As String
+        Return id.ToString(CultureInfo.InvariantCulture)
+    End Function
+End Class
