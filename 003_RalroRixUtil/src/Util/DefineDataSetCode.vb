@@ -745,6 +745,37 @@ Public Class DefineDataSetCode
     Public Const VALUE_CodePage_65000 As Integer = 65000
     Public Const VALUE_CodePage_65001 As Integer = 65001
 
+    ''' <summary>
+    ''' 展開先フォルダーの作成(CREATE_FOLDER_NO/YES/SPECIALと同じ値)
+    ''' </summary>
+    Public Enum CreateFolderMode
+        NO_WRITE = CREATE_FOLDER_NO
+        WRITE = CREATE_FOLDER_YES
+        IF_NO_FILE_IN_WRITE = CREATE_FOLDER_SPECIAL
+    End Enum
+
+    ''' <summary>
+    ''' フォルダー構成の復元(FOLDER_RESTORE_YES/NOと同じ値)
+    ''' </summary>
+    Public Enum FolderRestorationMode
+        RESTORE = FOLDER_RESTORE_YES
+        NO_RESTORE = FOLDER_RESTORE_NO
+    End Enum
+
+    ''' <summary>
+    ''' 同名ファイルの扱い(ADD_NAME_NONE/ALWAYS/NECESSARYと同じ値)。NONEは上書き。
+    ''' </summary>
+    Public Enum ProvisionSameName
+        OVERWRITE = ADD_NAME_NONE
+        ALWAYS = ADD_NAME_ALWAYS
+        RENAME = ADD_NAME_NECESSARY
+    End Enum
+
+    ''' <summary>
+    ''' 圧縮前のサイズが0で圧縮率を出せないときのメッセージキー(SH_RATIO_VALUE_...)の末尾
+    ''' </summary>
+    Public Const COMPRESS_RATIO_NON_SIZE As String = "NON_SIZE"
+
 #End Region
 
 End Class

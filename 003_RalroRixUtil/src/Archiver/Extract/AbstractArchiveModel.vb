@@ -110,6 +110,15 @@ Namespace Archiver.Extract
             Return False
         End Function
 
+
+        ''' <summary>
+        ''' 展開先フォルダーの作成(DefineDataSetCode.CREATE_FOLDER_NO/YES/SPECIALと同じ値)
+        ''' </summary>
+        Public Enum CreateFolderKind
+            NOT_CREATE = 0
+            EACH_FILE = 1
+            ONLY_FOLDER_APPEND_ARCHIVE_FOLDER = 2
+        End Enum
     End Class
 
 End Namespace

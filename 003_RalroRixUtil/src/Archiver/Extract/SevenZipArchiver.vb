@@ -168,7 +168,7 @@ Namespace Archiver.Extract
     End Class
 
     Public Class SharpCompressTool
-        Private Shared _suppFormats As HashSet(Of CompressionType)
+        Private Shared _suppFormats As New HashSet(Of CompressionType) From {CompressionType.None, CompressionType.LZMA, CompressionType.PPMd, CompressionType.BZip2}
         ''' <summary>
         ''' SevenZipArchiver.IsArchive rejects any entry whose compression type is not in this set.
         ''' </summary>

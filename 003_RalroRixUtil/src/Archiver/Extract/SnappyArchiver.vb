@@ -14,7 +14,7 @@ Namespace Archiver.Extract
 
         Implements ISingleFileExtract
         Private _entries As List(Of AbstractEntry)
-        Public Shared ReadOnly SupportExtentions As String() = {".sz"}
+        Public Shared ReadOnly SupportExtentions As String() = {".sz", ".snappy"}
 
         Public Sub New(FilePath As String, currentPath As String, password As String, dataRow As ArchiveInfoModel,
                        execTest As Boolean, Optional useMemStm As Boolean = False)
@@ -78,7 +78,7 @@ Namespace Archiver.Extract
                     End Using
                 End Using
             Catch ex As Exception
-                Throw New UnRecognizableFileException(filePath)
+                Throw New ExceptionModel.UnRecognizableFileException(filePath)
             End Try
         End Sub
 

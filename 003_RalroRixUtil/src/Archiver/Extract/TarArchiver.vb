@@ -89,7 +89,7 @@ Namespace Archiver.Extract
         ''' <inheritdoc />
         Protected Overrides Sub IsArchive(filePath As String)
             Using inStm = StreamUtil.FileReadStream(filePath, _useMemStm)
-                If Not TarArchive.IsTarFile(inStm) AndAlso Not TarArchive.IsTarFile(inStm) Then
+                If Not TarArchive.IsTarFile(inStm) Then
                     Throw New UnRecognizableFileException(filePath)
                 End If
             End Using

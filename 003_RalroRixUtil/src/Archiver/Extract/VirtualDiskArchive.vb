@@ -123,10 +123,10 @@ Namespace Archiver.Extract
 
 
                             For Each fsInfo In fileSystemOpener
-                                ' The opener is read by reflection from a field named "Opener", so
+                                ' The opener is read by reflection from a field named "_openDelegate", so
                                 ' this depends on DiscUtils keeping that field name and type.
                                 Dim opener = _
-                                    ReflectionUtil.GetField(Of DiscUtils.Vfs.VfsFileSystemOpener)(fsInfo, "Opener")
+                                    ReflectionUtil.GetField(Of DiscUtils.Vfs.VfsFileSystemOpener)(fsInfo, "_openDelegate")
                                 Dim vm = New VolumeManager(volume.Open())
                                 For Each volInfo In vm.GetLogicalVolumes()
                                     Dim fs = opener(volume.Open(), volInfo, Nothing)
@@ -157,7 +157,7 @@ Namespace Archiver.Extract
 
                         For Each fsInfo In fileSystemOpener
                             Dim opener = _
-                                ReflectionUtil.GetField(Of DiscUtils.Vfs.VfsFileSystemOpener)(fsInfo, "Opener")
+                                ReflectionUtil.GetField(Of DiscUtils.Vfs.VfsFileSystemOpener)(fsInfo, "_openDelegate")
                             Dim vm = New VolumeManager(disk.Content)
                             For Each volInfo In vm.GetLogicalVolumes()
                                 Dim fs = opener(disk.Content, volInfo, Nothing)
@@ -204,7 +204,7 @@ Namespace Archiver.Extract
 
                         For Each fsInfo In fileSystemOpener
                             Dim opener = _
-                                ReflectionUtil.GetField(Of DiscUtils.Vfs.VfsFileSystemOpener)(fsInfo, "Opener")
+                                ReflectionUtil.GetField(Of DiscUtils.Vfs.VfsFileSystemOpener)(fsInfo, "_openDelegate")
                             Dim vm = New VolumeManager(volume.Open())
                             For Each volInfo In vm.GetLogicalVolumes()
                                 Dim fs = opener(volume.Open(), volInfo, Nothing)
@@ -219,7 +219,7 @@ Namespace Archiver.Extract
 
                     For Each fsInfo In fileSystemOpener
                         Dim opener = _
-                            ReflectionUtil.GetField(Of DiscUtils.Vfs.VfsFileSystemOpener)(fsInfo, "Opener")
+                            ReflectionUtil.GetField(Of DiscUtils.Vfs.VfsFileSystemOpener)(fsInfo, "_openDelegate")
                         Dim vm = New VolumeManager(_disk.Content)
                         For Each volInfo In vm.GetLogicalVolumes()
                             Dim fs = opener(_disk.Content, volInfo, Nothing)

@@ -102,7 +102,7 @@ Namespace Archiver.Extract
                 ' Reads private DotNetZip fields to find where the central directory starts. A
                 ' zero 64-bit offset falls back to the 32-bit field, with L64 set to False. These
                 ' field names must exist in the DotNetZip build in use.
-                Dim len As Long = ReflectionUtil.GetField(Of Long)(_zipFile, "_RelativeOffsetOfCentralDirectory")
+                Dim len As Long = ReflectionUtil.GetField(Of Long)(_zipFile, "_OffsetOfCentralDirectory64")
                 Dim L64 As Boolean = True
                 If len = 0 Then
                     len = ReflectionUtil.GetField(Of UInteger)(_zipFile, "_OffsetOfCentralDirectory")

@@ -13,7 +13,7 @@ Namespace Archiver.Extract
         Implements ISingleFileExtract
 
         Private _entries As List(Of AbstractEntry)
-        Public Shared ReadOnly SupportExtentions As String() = {".zst"}
+        Public Shared ReadOnly SupportExtentions As String() = {".zst", ".zstd"}
         Public Sub New(FilePath As String, currentPath As String, password As String, dataRow As RalroRixUtil.Model.Extract.ItemModel.ArchiveInfoModel, execTest As Boolean, Optional useMemStm As Boolean = False)
             MyBase.New(FilePath, currentPath, dataRow, execTest, useMemStm)
         End Sub

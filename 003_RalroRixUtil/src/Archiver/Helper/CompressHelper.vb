@@ -105,7 +105,7 @@ Public Class CompressHelper
             Dim settingMainExec = settingMainExecObject
             Dim totalCompressFileCount As Integer = _items.Count
             Dim processedFileCount As Integer = 0
-            For Each process In _processInfo.Processes
+            For Each process As Diagnostics.Process In _processInfo.Processes
                 ' Each worker gets at most _maxThreads Ready handshakes, taken from the items
                 ' still unassigned. For example, with 5 items, _maxThreads 4 and two workers, the
                 ' first gets 4 handshakes and the second gets 1.
@@ -304,7 +304,7 @@ Public Class CompressHelper
         Dim retry As Boolean
         Do
             retry = False
-            For Each process In _processInfo.Processes
+            For Each process As Diagnostics.Process In _processInfo.Processes
                 process.Refresh()
                 If Not IntPtr.Zero.Equals(process.MainWindowHandle) AndAlso Not ProcessUtil.WaitForInputIdle(process, 5UI) Then
                     Thread.Sleep(5)
@@ -329,7 +329,7 @@ Public Class CompressHelper
                                                        ' One crash adds a single error entry, however many
                                                        ' items it interrupts.
                                                        If Not errorAdded Then
-                                                           _processInfo.Errors.Add(New Model.ExceptionModel.GenericNonFatalException(XmlMessageUtil.GetMessageAsAid("")))
+                                                           _processInfo.Errors.Add(New Model.ExceptionModel.GenericNonFatalException(XmlMessageUtil.GetMessageAsAid("ABNORMAL_PROCESS_FINISH")))
                                                            errorAdded = True
                                                        End If
                                                    Next
@@ -565,7 +565,7 @@ Public Class CompressHelper
                     ' right away.
                     Using fileModel = New ItemModel.CompressItemFileModel(fileInfo, False)
                         Dim callClasses As List(Of CompressCallClassModel) = CompressFileModelFactory.Create(fileModel, Nothing)
-                        If CBool(callClasses(callClasses.Count - 1).CompressClass.GetProperty("", BindingFlags.Static Or BindingFlags.Public).GetValue(Nothing)) Then
+                        If CBool(callClasses(callClasses.Count - 1).CompressClass.GetProperty("IsSingleCompression", BindingFlags.Static Or BindingFlags.Public).GetValue(Nothing)) Then
                             ExclusiveQueue.Enqueue(item)
                         Else
                             CompressQueue.Enqueue(item)
@@ -577,7 +577,7 @@ Public Class CompressHelper
                     Dim folderInfo = DirectCast(item.Row, ItemModel.FolderInfoModel)
                     Using folderModel = New ItemModel.CompressItemFolderModel(folderInfo, False)
                         Dim callClasses As List(Of CompressCallClassModel) = CompressModelFactory.Create(folderModel, Nothing)
-                        If CBool(callClasses(callClasses.Count - 1).CompressClass.GetProperty("", BindingFlags.Static Or BindingFlags.Public).GetValue(Nothing)) Then
+                        If CBool(callClasses(callClasses.Count - 1).CompressClass.GetProperty("IsSingleCompression", BindingFlags.Static Or BindingFlags.Public).GetValue(Nothing)) Then
                             ExclusiveQueue.Enqueue(item)
                         Else
                             CompressQueue.Enqueue(item)

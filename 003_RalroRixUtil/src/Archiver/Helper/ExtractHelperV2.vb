@@ -68,7 +68,7 @@ Namespace Archiver.Helper
                     ' parent and path key.
                     _shared.ItemDictionary.Add(GetExtractFileDictionaryKey(item), item)
                     ' Every entry starts not completed; IsAllCompleted reads these flags.
-                    _shared.CompletedItems.Add(archive.FilePath & "${KEY_SEPARATOR}" & entry.FullPath, False)
+                    _shared.CompletedItems.Add(archive.FilePath & ":" & entry.FullPath, False)
                 Next
             Next
             For Each archive In _shared.Items.Values
@@ -85,11 +85,11 @@ Namespace Archiver.Helper
                 ' set at once.
                 For i = 0 To Math.Min(Math.Min(ThreadUtil.CountCpuPhysicalCore(), 4), CInt(Math.Ceiling(_shared.Items.Count / 2))) - 1
                     ' Each worker receives this process's ID as its only argument.
-                    Dim psi = New ProcessStartInfo(IO.Path.Combine(My.Application.Info.DirectoryPath, "${EXECUTABLE_FILE_NAME_EXT_V2}"), System.Diagnostics.Process.GetCurrentProcess().Id.ToString)
+                    Dim psi = New ProcessStartInfo(IO.Path.Combine(My.Application.Info.DirectoryPath, "EmbeddedVM.exe"), System.Diagnostics.Process.GetCurrentProcess().Id.ToString)
                     _shared.Processes.Add(System.Diagnostics.Process.Start(psi))
                 Next
             Else
-                Dim psi = New ProcessStartInfo(IO.Path.Combine(My.Application.Info.DirectoryPath, "${EXECUTABLE_FILE_NAME_EXT_V2}"), System.Diagnostics.Process.GetCurrentProcess().Id.ToString)
+                Dim psi = New ProcessStartInfo(IO.Path.Combine(My.Application.Info.DirectoryPath, "EmbeddedVM.exe"), System.Diagnostics.Process.GetCurrentProcess().Id.ToString)
                 _shared.Processes.Add(System.Diagnostics.Process.Start(psi))
             End If
 
@@ -131,7 +131,7 @@ Namespace Archiver.Helper
                                             LogUtil.AddLog(New LogEntryModel(LogEntryModel.LogId.AbnormalProcessFinish, {workingArchive.FileName}, True))
                                             _shared.Result.ChallengingUpdate(workingArchive, ExtractResultDictionary.ExtractStatus.ERR)
                                             If Not isAddedError Then
-                                                _shared.Errors.Add(New GenericNonFatalException(XmlMessageUtil.GetMessageAsAid("${AID_ABNORMAL_PROCESS_FINISH}")))
+                                                _shared.Errors.Add(New GenericNonFatalException(XmlMessageUtil.GetMessageAsAid("ABNORMAL_PROCESS_FINISH")))
                                                 isAddedError = True
                                             End If
                                         Next
@@ -187,7 +187,7 @@ Namespace Archiver.Helper
                 setting.EnableLowCpuMode = Me._config.EnableLowCpuMode
                 setting.Language = Me._config.Language
                 setting.StoragePeriodOfTheLog = Me._config.StoragePeriodOfTheLog
-                setting.TemporaryLanguage = "${TEMPORARY_LANGUAGE}"
+                setting.TemporaryLanguage = "en-US"
                 setting.IsWindowStatusMin = Me._config.IsWindowStatusMin
                 ' maximumProcessCount counts Ready messages across all workers starting from
                 ' Integer.MaxValue, so in practice each worker receives threadLimitCpu of them.
@@ -284,7 +284,7 @@ Namespace Archiver.Helper
                      Next
                  End Sub)
             If recycleTargets.Count <> 0 Then
-                Dim message = XmlMessageUtil.GetMessageAsAid("${AID_SEND_RECYCLE_BIN}")
+                Dim message = XmlMessageUtil.GetMessageAsAid("SEND_RECYCLE_BIN")
                 ' Progress is shown as 100 with the recycle message while files are removed.
                 procInfo.Invoke(100, message, False)
                 For Each archive In recycleTargets
@@ -612,7 +612,7 @@ Namespace Archiver.Helper
                             ' check in PostProcess compares against this row to decide whether the
                             ' next entry can skip loading.
                             If sharedResource.TaskRows.ContainsKey(item.TaskID) Then
-                                item.Row = sharedResource.ItemDictionary(item.Parent & "${KEY_SEPARATOR}" & item.ExtractKey).Row
+                                item.Row = sharedResource.ItemDictionary(item.Parent & ":" & item.ExtractKey).Row
                                 sharedResource.TaskRows(item.TaskID) = sharedResource.ItemDictionary(GetExtractFileDictionaryKey(item)).Row
                             Else
                                 sharedResource.TaskRows.Add(item.TaskID, sharedResource.ItemDictionary(GetExtractFileDictionaryKey(item)).Row)
@@ -643,7 +643,7 @@ Namespace Archiver.Helper
                                         ' Dictionary.Add throws ArgumentException if a nested
                                         ' entry produces a key that is already present.
                                         sharedResource.ItemDictionary.Add(GetExtractFileDictionaryKey(newItem), newItem)
-                                        sharedResource.CompletedItems.Add(newItem.Parent & "${KEY_SEPARATOR}" & newItem.ExtractKey, False)
+                                        sharedResource.CompletedItems.Add(newItem.Parent & ":" & newItem.ExtractKey, False)
                                     Next
                                 End If
                             End Using
@@ -670,7 +670,7 @@ Namespace Archiver.Helper
                 End If
                 If item.OrderType = ArchiveItemModel.Mode.Extract Then
                     SyncLock sharedResource.CompletedItems
-                        sharedResource.CompletedItems(item.Parent & "${KEY_SEPARATOR}" & item.ExtractKey) = True
+                        sharedResource.CompletedItems(item.Parent & ":" & item.ExtractKey) = True
                     End SyncLock
                 End If
                 Dim nextItem As ArchiveItemModel = Nothing

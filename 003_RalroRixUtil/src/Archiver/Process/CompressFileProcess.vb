@@ -64,12 +64,12 @@ Namespace Archiver.Process
                             finish.Result = DefineDataSetCode.CompressStatus.COMPRESSED
                         End If
                         If cbs.FinishCB IsNot Nothing Then
-                            cbs.FinishCB(finish)
+                            cbs.FinishCB()(finish)
                         End If
                     Catch ex As OperationCanceledException
                         finish.Result = DefineDataSetCode.CompressStatus.COMPRESS_CANCEL
                         If cbs.CancelCB IsNot Nothing Then
-                            cbs.CancelCB(finish)
+                            cbs.CancelCB()(finish)
                         End If
                     Catch ex As Exception
                         ' Wait() in the single-compress branch wraps failures, including
@@ -87,7 +87,7 @@ Namespace Archiver.Process
                         If TypeOf ex Is OperationCanceledException Then
                             finish.Result = DefineDataSetCode.CompressStatus.COMPRESS_CANCEL
                             If cbs.CancelCB IsNot Nothing Then
-                                cbs.CancelCB(finish)
+                                cbs.CancelCB()(finish)
                             End If
                             Return
                         End If
@@ -101,10 +101,10 @@ Namespace Archiver.Process
                                 finish.Exception = New FatalException(ex)
                             End If
                         End If
-                        finish.Logs.Add(New LogEntryModel(10024S, {callData.TargetPath}, {ex.ToString}, True))
+                        finish.Logs.Add(New LogEntryModel(10024S, {callData.TargetPath}, New String() {ex.ToString}, True))
                         finish.Result = DefineDataSetCode.CompressStatus.COMPRESS_ERROR
                         If cbs.ErrCB IsNot Nothing Then
-                            cbs.ErrCB(finish)
+                            cbs.ErrCB()(finish)
                         End If
                     Finally
                         ' Runs on every path, including the early Return for a wrapped
@@ -193,9 +193,9 @@ Namespace Archiver.Process
                 Catch ex As NonFatalErrorException
                     item.Result = DefineDataSetCode.CompressStatus.COMPRESS_ERROR
                     If TypeOf ex Is Archiver.ExceptionModel.CompressException Then
-                        item.Logs.Add(New LogEntryModel(10022S, {fileInfo.TargetPath}, {ex.ToString}, True))
+                        item.Logs.Add(New LogEntryModel(10022S, {fileInfo.TargetPath}, New String() {ex.ToString}, True))
                     Else
-                        item.Logs.Add(New LogEntryModel(10024S, {fileInfo.TargetPath}, {ex.ToString}, True))
+                        item.Logs.Add(New LogEntryModel(10024S, {fileInfo.TargetPath}, New String() {ex.ToString}, True))
                     End If
                     item.Exception = ex
                 Catch ex As OperationCanceledException

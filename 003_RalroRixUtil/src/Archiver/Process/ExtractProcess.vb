@@ -38,7 +38,7 @@ Public Class ExtractProcess
                             Dim archiveInfo = CType(arg, ItemModel.ArchiveInfoModel)
                             Dim taskOne As New TaskOneModel(archiveInfo.TaskID) With {.WorkUnit = archiveInfo.ArchiveFileName, .WorkDetail = XmlMessageUtil.GetMessageAsAid(My.Resources.ApplicationResource.ExtractProcessInPreparation)}
                             TaskControllModel.GetInstance().OutputTask(taskOne)
-                            Dim extractFinish As New ExtractFinish With {.FullPath = archiveInfo.FullPath, .Result = Util.DefineDataSetCode.ExtractStatus.NO_EXTRACT}
+                            Dim extractFinish As New ExtractFinish With {.FullPath = archiveInfo.FullPath, .Result = DefineDataSetCode.ExtractStatus.NO_EXTRACT}
 
                             Try
                                 Dim hasError As Boolean = False
@@ -86,7 +86,7 @@ Public Class ExtractProcess
                                                 Me.runningTasks.Add(innerTask)
                                                 Dim innerResults = Await innerTask
                                                 For Each progress In innerResults
-                                                    If progress.Result = Util.DefineDataSetCode.ExtractStatus.ERR Then
+                                                    If progress.Result = DefineDataSetCode.ExtractStatus.ERR Then
                                                         hasError = True
                                                     End If
                                                 Next
@@ -109,7 +109,7 @@ Public Class ExtractProcess
                                         Me.runningTasks.Add(extractTask)
                                         Dim results = Await extractTask
                                         For Each progress In results
-                                            If progress.Result = Util.DefineDataSetCode.ExtractStatus.ERR Then
+                                            If progress.Result = DefineDataSetCode.ExtractStatus.ERR Then
                                                 hasError = True
                                             End If
                                         Next
@@ -122,15 +122,15 @@ Public Class ExtractProcess
                                 ' reported through FinishCB. ErrCB is used only when an exception
                                 ' reaches the Catch below.
                                 If hasError Then
-                                    extractFinish.Result = Util.DefineDataSetCode.ExtractStatus.ERR
+                                    extractFinish.Result = DefineDataSetCode.ExtractStatus.ERR
                                 Else
-                                    extractFinish.Result = Util.DefineDataSetCode.ExtractStatus.EXTRACTED
+                                    extractFinish.Result = DefineDataSetCode.ExtractStatus.EXTRACTED
                                 End If
                                 If cbs.FinishCB IsNot Nothing Then
                                     cbs.FinishCB.Invoke(extractFinish)
                                 End If
                             Catch ex As OperationCanceledException
-                                extractFinish.Result = Util.DefineDataSetCode.ExtractStatus.CANCEL
+                                extractFinish.Result = DefineDataSetCode.ExtractStatus.CANCEL
                                 If cbs.CancelCB IsNot Nothing Then
                                     cbs.CancelCB.Invoke(extractFinish)
                                 End If
@@ -142,7 +142,7 @@ Public Class ExtractProcess
                                     cause = cause.GetBaseException()
                                 End If
                                 If TypeOf cause Is OperationCanceledException Then
-                                    extractFinish.Result = Util.DefineDataSetCode.ExtractStatus.CANCEL
+                                    extractFinish.Result = DefineDataSetCode.ExtractStatus.CANCEL
                                     If cbs.CancelCB IsNot Nothing Then
                                         cbs.CancelCB.Invoke(extractFinish)
                                     End If
@@ -154,7 +154,7 @@ Public Class ExtractProcess
                                     Else
                                         extractFinish.Exception = New Model.ExceptionModel.FatalException(cause)
                                     End If
-                                    extractFinish.Result = Util.DefineDataSetCode.ExtractStatus.ERR
+                                    extractFinish.Result = DefineDataSetCode.ExtractStatus.ERR
                                     If cbs.ErrCB IsNot Nothing Then
                                         cbs.ErrCB.Invoke(extractFinish)
                                     End If
@@ -183,7 +183,7 @@ Public Class ExtractProcess
 
         Using ofs As New DelimitedList(Of ExtractProgress)(maxNumOfThreads, Sub(r) notificationCB.Invoke(New CommunicationList(Of ExtractProgress)(r)))
             For Each it As AbstractEntry In archive.GetEntries(info.CodePage)
-                Dim extracted As New ExtractProgress With {.Result = Util.DefineDataSetCode.ExtractStatus.NO_EXTRACT, .isTemporary = isTemporary}
+                Dim extracted As New ExtractProgress With {.Result = DefineDataSetCode.ExtractStatus.NO_EXTRACT, .isTemporary = isTemporary}
                 Dim extractDir As String = Nothing
                 ' For each entry, a non-fatal error is recorded and the loop moves on.
                 ' Cancellation and any other exception are recorded and rethrown, which stops the
@@ -244,25 +244,25 @@ Public Class ExtractProcess
                             extracted.Logs.Add(New LogEntryModel(LogEntryModel.LogId.DoubleExtract_SUCCESS, {archive.FileName, extractDir}, False))
                             extracted.ExtractFilePath = extractDir
                         End If
-                        extracted.Result = Util.DefineDataSetCode.ExtractStatus.EXTRACTED
+                        extracted.Result = DefineDataSetCode.ExtractStatus.EXTRACTED
                     Else
                         'excluded
                         extracted.Logs.Add(logExclude)
-                        extracted.Result = Util.DefineDataSetCode.ExtractStatus.NO_EXTRACT
+                        extracted.Result = DefineDataSetCode.ExtractStatus.NO_EXTRACT
                     End If
                 Catch ex As Model.ExceptionModel.NonFatalErrorException
                     'maybe log has already output in extract process.
                     extracted.Logs.Add(New LogEntryModel(LogEntryModel.LogId.EXTRACT_EXTRACTION_FAILED, {archive.FileName}, {extractDir, ex.ToString}, True))
-                    extracted.Result = Util.DefineDataSetCode.ExtractStatus.ERR
+                    extracted.Result = DefineDataSetCode.ExtractStatus.ERR
                     extracted.Exception = ex
                 Catch ex2 As OperationCanceledException
                     'maybe log has already output in extract process.
                     extracted.Logs.Add(New LogEntryModel(LogEntryModel.LogId.EXTRACT_CANCELED, True))
-                    extracted.Result = Util.DefineDataSetCode.ExtractStatus.CANCEL
+                    extracted.Result = DefineDataSetCode.ExtractStatus.CANCEL
                     Throw
                 Catch ex3 As Exception
                     extracted.Logs.Add(New LogEntryModel(LogEntryModel.LogId.EXTRACT_EXTRACTION_UNEXPECTED, New String() {}, {ex3.ToString}, True))
-                    extracted.Result = Util.DefineDataSetCode.ExtractStatus.ERR
+                    extracted.Result = DefineDataSetCode.ExtractStatus.ERR
                     extracted.Exception = New Model.ExceptionModel.FatalException(ex3)
                     Throw
                 Finally

@@ -42,7 +42,7 @@ Public Class LoadArchiveProcessV2 : Implements IProcessAsync
                 ' is replaced below.
                 item = ExtractModelFactory.Create(fmx.Parent, IO.Path.GetDirectoryName(fmx.Parent), fmx.Row, True, True)
                 If Not TypeOf item Is AbstractArchiveModel Then
-                    Throw New ExceptionModel.NotArchiverException(item.FilePath)
+                    Throw New Model.ExceptionModel.NotArchiverException(item.FilePath)
                 End If
                 ' An existing key is overwritten in place, and a new key is added.
                 If _loadedArchives.ContainsKey(fmx.TaskID) Then

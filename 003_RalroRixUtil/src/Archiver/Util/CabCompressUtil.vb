@@ -603,7 +603,7 @@ Namespace Archiver.Util
                 ' level and packed by createTypeValue.
                 Select Case fpath.CompressionType
 
-                    Case CabCompressItemInfo.CompType.None, CabCompressItemInfo.CompType.MsZip
+                    Case CabCompressItemInfo.CompType.NoCompress, CabCompressItemInfo.CompType.MsZip
                         flags = fpath.CompressionType
 
                     Case Else

@@ -392,8 +392,6 @@ Namespace Archiver.Util
                     target.Attribute = target.Attribute Or FileAttribute.System
                 End If
 
-                target.Attribute = FileAttribute.Normal
-
 
                 ' Dictionary.Add throws ArgumentException when the cabinet holds two entries with
                 ' the same name.

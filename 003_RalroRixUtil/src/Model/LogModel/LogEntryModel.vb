@@ -147,6 +147,80 @@ Public Class LogEntryModel
 
         ' TarArchiver系用
         ID_20130 = 20130
+        ' Names the callers use for the numbered ids above.
+        B10002 = ID_10002
+        C10001 = ID_10001
+        C10004 = ID_10004
+        E_10022 = ID_10022
+        E_10023 = ID_10023
+        E_10024 = ID_10024
+        E_FORCED_TERMINATION_10025 = ID_10025
+        S_10000 = ID_10000
+        S_10003 = ID_10003
+        I_CANCEL_EXECUTION_00020 = ID_00020
+        I_LOG_MAX_THREADS_EXECUTE_20011 = ID_20011
+        LOGID_E20 = ID_00020
+        LOGID_E22 = ID_00022
+        E20052 = ID_20052
+        CL20030 = ID_20030
+        I20000 = ID_20000
+        I20001 = ID_20001
+        E0040 = ID_00040
+        E0050 = ID_00050
+        I0012 = ID_00012
+        Id20100 = ID_20100
+        Form20100Detail = ID_20100
+        ' Ids named only by their callers; each has its own row in SetValue.
+        AbnormalProcessFinish = 30000
+        AddListEntry = 30001
+        CancelExtract = 30002
+        CreateMultiThreading = 30003
+        DELETE_TEMPORARY_FILE_SUCCESS = 30004
+        DeleteTempFile = 30005
+        DetailsReadFailedFileLongName = 30006
+        DoubleExtract_SUCCESS = 30007
+        EXCLUDE_ENTRY = 30008
+        EXTRACT_CANCELED = 30009
+        EXTRACT_COMPLETED = 30010
+        EXTRACT_EXTRACTION_FAILED = 30011
+        EXTRACT_EXTRACTION_UNEXPECTED = 30012
+        ErrMsg1 = 30013
+        ErrMsg3 = 30014
+        Exclamation_MarkGetEntriesFailedFileEntryInfoCorrect = 30015
+        ExcludeFileByExtractCondition = 30016
+        ExcludeFileFaildGetImage = 30017
+        ExtractArchiveFinish = 30018
+        ExtractCanFelt = 30019
+        ExtractCancel = 30020
+        ExtractCanfeltNon = 30021
+        ExtractFinish = 30022
+        ExtractFinishChangeName = 30023
+        ExtractFinishOverWrite = 30024
+        ExtractMulti = 30025
+        ExtractingCanfeltNon = 30026
+        FileBusy = 30027
+        FileDeletion = 30028
+        FileDeletionFailed = 30029
+        FileNotFound = 30030
+        MOVE_FILE_FAILED = 30031
+        MOVE_FILE_SUCCESS = 30032
+        MOVE_FILE_SUCCESS_WITH_ADDNAME = 30033
+        MOVE_FILE_SUCCESS_WITH_REPLACE = 30034
+        PrepareTempFile = 30035
+        SKIP_THRESHOLD_IMAGE_OVERED = 30036
+        AboutExecTime = 30037
+        BeforeApp = 30038
+        CompressAdd_ok_nodetail = 30039
+        CompressRemove_ok_nodetail = 30040
+        CompressResultError = 30041
+        Connection_UnhandledException = 30042
+        EndCompress = 30043
+        M_ERR_COMPRESS = 30044
+        M_STA_COMPRESS_INIT = 30045
+        NotCompress_SameFolderName = 30046
+        RemoveTarget = 30047
+        StartCompress = 30048
+        WarningFolderNotFound = 30049
     End Enum
 
         ''' <summary>
@@ -531,6 +605,57 @@ Public Class LogEntryModel
             logKeys.Add(LogId.ID_20121, New hv(LogConstant.LogLevel.Info, "ERP-M(S)-20121"))
             ' TarXXX
             logKeys.Add(LogId.ID_20130, New hv(LogConstant.LogLevel.Caution, "ERP-M(S)-20130"))
+            ' Ids named only by their callers: the message key is the id's name.
+            logKeys.Add(LogId.AbnormalProcessFinish, New hv(LogConstant.LogLevel.Fatal, "AbnormalProcessFinish"))
+            logKeys.Add(LogId.AddListEntry, New hv(LogConstant.LogLevel.Info, "AddListEntry"))
+            logKeys.Add(LogId.CancelExtract, New hv(LogConstant.LogLevel.Caution, "CancelExtract"))
+            logKeys.Add(LogId.CreateMultiThreading, New hv(LogConstant.LogLevel.TraceInfo, "CreateMultiThreading"))
+            logKeys.Add(LogId.DELETE_TEMPORARY_FILE_SUCCESS, New hv(LogConstant.LogLevel.TraceInfo, "DELETE_TEMPORARY_FILE_SUCCESS"))
+            logKeys.Add(LogId.DeleteTempFile, New hv(LogConstant.LogLevel.TraceInfo, "DeleteTempFile"))
+            logKeys.Add(LogId.DetailsReadFailedFileLongName, New hv(LogConstant.LogLevel.Warn, "DetailsReadFailedFileLongName"))
+            logKeys.Add(LogId.DoubleExtract_SUCCESS, New hv(LogConstant.LogLevel.Info, "DoubleExtract_SUCCESS"))
+            logKeys.Add(LogId.EXCLUDE_ENTRY, New hv(LogConstant.LogLevel.Info, "EXCLUDE_ENTRY"))
+            logKeys.Add(LogId.EXTRACT_CANCELED, New hv(LogConstant.LogLevel.Caution, "EXTRACT_CANCELED"))
+            logKeys.Add(LogId.EXTRACT_COMPLETED, New hv(LogConstant.LogLevel.Info, "EXTRACT_COMPLETED"))
+            logKeys.Add(LogId.EXTRACT_EXTRACTION_FAILED, New hv(LogConstant.LogLevel.Warn, "EXTRACT_EXTRACTION_FAILED"))
+            logKeys.Add(LogId.EXTRACT_EXTRACTION_UNEXPECTED, New hv(LogConstant.LogLevel.Fatal, "EXTRACT_EXTRACTION_UNEXPECTED"))
+            logKeys.Add(LogId.ErrMsg1, New hv(LogConstant.LogLevel.Warn, "ErrMsg1"))
+            logKeys.Add(LogId.ErrMsg3, New hv(LogConstant.LogLevel.Warn, "ErrMsg3"))
+            logKeys.Add(LogId.Exclamation_MarkGetEntriesFailedFileEntryInfoCorrect, New hv(LogConstant.LogLevel.Warn, "Exclamation_MarkGetEntriesFailedFileEntryInfoCorrect"))
+            logKeys.Add(LogId.ExcludeFileByExtractCondition, New hv(LogConstant.LogLevel.Info, "ExcludeFileByExtractCondition"))
+            logKeys.Add(LogId.ExcludeFileFaildGetImage, New hv(LogConstant.LogLevel.Warn, "ExcludeFileFaildGetImage"))
+            logKeys.Add(LogId.ExtractArchiveFinish, New hv(LogConstant.LogLevel.Info, "ExtractArchiveFinish"))
+            logKeys.Add(LogId.ExtractCanFelt, New hv(LogConstant.LogLevel.Caution, "ExtractCanFelt"))
+            logKeys.Add(LogId.ExtractCancel, New hv(LogConstant.LogLevel.Caution, "ExtractCancel"))
+            logKeys.Add(LogId.ExtractCanfeltNon, New hv(LogConstant.LogLevel.Caution, "ExtractCanfeltNon"))
+            logKeys.Add(LogId.ExtractFinish, New hv(LogConstant.LogLevel.Info, "ExtractFinish"))
+            logKeys.Add(LogId.ExtractFinishChangeName, New hv(LogConstant.LogLevel.Info, "ExtractFinishChangeName"))
+            logKeys.Add(LogId.ExtractFinishOverWrite, New hv(LogConstant.LogLevel.Info, "ExtractFinishOverWrite"))
+            logKeys.Add(LogId.ExtractMulti, New hv(LogConstant.LogLevel.TraceInfo, "ExtractMulti"))
+            logKeys.Add(LogId.ExtractingCanfeltNon, New hv(LogConstant.LogLevel.Caution, "ExtractingCanfeltNon"))
+            logKeys.Add(LogId.FileBusy, New hv(LogConstant.LogLevel.Warn, "FileBusy"))
+            logKeys.Add(LogId.FileDeletion, New hv(LogConstant.LogLevel.Info, "FileDeletion"))
+            logKeys.Add(LogId.FileDeletionFailed, New hv(LogConstant.LogLevel.Warn, "FileDeletionFailed"))
+            logKeys.Add(LogId.FileNotFound, New hv(LogConstant.LogLevel.Warn, "FileNotFound"))
+            logKeys.Add(LogId.MOVE_FILE_FAILED, New hv(LogConstant.LogLevel.Warn, "MOVE_FILE_FAILED"))
+            logKeys.Add(LogId.MOVE_FILE_SUCCESS, New hv(LogConstant.LogLevel.TraceInfo, "MOVE_FILE_SUCCESS"))
+            logKeys.Add(LogId.MOVE_FILE_SUCCESS_WITH_ADDNAME, New hv(LogConstant.LogLevel.TraceInfo, "MOVE_FILE_SUCCESS_WITH_ADDNAME"))
+            logKeys.Add(LogId.MOVE_FILE_SUCCESS_WITH_REPLACE, New hv(LogConstant.LogLevel.TraceInfo, "MOVE_FILE_SUCCESS_WITH_REPLACE"))
+            logKeys.Add(LogId.PrepareTempFile, New hv(LogConstant.LogLevel.TraceInfo, "PrepareTempFile"))
+            logKeys.Add(LogId.SKIP_THRESHOLD_IMAGE_OVERED, New hv(LogConstant.LogLevel.Info, "SKIP_THRESHOLD_IMAGE_OVERED"))
+            logKeys.Add(LogId.AboutExecTime, New hv(LogConstant.LogLevel.Info, "AboutExecTime"))
+            logKeys.Add(LogId.BeforeApp, New hv(LogConstant.LogLevel.Fatal, "BeforeApp"))
+            logKeys.Add(LogId.CompressAdd_ok_nodetail, New hv(LogConstant.LogLevel.Info, "CompressAdd_ok_nodetail"))
+            logKeys.Add(LogId.CompressRemove_ok_nodetail, New hv(LogConstant.LogLevel.Info, "CompressRemove_ok_nodetail"))
+            logKeys.Add(LogId.CompressResultError, New hv(LogConstant.LogLevel.Warn, "CompressResultError"))
+            logKeys.Add(LogId.Connection_UnhandledException, New hv(LogConstant.LogLevel.Fatal, "Connection_UnhandledException"))
+            logKeys.Add(LogId.EndCompress, New hv(LogConstant.LogLevel.Info, "EndCompress"))
+            logKeys.Add(LogId.M_ERR_COMPRESS, New hv(LogConstant.LogLevel.Warn, "M_ERR_COMPRESS"))
+            logKeys.Add(LogId.M_STA_COMPRESS_INIT, New hv(LogConstant.LogLevel.Info, "M_STA_COMPRESS_INIT"))
+            logKeys.Add(LogId.NotCompress_SameFolderName, New hv(LogConstant.LogLevel.Warn, "NotCompress_SameFolderName"))
+            logKeys.Add(LogId.RemoveTarget, New hv(LogConstant.LogLevel.Info, "RemoveTarget"))
+            logKeys.Add(LogId.StartCompress, New hv(LogConstant.LogLevel.Info, "StartCompress"))
+            logKeys.Add(LogId.WarningFolderNotFound, New hv(LogConstant.LogLevel.Warn, "WarningFolderNotFound"))
         End Sub
 
 

@@ -103,5 +103,22 @@ Namespace Model.Setting
             '解凍元フォルダー
             ArchiverFolder = 1
         End Enum
+
+        ''' <summary>
+        ''' フォルダー構成の復元(DefineDataSetCode.FOLDER_RESTORE_YES/NOと同じ値)
+        ''' </summary>
+        Public Enum RestoreType
+            WITH_FOLDER_STRUCTURE = 0
+            WITHOUT_FOLDER_STRUCTURE = 1
+        End Enum
+
+        ''' <summary>
+        ''' 同名ファイルの扱い(DefineDataSetCode.ADD_NAME_NONE/ALWAYS/NECESSARYと同じ値)
+        ''' </summary>
+        Public Enum OverWriteType
+            REPLACE = 0
+            Add_NAME = 1
+            SKIP = 2
+        End Enum
     End Class
 End Namespace

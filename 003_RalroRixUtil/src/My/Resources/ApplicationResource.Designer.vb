@@ -482,6 +482,84 @@ Namespace My.Resources
             End Get
         End Property
 
+        Public Shared ReadOnly Property ExtractProcessFileName() As String
+            Get
+                Return ResourceManager.GetString("ExtractProcessFileName", resourceCulture)
+            End Get
+        End Property
+
+        Public Shared ReadOnly Property ExtractProcessFileSizeKBLarge() As String
+            Get
+                Return ResourceManager.GetString("ExtractProcessFileSizeKBLarge", resourceCulture)
+            End Get
+        End Property
+
+        Public Shared ReadOnly Property ExtractProcessFileSizeKBSmall() As String
+            Get
+                Return ResourceManager.GetString("ExtractProcessFileSizeKBSmall", resourceCulture)
+            End Get
+        End Property
+
+        Public Shared ReadOnly Property ExtractProcessFileSizeLarge() As String
+            Get
+                Return ResourceManager.GetString("ExtractProcessFileSizeLarge", resourceCulture)
+            End Get
+        End Property
+
+        Public Shared ReadOnly Property ExtractProcessFileSizeMBLarge() As String
+            Get
+                Return ResourceManager.GetString("ExtractProcessFileSizeMBLarge", resourceCulture)
+            End Get
+        End Property
+
+        Public Shared ReadOnly Property ExtractProcessFileSizeMBSmall() As String
+            Get
+                Return ResourceManager.GetString("ExtractProcessFileSizeMBSmall", resourceCulture)
+            End Get
+        End Property
+
+        Public Shared ReadOnly Property ExtractProcessFileSizeSmall() As String
+            Get
+                Return ResourceManager.GetString("ExtractProcessFileSizeSmall", resourceCulture)
+            End Get
+        End Property
+
+        Public Shared ReadOnly Property ExtractProcessFolderName() As String
+            Get
+                Return ResourceManager.GetString("ExtractProcessFolderName", resourceCulture)
+            End Get
+        End Property
+
+        Public Shared ReadOnly Property ExtractProcessFolderName2() As String
+            Get
+                Return ResourceManager.GetString("ExtractProcessFolderName2", resourceCulture)
+            End Get
+        End Property
+
+        Public Shared ReadOnly Property ExtractProcessImageHeightLarge() As String
+            Get
+                Return ResourceManager.GetString("ExtractProcessImageHeightLarge", resourceCulture)
+            End Get
+        End Property
+
+        Public Shared ReadOnly Property ExtractProcessImageHeightSmall() As String
+            Get
+                Return ResourceManager.GetString("ExtractProcessImageHeightSmall", resourceCulture)
+            End Get
+        End Property
+
+        Public Shared ReadOnly Property ExtractProcessImageWidthLarge() As String
+            Get
+                Return ResourceManager.GetString("ExtractProcessImageWidthLarge", resourceCulture)
+            End Get
+        End Property
+
+        Public Shared ReadOnly Property ExtractProcessImageWidthSmall() As String
+            Get
+                Return ResourceManager.GetString("ExtractProcessImageWidthSmall", resourceCulture)
+            End Get
+        End Property
+
         Public Shared ReadOnly Property ExtractProcessInPreparation() As String
             Get
                 Return ResourceManager.GetString(y.lm(-1419883296), resourceCulture)

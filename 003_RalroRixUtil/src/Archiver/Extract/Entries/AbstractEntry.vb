@@ -113,7 +113,7 @@ Namespace Archiver.Extract.Entries
         End Sub
 
         Protected Sub CheckPathString(val As String)
-            Dim invalidChars As Char() = IO.Path.GetInvalidPathChars()
+            Dim invalidChars As Char() = Path.GetInvalidPathChars()
             Dim fatals As New List(Of Char)
             ' Every occurrence is collected, duplicates included, and passed to the exception.
             For Each c As Char In val
@@ -129,8 +129,8 @@ Namespace Archiver.Extract.Entries
             Else
                 ' Results are discarded; the calls are made for the exceptions they raise, such as
                 ' the PathTooLongException that GetEntries catches.
-                IO.Path.GetDirectoryName(val)
-                IO.Path.GetFileName(val)
+                Path.GetDirectoryName(val)
+                Path.GetFileName(val)
             End If
         End Sub
 

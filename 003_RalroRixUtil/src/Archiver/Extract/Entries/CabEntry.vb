@@ -86,7 +86,7 @@ Namespace Archiver.Extract.Entries
         ''' The work happens synchronously in CabExtractUtil.Extract before the await, and ct is not
         ''' consulted.
         ''' </summary>
-        Public Overrides Async Function Extract(filePath As String, ct As Threading.CancellationToken) As Tasks.Task
+        Public Overrides Async Function Extract(filePath As String, ct As Threading.CancellationToken) As Threading.Tasks.Task
             Try
                 ' CabExtractUtil writes to the path stored on the item info; each call overwrites
                 ' it.

@@ -43,7 +43,7 @@ Namespace Archiver.Extract.Entries
                     Dim fileHeader = ReflectionUtil.GetProperty(headers, "FileHeader")
                     Dim flag As UShort = ReflectionUtil.GetProperty(Of UShort)(fileHeader, "Flags")
                     Dim positionDataStart As Long = ReflectionUtil.GetProperty(Of Long)(fileHeader, "DataStartPosition")
-                    Dim headerSize As Integer = ReflectionUtil.GetProperty(Of Integer)(fileHeader, "ExtraDataPosition")
+                    Dim headerSize As Integer = ReflectionUtil.GetProperty(Of Integer)(fileHeader, "HeaderSize")
                     Dim isRar5 As Boolean = ReflectionUtil.GetProperty(Of Boolean)(fileHeader, "IsRar5")
                     Dim size As Integer = Nothing
                     Dim str As String = Nothing

@@ -117,7 +117,7 @@ Namespace Archiver.Extract.Entries
                                                                             e.Cancel = True
                                                                         End If
                                                                     End Sub
-            Dim zf As ZipFile = CType(Parent, ZipFileArchiver).OpenZipFile()
+            Dim zf As ZipFile = CType(Parent, ZipFileArchiver).GetZipFile()
             AddHandler zf.ExtractProgress, link
             Try
                 If IsRequestPassword() Then

@@ -30,7 +30,7 @@ Public Class CompressItemFolderModel
                 list.Add(f.FullName)
             Next
             'フォルダを取得
-            For Each dir In di.GetDirectories
+            For Each dir As IO.DirectoryInfo In di.GetDirectories
                 list.AddRange(GetAllFiles(dir)) '再帰的に取得
             Next
             Me._fileNames = list
@@ -56,7 +56,7 @@ Public Class CompressItemFolderModel
                 list.Add(f)
             Next
             'フォルダを取得
-            For Each dir In di.GetDirectories
+            For Each dir As IO.DirectoryInfo In di.GetDirectories
                 list.AddRange(GetAllFileInfos(dir)) '再帰的に取得
             Next
             Me._fileInfos = list
@@ -75,7 +75,7 @@ Public Class CompressItemFolderModel
             list.Add(f.FullName)
         Next
         '再帰的にディレクトリを取得する
-        For Each dir In di.GetDirectories
+        For Each dir As IO.DirectoryInfo In di.GetDirectories
             list.AddRange(GetAllFiles(dir))
         Next
 
@@ -92,7 +92,7 @@ Public Class CompressItemFolderModel
             list.Add(f)
         Next
         '再帰的にディレクトリを取得する
-        For Each dir In di.GetDirectories
+        For Each dir As IO.DirectoryInfo In di.GetDirectories
             list.AddRange(GetAllFileInfos(dir))
         Next
 
