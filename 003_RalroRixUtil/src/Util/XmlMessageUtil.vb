@@ -5,16 +5,16 @@ Imports RalroRixUtil.Model.Setting
 
 Namespace Util
     ''' <summary>
-    ''' Message texts by key, read from the language files (Language\Message.&lt;label&gt;.xml next to
-    ''' the program). Each file holds &lt;Message Id="key"&gt;text&lt;/Message&gt; rows; {0}, {1}... in a
-    ''' text take the arguments.
+    ''' Message texts by key, read from the language files (Language\Message.&lt;code&gt;.xml next to
+    ''' the program, e.g. Message.ja-JP.xml). Each file holds &lt;Message Id="key"&gt;text&lt;/Message&gt;
+    ''' rows; {0}, {1}... in a text take the arguments.
     ''' </summary>
     Public Class XmlMessageUtil
         Private Const LANGUAGE_FOLDER As String = "Language"
         Private Const LANGUAGE_FILE_PREFIX As String = "Message"
         Private Const LANGUAGE_FILE_EXTENSION As String = ".xml"
 
-        ''' <summary>Catalogues by language label, each file read once; Nothing for a label without file.</summary>
+        ''' <summary>Catalogues by language code, each file read once; Nothing for a code without file.</summary>
         Private Shared ReadOnly _catalogues As New ConcurrentDictionary(Of String, Dictionary(Of String, String))(StringComparer.OrdinalIgnoreCase)
 
         ''' <summary>
@@ -41,8 +41,9 @@ Namespace Util
         End Function
 
         ''' <summary>
-        ''' The language files, keyed by their Label (the part between "Message." and ".xml", e.g.
-        ''' "ja-JP"); Id equals Label. Empty when the language folder is missing.
+        ''' The language files, keyed by their Label: the file name's inner extension, e.g. ".ja-JP"
+        ''' for Message.ja-JP.xml, the form in which the language windows compare the stored
+        ''' language with a file. Id equals Label. Empty when the language folder is missing.
         ''' </summary>
         Public Shared Function GetLanguages() As Dictionary(Of String, LanguageFileModel)
             Dim result As New Dictionary(Of String, LanguageFileModel)(StringComparer.OrdinalIgnoreCase)
@@ -51,8 +52,8 @@ Namespace Util
                 Return result
             End If
             For Each file As String In Directory.GetFiles(folder, LANGUAGE_FILE_PREFIX & ".*" & LANGUAGE_FILE_EXTENSION).OrderBy(Function(f) f, StringComparer.OrdinalIgnoreCase)
-                Dim label As String = Path.GetExtension(Path.GetFileNameWithoutExtension(file)).TrimStart("."c)
-                If label.Length > 0 Then
+                Dim label As String = Path.GetExtension(Path.GetFileNameWithoutExtension(file))
+                If label.Length > 1 Then
                     result(label) = New LanguageFileModel With {.Id = label, .Label = label, .FilePath = file}
                 End If
             Next
@@ -100,7 +101,7 @@ Namespace Util
         ''' <summary>
         ''' The catalogue of the temporary language when it names a language file, else of the
         ''' language setting, else English for an en-US system and Japanese for any other, as the
-        ''' language windows choose.
+        ''' language windows choose. A language is a Label (".ja-JP") or its code ("ja-JP").
         ''' </summary>
         Private Shared Function GetCurrentCatalogue() As Dictionary(Of String, String)
             Dim config As ExecuteFileConfig = ExecuteFileConfig.GetInstance()
@@ -110,7 +111,7 @@ Namespace Util
                 End If
             Next
             Dim fallback As String = MessageUtil.MESSAGE_JA_FILE_NAME
-            If New Globalization.CultureInfo(MessageUtil.MESSAGE_EN_FILE_NAME).Equals(Globalization.CultureInfo.CurrentUICulture) Then
+            If New Globalization.CultureInfo("en-US").Equals(Globalization.CultureInfo.CurrentUICulture) Then
                 fallback = MessageUtil.MESSAGE_EN_FILE_NAME
             End If
             Return If(GetCatalogue(fallback), New Dictionary(Of String, String))
@@ -119,8 +120,8 @@ Namespace Util
         ''' <summary>
         ''' The key/text table of one language, read once; Nothing when it has no file.
         ''' </summary>
-        Private Shared Function GetCatalogue(label As String) As Dictionary(Of String, String)
-            Return _catalogues.GetOrAdd(label,
+        Private Shared Function GetCatalogue(language As String) As Dictionary(Of String, String)
+            Return _catalogues.GetOrAdd(language.TrimStart("."c),
                 Function(name As String)
                     Dim file As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, LANGUAGE_FOLDER, LANGUAGE_FILE_PREFIX & "." & name & LANGUAGE_FILE_EXTENSION)
                     If Not IO.File.Exists(file) Then

@@ -19,7 +19,7 @@ Namespace Archiver.Extract
 
         Public Sub New(FilePath As String, currentPath As String, password As String, dataRow As RalroRixUtil.Model.Extract.ItemModel.ArchiveInfoModel, execTest As Boolean, Optional useMemStm As Boolean = False)
             MyBase.New(FilePath, currentPath, dataRow, execTest, useMemStm)
-            _stream = Util.StreamUtil.FileReadStream(FilePath, _useMemStm)
+            _stream = RalroRixUtil.Util.StreamUtil.FileReadStream(FilePath, _useMemStm)
             m_WimFile = New WimFile(_stream)
 
             ' Every WimEntry built from this archive receives this same lock object.
@@ -62,7 +62,7 @@ Namespace Archiver.Extract
         ''' cannot be read is caught inside the loop and does not reject the file.
         ''' </summary>
         Protected Overrides Sub IsArchive(filePath As String)
-            Using stream As Stream = Util.StreamUtil.FileReadStream(filePath, _useMemStm)
+            Using stream As Stream = RalroRixUtil.Util.StreamUtil.FileReadStream(filePath, _useMemStm)
                 Try
                     Dim wimFile As WimFile = New WimFile(stream)
                     For index As Integer = 0 To wimFile.ImageCount - 1

@@ -61,7 +61,7 @@ Namespace Archiver.Extract
         ''' </summary>
         Protected Overrides Sub IsArchive(filePath As String)
             Try
-                Using stream As Stream = Util.StreamUtil.FileReadStream(filePath, _useMemStm)
+                Using stream As Stream = RalroRixUtil.Util.StreamUtil.FileReadStream(filePath, _useMemStm)
                     Using xzi As New XZInputStream(stream)
                         Dim k As Byte = CByte(xzi.ReadByte())
                     End Using

@@ -78,7 +78,7 @@ Namespace Archiver.Extract
         End Sub
 
         Protected Overrides Sub IsArchive(filePath As String)
-            Using stream As Stream = Util.StreamUtil.FileReadStream(filePath, _useMemStm)
+            Using stream As Stream = StreamUtil.FileReadStream(filePath, _useMemStm)
                 If Not Ionic.Zip.ZipFile.IsZipFile(stream, False) Then
                     Throw New Exceptionmodel.UnRecognizableFileException(filePath)
                 End If

@@ -53,7 +53,6 @@ Namespace Archiver.Helper
                 _processInfo.Result.TryAdd(archive, ExtractResultDictionary.ExtractStatus.NO_EXTRACT)
                 _processInfo.TotalFileSize += archive.FileSize
             Next
-            _processInfo.CancellationToken = ct
             _processInfo.SetInfo = procInfo
 
             '外部プロセス群起動
@@ -265,7 +264,7 @@ Namespace Archiver.Helper
 
         ''' <summary>
         ''' State shared by the window procedure, pool tasks, Exited handlers and the cancel
-        ''' callback. Extracting maps each archive being extracted to the worker's PID.
+        ''' callback. Extracting holds the archives being extracted, keyed by their row's FullPath.
         ''' </summary>
         Private NotInheritable Class ProcessInfo
             Public Property Queue As ConcurrentQueue(Of AbstractArchiveModel)
@@ -280,7 +279,6 @@ Namespace Archiver.Helper
             Public Property TotalFileSize As Long
             Public Property ExtractedFileSize As Long
             Public Property IsFinished As Boolean
-            Public CancellationToken As CancellationToken
             Public Property SetInfo As ProcessDelegate.SetProcessInfoDelegate
 
             Public Sub New(errors As List(Of NonFatalErrorException), result As ExtractResultDictionary)
@@ -296,7 +294,7 @@ Namespace Archiver.Helper
                 Dim archive As AbstractArchiveModel = Nothing
                 If Queue.TryDequeue(archive) Then
                     If ProcessAlive(worker.Id) Then
-                        Extracting(archive.FilePath) = archive
+                        Extracting(archive.DataRow.FullPath) = archive
                         Await CopyDataStructUtil.ConnectProcess(worker.MainWindowHandle, CopyDataStructUtil.DW_DATA_KIND.OrderDecommpress, archive.DataRow)
                     End If
                     Return
