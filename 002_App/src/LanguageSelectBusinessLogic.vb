@@ -89,9 +89,8 @@ Public NotInheritable Class LanguageSelectBusinessLogic
                 End If
             Next
 
-            ' If no file matches the stored language, langModel stays Nothing and this line throws
-            ' NullReferenceException.
-            Me.lSViewModel.SelectedValue = langModel.Id
+            ' If no file matches the stored language, nothing is preselected.
+            Me.lSViewModel.SelectedValue = langModel?.Id
 
         End If
         '閉じるボタンを無効にする

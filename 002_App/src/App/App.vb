@@ -466,6 +466,17 @@ Namespace App
         Public Sub New()
             Me.InitializeComponent()
         End Sub
+
+        ''' <summary>
+        ''' Once shown, the main window opens the language selection over itself, with Cancel
+        ''' offered.
+        ''' </summary>
+        Private Sub MainWindow_Loaded(sender As Object, e As System.Windows.RoutedEventArgs) Handles Me.Loaded
+            Dim view As LanguageSelectWindow = New LanguageSelectWindow()
+            CType(view.DataContext, RalroRixSingle.ViewModel.LanguageSelectViewModel).SetInitializeData(True)
+            view.Owner = Me
+            view.ShowDialog()
+        End Sub
     End Class
 
     ''' <summary>
@@ -547,6 +558,14 @@ Namespace App
 
         Public Sub New()
             Me.InitializeComponent()
+
+            ' The window carries out what its business logic asks for.
+            Dim viewModel As RalroRixSingle.ViewModel.UnhandledErrorViewModel = CType(Me.DataContext, RalroRixSingle.ViewModel.UnhandledErrorViewModel)
+            viewModel.WindowInstance = Me
+            AddHandler viewModel.BusinessLogic.CloseWindowEvent, Sub(s, e) Me.Close()
+            AddHandler viewModel.BusinessLogic.CopyToClipBoardEvent, Sub(s, e) System.Windows.Clipboard.SetText(e.TextBox.Text)
+            AddHandler Me.Loaded, Sub(s, e) viewModel.Loaded.Execute(Nothing)
+            AddHandler Me.ContentRendered, Sub(s, e) viewModel.ContentRendered.Execute(Nothing)
         End Sub
     End Class
 

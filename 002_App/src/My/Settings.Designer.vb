@@ -25,9 +25,9 @@ End Namespace
 Friend Module SettingsAccess
 
     <Global.System.ComponentModel.Design.HelpKeywordAttribute("My.Settings")> _
-    Friend ReadOnly Property AppSettings() As Global.My.MySettings
+    Friend ReadOnly Property AppSettings() As Global.RalroRixSingle.MySettings
         Get
-            Return Global.My.MySettings.Default
+            Return Global.RalroRixSingle.MySettings.Default
         End Get
     End Property
 End Module

@@ -5,7 +5,7 @@ Namespace Model
     <Serializable>
     Public Class CommunicationDataModel
         ''' <summary>送信元プロセスのID</summary>
-        Public Property PID As Integer
+        Public Property PID As Integer = System.Diagnostics.Process.GetCurrentProcess().Id
         ''' <summary>処理単位の識別子</summary>
         Public Property TaskID As Guid = Guid.NewGuid()
     End Class

@@ -11,32 +11,79 @@ Namespace Util
 
         Public Enum RESPONSE_CODE
             RES_TRUE
+            ACCEPTABLE = RES_TRUE
+            OKAY = RES_TRUE
             RES_FALSE
+            NOT_ACCEPTABLE = RES_FALSE
+            KEEP = RES_FALSE
         End Enum
         Public Enum DW_DATA_KIND
+            ' Each step under the host's name, then under the worker's names (004: ArchiveHostWindow, MainBusinessLogic).
             Ready = &H10
+            DW_DATA_COMPRESS_PROCESS = Ready
+            CS_SETTING = Ready
             Started
+            DW_DATA_COMPRESS_PROCESS_CHANGE_NOTICE = Started
+            CS_SETTING_COMPLETED = Started
             OrderCompress
+            DW_DATA_COMPRESS_PROCESS_CALLBACK_NOTICE = OrderCompress
+            GUI_COMPRESS = OrderCompress
             OrderFileCompress
+            DW_DATA_COMPRESSFILE_PROCESS_CALLBACK_NOTICE = OrderFileCompress
+            GUI_COMPRESS_FILE = OrderFileCompress
             OrderDecommpress
+            DW_DATA_EXTRACT_PROCESS_CALLBACK_NOTICE = OrderDecommpress
+            GUI_EXTRACT_ARCHIVE = OrderDecommpress
             OrderDecompressLoadFileV2
+            GUI_EXTRACT_ARCHIVE_LOAD = OrderDecompressLoadFileV2
             OrderOk
+            DW_DATA_COMPRESS_START_NOTICE = OrderOk
+            GUI_EXTRACT_ARCHIVE_LOADED = OrderOk
             OrderNg
+            DW_DATA_COMPRESS_PROCESS_COMPLETED_NOTIFICATION = OrderNg
+            GUI_EXTRACT_ARCHIVE_UNLOAD = OrderNg
             ExecuteDecompressFileV2
+            GUI_EXTRACTING_ARCHIVE = ExecuteDecompressFileV2
             ExecuteOk
+            GUI_EXTRACTING_ARCHIVE_FINISH = ExecuteOk
             ExecuteNG
+            GUI_PASSWORD_VERIFY_REQUEST = ExecuteNG
             ProgressAddFiles
+            DW_DATA_COMPRESS_PROCESS_PROGRESS_NOTICE = ProgressAddFiles
+            GUI_COMPRESS_PROGRESS = ProgressAddFiles
             ProgressExtractFile
+            DW_DATA_EXTRACT_PROCESS_PROGRESS_NOTICE = ProgressExtractFile
+            GUI_EXTRACT_PROGRESS = ProgressExtractFile
             ProgressOk
+            DW_EXTRACT_REQUEST = ProgressOk
+            CR_ERROR_IMAGE_TYPE_TASK_CONFIG = ProgressOk
             Cancel
+            DW_EXTRACT_CANCEL_REQUEST = Cancel
+            GUI_STOP_CURRENT_TASK = Cancel
             Cancelled
+            DW_DATA_PROCESS_CANCEL_NOTICE = Cancelled
+            GUI_TASK_CANCELED = Cancelled
             Compressed
+            DW_DATA_COMPRESS_PROCESS_FINISH_NOTICE = Compressed
+            GUI_COMPRESS_FINISH = Compressed
             Decompressed
+            DW_DATA_EXTRACT_PROCESS_FINISH_NOTICE = Decompressed
+            GUI_EXTRACT_FINISH = Decompressed
             CompleteOk
+            DW_DATA_EXTRACT_CHANGE_NOTICE = CompleteOk
+            CR_UNLOAD_CACHE_FILE_COMPLETED = CompleteOk
             ProcessEnd
+            DW_DATA_WORKER_EXIT_REQUEST = ProcessEnd
+            GUI_CANCEL_ALL_MISSION = ProcessEnd
             ProcessEndOk
+            DW_DATA_WORKER_EXIT_NOTICE = ProcessEndOk
+            GUI_CLOSE_WINDOW = ProcessEndOk
             ExceptionOccurrence
+            DW_DATA_PROCESS_ERR_NOTICE = ExceptionOccurrence
+            GUI_TASK_ERROR = ExceptionOccurrence
             ExceptionOccurrenceOk
+            DW_DATA_EXTRACT_GUI_INTERCEPTION = ExceptionOccurrenceOk
+            GUI_EXTRACT_RESULT = ExceptionOccurrenceOk
         End Enum
 
         Public Const DW_DATA_START As Integer = &H10

@@ -40,6 +40,11 @@ Namespace ViewModel
             End Get
         End Property
 
+        ''' <summary>
+        ''' 表示中の画面（画面が自分のViewModelに設定する）
+        ''' </summary>
+        Public Property WindowInstance As Window
+
         Public MustOverride ReadOnly Property BusinessLogic As AbstractBusinessLogic
 
         ''' <summary>

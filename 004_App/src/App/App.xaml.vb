@@ -1,4 +1,6 @@
 Imports System.Windows
+Imports RalroRixUtil
+Imports RalroRixUtil.Util
 
 Namespace App
     Public NotInheritable Class StartupApplication
@@ -11,6 +13,11 @@ Namespace App
         Public Sub New()
             'マルチコア用のJITプロファイルを有効にする
             RalroRixUtil.Util.ThreadUtil.EnableMulticoreJit(GetApplication().GetAssemblyInfo().AssemblyName)
+        End Sub
+
+        Private Sub App_Startup(sender As Object, e As StartupEventArgs) Handles Me.Startup
+            ' Runs first at startup so profiling covers as much early JIT work as possible.
+            ThreadUtil.EnableMulticoreJit(GetApplication().GetAssemblyInfo().AssemblyName)
         End Sub
 
         <DebuggerHidden()>

@@ -2,7 +2,7 @@ Namespace App.Presentation
   ''' <summary>
   ''' TestView.xaml の相互作用ロジック
   ''' </summary>
-  <ViewID("TestView")>
+  <RegisteredType("TestView")>
   Public NotInheritable Class TestView
 
     ''' <summary>

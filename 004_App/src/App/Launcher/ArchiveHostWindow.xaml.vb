@@ -48,7 +48,7 @@ Namespace App.Launcher
                 Me.allTasks = New ConcurrentBag(Of Task)
 
                 'ログは出さない、さらに初期化するよりここまで通信する必要がある
-                Util.SettingUtil.Initialize(My.Settings)
+                Util.SettingUtil.Initialize(SettingsAccessor.Settings)
 
                 Util.MultiLanguageUtil.Initialize()
             Else
