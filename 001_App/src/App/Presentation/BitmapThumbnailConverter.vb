@@ -16,7 +16,7 @@ Public NotInheritable Class BitmapThumbnailConverter
 
 		Dim bmp As New Bitmap(CType(value, Image))
 		' The thumbnail is always 64 by 64, so images that are not square get stretched.
-		Return ImageHelper.ToImageSource(New Bitmap(CType(bmp.GetThumbnailImage(64, 64, callback, IntPtr.Zero), Image)))
+		Return RalroRixUtil.Util.NativeMethods.GetImageSource(New Bitmap(CType(bmp.GetThumbnailImage(64, 64, callback, IntPtr.Zero), Image)))
 	End Function
 	Public Function ConvertBack(value As Object, targetType As Type, parameter As Object, culture As CultureInfo) As Object Implements IValueConverter.ConvertBack
 		Return ResourceKeys.GetString(780153565)

@@ -3,14 +3,14 @@ Imports System.Windows.Data
 
 Namespace App.Presentation
   ''' <summary>
-  ''' The image-source conversion is left to ImageHelper.ToImageSource.
+  ''' The image-source conversion is left to NativeMethods.GetImageSource.
   ''' </summary>
   Public NotInheritable Class BitmapToImageSourceConverter
     Implements IValueConverter
 
     Public Function Convert(value As Object, targetType As Type, parameter As Object, culture As CultureInfo) As Object Implements IValueConverter.Convert
       Dim b = CType(value, Drawing.Bitmap)
-      Return ImageHelper.ToImageSource(b)
+      Return RalroRixUtil.Util.NativeMethods.GetImageSource(b)
     End Function
 
 

@@ -8,7 +8,7 @@ Imports RalroRixUtil.Util
 Namespace App.Presentation
     ''' <summary>
     ''' Lets the user pick a message language file. On OK, the label of the chosen file is saved to
-    ''' AppSettings for the next start.
+    ''' the settings for the next start.
     ''' </summary>
     Public NotInheritable Class LanguageSelectionWindow
 
@@ -54,7 +54,7 @@ Namespace App.Presentation
                 languageComboBox.SelectedItem = selectedLanguage
             End If
 
-            WindowBusyHelper.ahl(Me, False)
+            FormUtil.EnableCloseButton(Me, False)
         End Sub
 
         Private Sub OkButton_Click(sender As Object, e As RoutedEventArgs) Handles okButton.Click
@@ -64,16 +64,16 @@ Namespace App.Presentation
             ' With nothing chosen, a warning is shown and the window stays open.
             If String.IsNullOrEmpty(selectedLabel) Then
                 Dim warning As String = XmlMessageUtil.GetMessageAsAid(ResourceStrings.anv(780177855))
-                FolderPicker.aqg(FolderPicker.MessageSeverity.Warning, warning)
+                DialogUtil.ShowDialogOk(DialogUtil.MessageKind.Warning, warning)
                 Return
             End If
             DialogResult = True
             languages = XmlMessageUtil.GetLanguages()
             ' SelectedValuePath is Label, so the freshly read dictionary is indexed by that label.
             ' A label missing from it throws.
-            AppSettings.are().Language = languages(selectedLabel).Label
+            AppContext.Settings.Language = languages(selectedLabel).Label
             message = XmlMessageUtil.GetMessageAsAid(ResourceStrings.anv(780177819))
-            FolderPicker.aqg(FolderPicker.MessageSeverity.Information, message)
+            DialogUtil.ShowDialogOk(DialogUtil.MessageKind.Information, message)
             Close()
         End Sub
 

@@ -45,7 +45,7 @@ Namespace App.Presentation
         End Function
 
         Private Sub Window_Loaded(sender As Object, e As RoutedEventArgs) Handles Me.Loaded
-            WindowBusyHelper.ahl(Me, False)
+            RalroRixUtil.Util.FormUtil.EnableCloseButton(Me, False)
             blinkTimer = New DispatcherTimer(DispatcherPriority.Normal)
             ' Foreground toggles every second, so one full blink takes two seconds.
             blinkTimer.Interval = New TimeSpan(0, 0, 1)

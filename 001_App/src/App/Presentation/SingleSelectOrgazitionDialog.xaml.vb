@@ -1,8 +1,8 @@
 Imports System.Windows
 Imports System.Windows.Controls
 Imports System.Windows.Controls.Primitives
-Imports RalroRix.DataSet
-Imports RalroRix.DataSet.DataGridDataSet
+Imports RalroRixUtil.DataSet
+Imports RalroRixUtil.DataSet.DataGridDataSet
 Imports RalroRixUtil.Util
 
 Namespace App.Presentation
@@ -17,10 +17,10 @@ Public NotInheritable Class SingleSelectOrgazitionDialog
   ''' </summary>
   Private GroupId As Integer?
   Private ReadOnly dataset As DataGridDataSet
-  Private ReadOnly adapter1 As DataGridDataSet.CompressGroupDataTable
-  Private ReadOnly adapter2 As DataGridDataSet.CompressFeatureDataTable
-  Private ReadOnly adapter3 As DataGridDataSet.DtSupportPasswordDataTable
-  Private ReadOnly adapter4 As DataGridDataSet.FormatDataTable
+  Private ReadOnly adapter1 As DataGridDataSet.dtCompressGroupDataTable
+  Private ReadOnly adapter2 As DataGridDataSet.dtCompressFeatureDataTable
+  Private ReadOnly adapter3 As DataGridDataSet.dtSupportPasswordDataTable
+  Private ReadOnly adapter4 As DataGridDataSet.dtFormatDataTable
   Private VisibleGroup As Boolean
   Private resourceDataSet As DataGridDataSet
   ''' <summary>選択中のフォーマットID</summary>
@@ -44,8 +44,8 @@ Public NotInheritable Class SingleSelectOrgazitionDialog
     VisibleGroup = False
   End Sub
 
-  Public Sub New(ByVal group As Integer?, ByVal ds As DataGridDataSet.CompressGroupDataTable,
-                 ByVal ds2 As DataGridDataSet.CompressFeatureDataTable, ByVal ds3 As DataGridDataSet.DtSupportPasswordDataTable, ByVal ds4 As DataGridDataSet.FormatDataTable)
+  Public Sub New(ByVal group As Integer?, ByVal ds As DataGridDataSet.dtCompressGroupDataTable,
+                 ByVal ds2 As DataGridDataSet.dtCompressFeatureDataTable, ByVal ds3 As DataGridDataSet.dtSupportPasswordDataTable, ByVal ds4 As DataGridDataSet.dtFormatDataTable)
     ' この呼び出しはデザイナーで必要です。
     InitializeComponent()
 
@@ -63,14 +63,14 @@ Public NotInheritable Class SingleSelectOrgazitionDialog
     ' bound into it.
     Me.resourceDataSet = CType(Me.FindResource("dataGridDataSet"), DataGridDataSet)
     If Me.dataset IsNot Nothing Then
-      BindingHelper.bbd(Me.dataset.States, Me.resourceDataSet.States)
-      BindingHelper.bbd(Me.dataset.Values, Me.resourceDataSet.Values)
-      BindingHelper.bbd(Me.dataset.Labels, Me.resourceDataSet.Labels)
-      BindingHelper.bbd(Me.dataset.Rules, Me.adapter4)
+      DataTableCopyUtil.CopyTable(Me.dataset.dtCompressGroup, Me.resourceDataSet.dtCompressGroup)
+      DataTableCopyUtil.CopyTable(Me.dataset.dtCompressFeature, Me.resourceDataSet.dtCompressFeature)
+      DataTableCopyUtil.CopyTable(Me.dataset.dtSupportPassword, Me.resourceDataSet.dtSupportPassword)
+      DataTableCopyUtil.CopyTable(Me.dataset.dtFormat, Me.adapter4)
     Else
-      BindingHelper.bbd(Me.adapter1, Me.resourceDataSet.States)
-      BindingHelper.bbd(Me.adapter2, Me.resourceDataSet.Values)
-      BindingHelper.bbd(Me.adapter3, Me.resourceDataSet.Labels)
+      DataTableCopyUtil.CopyTable(Me.adapter1, Me.resourceDataSet.dtCompressGroup)
+      DataTableCopyUtil.CopyTable(Me.adapter2, Me.resourceDataSet.dtCompressFeature)
+      DataTableCopyUtil.CopyTable(Me.adapter3, Me.resourceDataSet.dtSupportPassword)
     End If
   End Sub
 
@@ -82,7 +82,7 @@ Public NotInheritable Class SingleSelectOrgazitionDialog
   Private Sub Window_ContentRendered(sender As Object, e As EventArgs) Handles Me.ContentRendered
     Dim formatRow As dtFormatRow = Nothing
     If Me.GroupId.HasValue Then
-      formatRow = Me.adapter4.FindById(Me.GroupId.Value)
+      formatRow = Me.adapter4.FindBydcValue(Me.GroupId.Value)
     End If
     If formatRow IsNot Nothing Then
       Dim target As Integer = formatRow.dcCompressGroup
@@ -113,33 +113,33 @@ Public NotInheritable Class SingleSelectOrgazitionDialog
     End If
     ' Clearing the selection first disables OK and Cancel until a format is chosen again.
     Me.CompressGroupBox.SelectedItem = Nothing
-    Me.resourceDataSet.Rules.Clear()
+    Me.resourceDataSet.dtFormat.Clear()
     If compressGroupId.HasValue Then
-      ' Rules is rebuilt from copies of this group's format rows. A group with no formats leaves
-      ' Rules empty.
+      ' dtFormat is rebuilt from copies of this group's format rows. A group with no formats leaves
+      ' dtFormat empty.
       For Each formatRow As dtFormatRow In Me.adapter4.Rows
         If compressGroupId.Value = formatRow.dcCompressGroup Then
-          Dim newRow As dtFormatRow = Me.resourceDataSet.Rules.NewFormatRow()
+          Dim newRow As dtFormatRow = Me.resourceDataSet.dtFormat.NewdtFormatRow()
           newRow.dcValue = formatRow.dcValue
           newRow.dcName = formatRow.dcName
           newRow.dcCompressGroup = formatRow.dcCompressGroup
-          Me.resourceDataSet.Rules.AddRow(newRow)
+          Me.resourceDataSet.dtFormat.AdddtFormatRow(newRow)
         End If
       Next
       ' The order of preference is the current format if it belongs to this group, then the
       ' group's default, then -1.
       If Me.GroupId.HasValue Then
-        If Me.resourceDataSet.Rules.FindById(Me.GroupId.Value) IsNot Nothing Then
-          Dim currentRow As dtFormatRow = Me.resourceDataSet.Rules.FindById(Me.GroupId.Value)
+        If Me.resourceDataSet.dtFormat.FindBydcValue(Me.GroupId.Value) IsNot Nothing Then
+          Dim currentRow As dtFormatRow = Me.resourceDataSet.dtFormat.FindBydcValue(Me.GroupId.Value)
           Me.CompressGroupBox.SelectedValue = currentRow.dcValue
         ElseIf defaultSelected.HasValue Then
-          Dim defaultRow As dtFormatRow = Me.resourceDataSet.Rules.FindById(defaultSelected.Value)
+          Dim defaultRow As dtFormatRow = Me.resourceDataSet.dtFormat.FindBydcValue(defaultSelected.Value)
           Me.CompressGroupBox.SelectedValue = defaultRow.dcValue
         Else
           Me.CompressGroupBox.SelectedValue = -1
         End If
       ElseIf defaultSelected.HasValue Then
-        Dim defaultRow As dtFormatRow = Me.resourceDataSet.Rules.FindById(defaultSelected.Value)
+        Dim defaultRow As dtFormatRow = Me.resourceDataSet.dtFormat.FindBydcValue(defaultSelected.Value)
         Me.CompressGroupBox.SelectedValue = defaultRow.dcValue
       Else
         Me.CompressGroupBox.SelectedValue = -1
@@ -157,7 +157,7 @@ Public NotInheritable Class SingleSelectOrgazitionDialog
     Dim selected As DataRowView = CType(Me.CompressGroupBox.SelectedItem, DataRowView)
     If selected IsNot Nothing Then
       Dim formatRow As dtFormatRow = CType(selected.Row, dtFormatRow)
-      Dim compressGroupRow As dtCompressGroupRow = Me.resourceDataSet.States.FindById(formatRow.dcCompressGroup)
+      Dim compressGroupRow As dtCompressGroupRow = Me.resourceDataSet.dtCompressGroup.FindBydcValue(formatRow.dcCompressGroup)
       ' This updates on every pick, so after Cancel the getter still returns the last format
       ' picked.
       Me.GroupId = formatRow.dcValue

@@ -1,5 +1,6 @@
 Imports System.Globalization
 Imports System.Windows.Data
+Imports RalroRixUtil.Util
 
 Namespace App.Presentation
 Public NotInheritable Class StockIconConverter
@@ -24,19 +25,19 @@ Public NotInheritable Class StockIconConverter
         Else
             ' value must exactly name a SHSTOCKICONID field, or GetField returns Nothing and the
             ' call throws.
-            Dim ice As ImageHelper.SHSTOCKICONID = DirectCast(GetType(ImageHelper.SHSTOCKICONID).GetField(value.ToString).GetValue(Nothing), ImageHelper.SHSTOCKICONID)
+            Dim ice As NativeMethods.SHSTOCKICONID = DirectCast(GetType(NativeMethods.SHSTOCKICONID).GetField(value.ToString).GetValue(Nothing), NativeMethods.SHSTOCKICONID)
 
-            Dim giflg As ImageHelper.SHGSI
+            Dim giflg As NativeMethods.SHGSI
             Dim rtn As System.Windows.Media.ImageSource
-            Dim giflgt As Type = GetType(ImageHelper.SHGSI)
-            giflg = ImageHelper.SHGSI.SHGSI_ICONLOCATION
+            Dim giflgt As Type = GetType(NativeMethods.SHGSI)
+            giflg = NativeMethods.SHGSI.SHGSI_ICONLOCATION
             ' Without a parameter, only SHGSI_ICONLOCATION is requested. Otherwise the parameter
             ' must name a SHGSI field.
             If Not String.IsNullOrEmpty(DirectCast(parameter, String)) Then
-                giflg = DirectCast(giflgt.GetField(parameter.ToString).GetValue(Nothing), ImageHelper.SHGSI)
+                giflg = DirectCast(giflgt.GetField(parameter.ToString).GetValue(Nothing), NativeMethods.SHGSI)
             End If
 
-            rtn = ImageHelper.iconToImage(ImageHelper.GetStockIcon(ice, giflg).ToBitmap())
+            rtn = NativeMethods.GetImageSource(NativeMethods.GetSystemIcon(ice, giflg).ToBitmap())
             _DICICON.Add(skey.ToString, rtn)
             Return rtn
         End If

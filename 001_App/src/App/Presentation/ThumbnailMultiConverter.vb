@@ -47,7 +47,7 @@ Public NotInheritable Class ThumbnailMultiConverter
 
 						Dim height As Integer = 0
 						Dim width As Integer = 0
-						Dim scale As Single = ImageHelper.GetImageScale()
+						Dim scale As Single = RalroRixUtil.Util.NativeMethods.GetScalingFactor()
 
 						' The longer side fills the box and the other keeps the aspect ratio, both
 						' multiplied by GetImageScale. For example, 1000x500 in a 48 box with
@@ -65,11 +65,11 @@ Public NotInheritable Class ThumbnailMultiConverter
 							width = CInt(Math.Floor(imageBorder * scale))
 						End If
 						Using ent As Bitmap = CType(baseImg.GetThumbnailImage(width, height, Nothing, IntPtr.Zero), Bitmap)
-							img = ImageHelper.ToImageSource(ent)
+							img = RalroRixUtil.Util.NativeMethods.GetImageSource(ent)
 						End Using
 					Else
 						Using ent As Bitmap = New Bitmap(New Bitmap(baseImg))
-							img = ImageHelper.ToImageSource(ent)
+							img = RalroRixUtil.Util.NativeMethods.GetImageSource(ent)
 						End Using
 					End If
 				End Using
@@ -85,7 +85,7 @@ Public NotInheritable Class ThumbnailMultiConverter
 			Try
 				Using iconStream As Stream = entry.GetStream
 					' The icon is asked for the image size closest to the box.
-					img = ImageHelper.ToImageSource(New Drawing.Icon(iconStream, imageBorder, imageBorder).ToBitmap())
+					img = RalroRixUtil.Util.NativeMethods.GetImageSource(New Drawing.Icon(iconStream, imageBorder, imageBorder).ToBitmap())
 				End Using
 			Catch ex As ArgumentException
 				img = loadIcon(entry, imageBorder)
@@ -116,12 +116,12 @@ Public NotInheritable Class ThumbnailMultiConverter
 	End Function
 
 	Private Shared Function loadIcon(e As AbstractEntry, size As Integer) As System.Windows.Media.ImageSource
-		Dim iconType As ImageHelper.ThumbnailScale = ImageHelper.ThumbnailScale.Small
+		Dim iconType As RalroRixUtil.Util.NativeMethods.SHIL_ICONSIZE = RalroRixUtil.Util.NativeMethods.SHIL_ICONSIZE.SHIL_EXTRALARGE
 		' Only boxes larger than 48, which means the 256 setting, take the large system icon.
 		If size > 48 OrElse size > 48 Then
-			iconType = ImageHelper.ThumbnailScale.Large
+			iconType = RalroRixUtil.Util.NativeMethods.SHIL_ICONSIZE.SHIL_JUMBO
 		End If
-		Return ImageHelper.ToImageSource(ImageHelper.GetFileIcon(e.FileName, iconType).ToBitmap)
+		Return RalroRixUtil.Util.NativeMethods.GetImageSource(RalroRixUtil.Util.NativeMethods.GetIcon2(e.FileName, iconType).ToBitmap)
 	End Function
 
 	Public Function ConvertBack(value As Object, targetTypes() As Type, parameter As Object, culture As CultureInfo) As Object() Implements IMultiValueConverter.ConvertBack

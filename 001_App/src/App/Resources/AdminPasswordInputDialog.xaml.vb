@@ -37,9 +37,9 @@ Namespace App.Resources
                 Dim dirPath = Path.GetDirectoryName(filePath)
                 Dim shortedDir = String.Empty
                 ' Directories longer than 30 characters are cut to their first 30 and followed by
-                ' OperatorEx.ZTR, while the file name is always shown in full.
+                ' "...", while the file name is always shown in full.
                 If dirPath.Length > 30 Then
-                    shortedDir = dirPath.Substring(0, 30) & OperatorEx.ZTR
+                    shortedDir = dirPath.Substring(0, 30) & "..."
                 Else
                     shortedDir = dirPath
                 End If

@@ -17,13 +17,13 @@ Namespace App.Resources
             ' value must be a LogReadPosition; any other type throws InvalidCastException.
             Dim level = CType(value, LogModel.LogReadPosition).Level
             Select Case level
-                Case LogModel.LogConstant.LogLevel.Finished
+                Case LogModel.LogConstant.LogLevel.Info
                     imageSource = NativeMethods.GetImageSource(ImageDictionary.LocalizedImage32)
-                Case LogModel.LogConstant.LogLevel.Doing
+                Case LogModel.LogConstant.LogLevel.Caution
                     imageSource = NativeMethods.GetImageSource(ImageDictionary.LocalizedImage30)
-                Case LogModel.LogConstant.LogLevel.Prepare
+                Case LogModel.LogConstant.LogLevel.Warn
                     imageSource = NativeMethods.GetImageSource(ImageDictionary.LocalizedImage34)
-                Case LogModel.LogConstant.LogLevel.ProcessError
+                Case LogModel.LogConstant.LogLevel.Fatal
                     imageSource = NativeMethods.GetImageSource(ImageDictionary.LocalizedImage31)
                 Case Else
                     imageSource = NativeMethods.GetImageSource(ImageDictionary.LocalizedImage33)
