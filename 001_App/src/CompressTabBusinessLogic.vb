@@ -45,7 +45,7 @@ Partial Public NotInheritable Class CompressTabBusinessLogic
 
     Public Sub CompressInitialize(ByVal param As Object)
         Dim setting = SettingUtil.GetCompressSetting()
-        If setting.CompressFolder = SettingCompressModel.CompressFolderType.CompressTarget Then
+        If setting.CompressFolder = SettingCompressModel.CompressFolderType.SpecifiedFolder Then
             myViewModel.IsSettingTergetFolder = True
         Else
             myViewModel.IsSettingArchiveFolder = True
@@ -214,7 +214,7 @@ Partial Public NotInheritable Class CompressTabBusinessLogic
         ' before this point and skips it.
         If noSupport = list.Count Then
             RaiseShowDaialogEvent(New MessageOkDialog(DialogUtil.MessageKind.Information,
-                                                 XmlMessageUtil.GetMessageAsAid(MessageId.LocalizedText159())))
+                                                 XmlMessageUtil.GetMessageAsAid(Messages.LocalizedText159())))
         End If
 
     End Sub
@@ -486,11 +486,18 @@ Partial Public NotInheritable Class CompressTabBusinessLogic
     End Function
 
     ''' <summary>
+    ''' チェックされている行を圧縮します
+    ''' </summary>
+    Public Sub CompressStart(ByVal param As Object)
+        CompressExecute(myViewModel.GridCheckedtems, CompressMode.Interactive)
+    End Sub
+
+    ''' <summary>
     ''' 圧縮処理を実行します
     ''' </summary>
     Private Sub CompressExecute(ByVal rows As IList(Of dtCompressTableRow),
                                 ByVal mode As CompressMode)
-        Dim confirmMessage As String = XmlMessageUtil.GetMessageAsAid(MessageId.LocalizedText364())
+        Dim confirmMessage As String = XmlMessageUtil.GetMessageAsAid(Messages.LocalizedText364())
         If RaiseShowDaialogEvent(New MessageYesNoDialog(DialogUtil.MessageKind.Question, confirmMessage)) Then
             Dim exceptionList As New List(Of ExceptionModel.NonFatalErrorException)
             Dim resultList = New CompressResultDictionary()
@@ -510,7 +517,7 @@ Partial Public NotInheritable Class CompressTabBusinessLogic
                 Next
 
                 If rows.Count = 0 Then
-                    Dim noMsg As String = XmlMessageUtil.GetMessageAsAid(MessageId.LocalizedText370())
+                    Dim noMsg As String = XmlMessageUtil.GetMessageAsAid(Messages.LocalizedText370())
                     RaiseShowDaialogEvent(New MessageOkDialog(DialogUtil.MessageKind.Err, noMsg))
                     ' stepSuccess is set before each early return so that the Finally block skips
                     ' the ArchiveStateManager completion calls.
@@ -523,14 +530,14 @@ Partial Public NotInheritable Class CompressTabBusinessLogic
 
                 If targetEditing Then
                     RaiseShowDaialogEvent(New MessageOkDialog(DialogUtil.MessageKind.Err,
-                                                              XmlMessageUtil.GetMessageAsAid(MessageId.LocalizedText397())))
+                                                              XmlMessageUtil.GetMessageAsAid(Messages.LocalizedText397())))
                     stepSuccess = True
                     Return
                 End If
 
                 If HasErrorRow(rows) Then
                     RaiseShowDaialogEvent(New MessageOkDialog(DialogUtil.MessageKind.Err,
-                                                          XmlMessageUtil.GetMessageAsAid(MessageId.LocalizedText167())))
+                                                          XmlMessageUtil.GetMessageAsAid(Messages.LocalizedText167())))
                     stepSuccess = True
                     Return
                 End If
@@ -546,7 +553,7 @@ Partial Public NotInheritable Class CompressTabBusinessLogic
                     targetFolders.Add(item.dcCreateFolder)
                 Next
                 Dim errFolders As New Text.StringBuilder
-                For Each str In targetFolders
+                For Each str As String In targetFolders
                     ' Any destination that the check reports as True stops the whole run, not just
                     ' the rows using it.
                     If ExtractPathRules.CheckCreateFolderNmeIsGroupMate(str) = False Then
@@ -556,7 +563,7 @@ Partial Public NotInheritable Class CompressTabBusinessLogic
                 Next
                 If errFolders.Length > 0 Then
                     RaiseShowDaialogEvent(New MessageOkDialog(DialogUtil.MessageKind.Err,
-                                                              XmlMessageUtil.GetMessageAsAid(MessageId.LocalizedText170(),
+                                                              XmlMessageUtil.GetMessageAsAid(Messages.LocalizedText170(),
                                                                                              New String() {errFolders.ToString()})))
                     LogUtil.AddLog(New LogEntryModel(LogEntryModel.LogId.NotCompress_SameFolderName, New String() {},
                                                      New String() {errFolders.ToString()}, True))
@@ -632,7 +639,7 @@ Partial Public NotInheritable Class CompressTabBusinessLogic
                 ' Finished rows are offered for clearing only in Interactive mode, and only when
                 ' no row reported an error.
                 If exceptionList.Count = 0 AndAlso mode = CompressMode.Interactive Then
-                    Dim ok As String = XmlMessageUtil.GetMessageAsAid(MessageId.LocalizedText313())
+                    Dim ok As String = XmlMessageUtil.GetMessageAsAid(Messages.LocalizedText313())
                     If RaiseShowDaialogEvent(New MessageYesNoDialog(DialogUtil.MessageKind.Question, ok)) Then
                         Dim clearProcess As New ProcessDelegate.ProcessingDelegate(
                             Async Function(token, setProcessInfo)
@@ -657,7 +664,7 @@ Partial Public NotInheritable Class CompressTabBusinessLogic
                         RaiseLegacyShowWindowEvent(GetType(ProgressWindow),
                             clearProcess)
 
-                        Dim status = XmlMessageUtil.GetMessageAsAid(MessageId.LocalizedText374())
+                        Dim status = XmlMessageUtil.GetMessageAsAid(Messages.LocalizedText374())
                         RaiseShowDaialogEvent(New MessageOkDialog(DialogUtil.MessageKind.Information, status))
 
                     End If
@@ -665,7 +672,7 @@ Partial Public NotInheritable Class CompressTabBusinessLogic
                 End If
             Catch ex As OperationCanceledException
 
-                Dim status = XmlMessageUtil.GetMessageAsAid(MessageId.LocalizedText398())
+                Dim status = XmlMessageUtil.GetMessageAsAid(Messages.LocalizedText398())
                 RaiseShowDaialogEvent(New MessageOkDialog(DialogUtil.MessageKind.Information, status))
                 isCanceled = True
             Finally
@@ -720,11 +727,11 @@ Partial Public NotInheritable Class CompressTabBusinessLogic
             ' the choice.
             Case "IsSettingTergetFolder"
                 If True.Equals(e.NewValue) Then
-                    setting.CompressFolder = SettingCompressModel.CompressFolderType.CompressTarget
+                    setting.CompressFolder = SettingCompressModel.CompressFolderType.SpecifiedFolder
                 End If
             Case "IsSettingArchiveFolder"
                 If True.Equals(e.NewValue) Then
-                    setting.CompressFolder = SettingCompressModel.CompressFolderType.CompressArchive
+                    setting.CompressFolder = SettingCompressModel.CompressFolderType.SourcerFolder
                 End If
             Case "SettingTargetFolderPath"
                 setting.CompressFolderPath = e.NewValue

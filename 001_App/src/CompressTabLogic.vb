@@ -70,7 +70,7 @@ Partial Public NotInheritable Class CompressTabLogic
         BindingOperations.EnableCollectionSynchronization(Me._viewModel.CompressFiles, New Object)
         Dim setting As SettingFileCompModel = SettingUtil.GetFileCompSetting()
 
-        If setting.CompressFolder = SettingFileCompModel.CompressFolderType.TargetFolder Then
+        If setting.CompressFolder = SettingFileCompModel.CompressFolderType.SpecifiedFolder Then
             Me._viewModel.IsSettingTergetFolder = True
         Else
             Me._viewModel.IsSettingArchiveFolder = True
@@ -115,24 +115,31 @@ Partial Public NotInheritable Class CompressTabLogic
             End If
             ExceptionUtil.ThrowException(wnd.GetError())
 
-            ' If nothing was collected, the format dialog is never shown.
-            If entryList.Count > 0 Then
-                Dim compressFileFormat As dtFileFormatDataTable = DirectCast(Me._viewModel.Parent, MainWindowV2ViewModel).CompressFileFormat
-                Dim setting As SettingFileCompModel = SettingUtil.GetFileCompSetting()
-                Dim formatVM As CompressFormatsViewModel = DirectCast(Me.RaiseShowWindowEvent(GetType(AboutWindow), New Object() {compressFileFormat, setting.Formats}), CompressFormatsViewModel)
-                ' Rows are added only on a True result. No result, or False, adds nothing.
-                If formatVM.DialogResult.HasValue Then
-                    If formatVM.DialogResult.Value Then
-                        Dim setDelegate As ProcessingDelegate = Async Function(ByVal cancellation As CancellationToken, ByVal progress As SetProcessInfoDelegate) As Task
-                                                                    Await SetCompressFileAsync(entryList, Me._viewModel.CompressFileDictionary, Me._viewModel.CompressFiles, formatVM.CompressFormats)
-                                                                End Function
-                        Dim retWnd As DialogProgressTextList = DirectCast(Me.RaiseLegacyShowWindowEvent(GetType(DialogProgressTextList), setDelegate), DialogProgressTextList)
-                    End If
-                End If
-            End If
+            AddCompressFiles(entryList)
         Catch operCancelEx As OperationCanceledException
             'Delegate内で発生
         End Try
+    End Sub
+
+    ''' <summary>
+    ''' 集めたファイルについて作る形式を選ばせ、ファイルと形式ごとの行を一覧へ追加する
+    ''' </summary>
+    Private Sub AddCompressFiles(ByVal entryList As List(Of EntryFileItem))
+        ' If nothing was collected, the format dialog is never shown.
+        If entryList.Count > 0 Then
+            Dim compressFileFormat As dtFileFormatDataTable = DirectCast(Me._viewModel.Parent, MainWindowV2ViewModel).CompressFileFormat
+            Dim setting As SettingFileCompModel = SettingUtil.GetFileCompSetting()
+            Dim formatVM As CompressFormatsViewModel = DirectCast(Me.RaiseShowWindowEvent(GetType(AboutWindow), New Object() {compressFileFormat, setting.Formats}), CompressFormatsViewModel)
+            ' Rows are added only on a True result. No result, or False, adds nothing.
+            If formatVM.DialogResult.HasValue Then
+                If formatVM.DialogResult.Value Then
+                    Dim setDelegate As ProcessingDelegate = Async Function(ByVal cancellation As CancellationToken, ByVal progress As SetProcessInfoDelegate) As Task
+                                                                Await SetCompressFileAsync(entryList, Me._viewModel.CompressFileDictionary, Me._viewModel.CompressFiles, formatVM.CompressFormats)
+                                                            End Function
+                    Dim retWnd As DialogProgressTextList = DirectCast(Me.RaiseLegacyShowWindowEvent(GetType(DialogProgressTextList), setDelegate), DialogProgressTextList)
+                End If
+            End If
+        End If
     End Sub
 
     Public Sub CompressWebHelp(ByVal param As Object)
@@ -477,7 +484,7 @@ Partial Public NotInheritable Class CompressTabLogic
                                            Dim createFolder As String = Nothing
                                            ' ArchiveFolder puts the output beside the source item.
                                            ' Any other setting uses the configured folder path.
-                                           If setting.CompressFolder = SettingFileCompModel.CompressFolderType.ArchiveFolder Then
+                                           If setting.CompressFolder = SettingFileCompModel.CompressFolderType.SourcerFolder Then
                                                createFolder = Path.GetDirectoryName(entry.Item)
                                            Else
                                                createFolder = setting.CompressFolderPath
@@ -534,10 +541,10 @@ Partial Public NotInheritable Class CompressTabLogic
                        End Sub)
     End Function
 
-    Private Function AddFilesFromCommunication(ByVal model As CommunicationModel) As Task
+    Public Function AddFilesFromCommunication(ByVal model As CommunicationModel) As Task
         Dim parentVM As MainWindowV2ViewModel = DirectCast(Me.ViewModel.Parent, MainWindowV2ViewModel)
         ' The tab switch runs on the caller's thread before the work moves to the pool.
-        parentVM.SelectedTabIndex = 1
+        parentVM.SelectedTabIndex = 2
         Return Task.Run(Sub()
                             Dim errorList As New List(Of NonFatalErrorException)
                             ' Send blocks the pool thread until the dialogs close, so the returned
@@ -554,6 +561,7 @@ Partial Public NotInheritable Class CompressTabLogic
                                                                Me.RaiseLegacyShowWindowEvent(GetType(ErrorWindow), errorList, ResourceStrings.GetString(-315334191))
                                                            End If
                                                            ExceptionUtil.ThrowException(wnd.GetError())
+                                                           AddCompressFiles(entryList)
                                                        Catch operCancelEx As OperationCanceledException
                                                        End Try
                                                    End Sub, Nothing)
@@ -598,6 +606,13 @@ Partial Public NotInheritable Class CompressTabLogic
 
 #End Region
 
+
+    ''' <summary>
+    ''' チェックされている行を圧縮する
+    ''' </summary>
+    Public Sub CompressStart(ByVal param As Object)
+        Compress(Me._viewModel.GridCheckedtems, CompressRunMode.Normal)
+    End Sub
 
     Private Sub Compress(ByVal targetList As IList(Of dtFileCompressTableRow), ByVal runMode As CompressRunMode)
         Dim confirmMsg As String = XmlMessageUtil.GetMessageAsAid(XmlMessageKey200.LocalizedText312())
@@ -806,11 +821,11 @@ Partial Public NotInheritable Class CompressTabLogic
                 ' Only a change to True is acted on. A False raised on the other option leaves the
                 ' setting as the True one set it.
                 If (True).Equals(eve.NewValue) Then
-                    setting.CompressFolder = SettingFileCompModel.CompressFolderType.TargetFolder
+                    setting.CompressFolder = SettingFileCompModel.CompressFolderType.SpecifiedFolder
                 End If
             Case ResourceStrings.GetString(-315334457)
                 If (True).Equals(eve.NewValue) Then
-                    setting.CompressFolder = SettingFileCompModel.CompressFolderType.ArchiveFolder
+                    setting.CompressFolder = SettingFileCompModel.CompressFolderType.SourcerFolder
                 End If
             Case ResourceStrings.GetString(-315334622)
                 setting.CompressFolderPath = CStr(eve.NewValue)

@@ -88,7 +88,7 @@ Partial Public NotInheritable Class ExtractBusinessLogic
         Dim extractSetting As SettingExtractModel = SettingUtil.GetExtraxtSetting
 
         '除外リストの初期表示
-        For Each model In extractSetting.ExcludeFiles
+        For Each model As SettingExtractExcludeFileModel In extractSetting.ExcludeFiles
             Dim row As DataGridDataSet.dtExtractExcludeFileRow = _viewModel.ExtractExcludeFile.NewdtExtractExcludeFileRow
             With row
                 .dcGuid = model.Guid
@@ -112,7 +112,7 @@ Partial Public NotInheritable Class ExtractBusinessLogic
         AddHandler _viewModel.ExtractExcludeFile.RowDeleting, AddressOf ExcludeFileDataTable_RowDeleting
 
         '保存先フォルダの取得
-        If extractSetting.ExtractFolder = SettingExtractModel.ExtractFolderType.TargetFolder Then
+        If extractSetting.ExtractFolder = SettingExtractModel.ExtractFolderType.SpecifiedFolder Then
             _viewModel.IsSettingTergetFolder = True
         Else
             _viewModel.IsSettingArchiveFolder = True
@@ -998,10 +998,25 @@ Partial Public NotInheritable Class ExtractBusinessLogic
     ''' <param name="param">パラメータ</param>
     Public Sub ExtractFilter(param As Object)
 
-        Debugger.Break()
+        ExtractArchives(_viewModel.GridCheckedtems, ProcessMode.Normal)
 
     End Sub
 
+#End Region
+
+#Region "フォルダーから追加"
+    ''' <summary>
+    ''' 選択したフォルダー内のアーカイブを一覧へ追加
+    ''' </summary>
+    ''' <param name="param">True: サブフォルダーも含める</param>
+    Public Sub ExtractFolderAdd(param As Object)
+
+        Dim fileList As List(Of String) = GetFolderFiles(CBool(param))
+        If fileList.Count > 0 Then
+            ProcessListOpenArchiver(fileList)
+        End If
+
+    End Sub
 #End Region
 
 
@@ -1317,7 +1332,7 @@ Partial Public NotInheritable Class ExtractBusinessLogic
                 '作成フォルダライセンスチェック処理
                 Dim unlicensedCreateFolderList As New List(Of Integer)
                 For Each extractTableRow In targetRows
-                    If Not DirectCast(_viewModel.Parent, MainWindowV2ViewModel).ExtractCreateFolder.FindBydcValue(extractTableRow.dcCreateFolder).dcHasLicensed AndAlso Not unlicensedList.Contains(extractTableRow.dcCreateFolder) Then
+                    If Not DirectCast(_viewModel.Parent, MainWindowV2ViewModel).ExtractCreateFolder.FindBydcValue(extractTableRow.dcCreateFolder).dcHasLicensed AndAlso Not unlicensedCreateFolderList.Contains(extractTableRow.dcCreateFolder) Then
                         unlicensedCreateFolderList.Add(extractTableRow.dcCreateFolder)
                     End If
                 Next
@@ -1656,11 +1671,11 @@ Partial Public NotInheritable Class ExtractBusinessLogic
                 ' Each pair of radio buttons reacts only to the button that turns True, so the
                 ' partner's change to False cannot overwrite the choice.
                 If True.Equals(e.NewValue) Then
-                    setting.ExtractFolder = SettingExtractModel.ExtractFolderType.TargetFolder
+                    setting.ExtractFolder = SettingExtractModel.ExtractFolderType.SpecifiedFolder
                 End If
             Case _viewModel.PropertyName.IsSettingArchiveFolder
                 If True.Equals(e.NewValue) Then
-                    setting.ExtractFolder = SettingExtractModel.ExtractFolderType.ExtactFolder
+                    setting.ExtractFolder = SettingExtractModel.ExtractFolderType.ArchiverFolder
                 End If
             Case _viewModel.PropertyName.SettingTargetFolderPath
                 ' These cases change only the in-memory setting. Nothing is saved here, unlike the

@@ -73,7 +73,7 @@ Public NotInheritable Class ExtractExcludeBusinessLogic
 
         ' A new filter starts with type 0 and an empty value, under this dialog's
         ' ExtractExcludeType. A row is added only when the editor's ReturnCode is True.
-        Dim result = DirectCast(RaiseShowWindowEvent(GetType(App2.StartupWindow), prm), ExtractExcludeEditorViewModel)
+        Dim result = DirectCast(RaiseShowWindowEvent(GetType(App.StartupWindow), prm), ExtractExcludeEditorViewModel)
         If result.ReturnCode Then
 
             ' 追加対象
@@ -107,7 +107,7 @@ Public NotInheritable Class ExtractExcludeBusinessLogic
             .ExtractExcludeType = Me._ExtractExcludeFilterViewModel.ExtractExcludeType
         }
 
-        Dim result = DirectCast(RaiseShowWindowEvent(GetType(App2.StartupWindow), prm), ExtractExcludeEditorViewModel)
+        Dim result = DirectCast(RaiseShowWindowEvent(GetType(App.StartupWindow), prm), ExtractExcludeEditorViewModel)
 
         dr.dcKeyword = result.ExcludeValue
         ' As when adding, ExcludeType must have a value.

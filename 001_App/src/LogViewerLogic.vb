@@ -235,27 +235,27 @@ Public NotInheritable Class LogViewerLogic
 
         Dim levelDic = LogEntryModel.LogLevelDictionary
         If logViewModel.IsSanko AndAlso
-           levelDic(LogConstant.LogLevel.Sanko).Contains(pLogId) Then
+           levelDic(LogConstant.LogLevel.TraceInfo).Contains(pLogId) Then
             Return True
         End If
 
         If logViewModel.IsJoho AndAlso
-           levelDic(LogConstant.LogLevel.Joho).Contains(pLogId) Then
+           levelDic(LogConstant.LogLevel.Info).Contains(pLogId) Then
             Return True
         End If
 
         If logViewModel.IsChuI AndAlso
-           levelDic(LogConstant.LogLevel.ChuI).Contains(pLogId) Then
+           levelDic(LogConstant.LogLevel.Caution).Contains(pLogId) Then
             Return True
         End If
 
         If logViewModel.IsSoteiError AndAlso
-           levelDic(LogConstant.LogLevel.SoteiError).Contains(pLogId) Then
+           levelDic(LogConstant.LogLevel.Warn).Contains(pLogId) Then
             Return True
         End If
 
         If logViewModel.IsSystemError AndAlso
-           levelDic(LogConstant.LogLevel.SystemError).Contains(pLogId) Then
+           levelDic(LogConstant.LogLevel.Fatal).Contains(pLogId) Then
             Return True
         End If
 

@@ -1,5 +1,6 @@
 ''' <summary>
-''' 展開の実行モード: 一覧から(Normal)、他から頼まれた画面なしの実行(Silent)と画面ありの実行(Retry)
+''' 展開の実行モード。一覧からの実行はNormal。Silent(エラー一覧を出さない)とRetryを選ぶ呼び出し元は
+''' このプログラムにない。
 ''' </summary>
 Public Enum ProcessMode
     Normal
@@ -8,7 +9,7 @@ Public Enum ProcessMode
 End Enum
 
 ''' <summary>
-''' フォルダー圧縮の実行モード(ProcessModeと同じ区分: Interactive / ExternalSilent / External)
+''' フォルダー圧縮の実行モード(ProcessModeと同じ区分: 一覧からはInteractive、ExternalSilent / External)
 ''' </summary>
 Public Enum CompressMode
     Interactive
@@ -17,7 +18,7 @@ Public Enum CompressMode
 End Enum
 
 ''' <summary>
-''' ファイル圧縮の実行モード(ProcessModeと同じ区分: Normal / Finish / Continue)
+''' ファイル圧縮の実行モード(ProcessModeと同じ区分: 一覧からはNormal、Finish / Continue)
 ''' </summary>
 Public Enum CompressRunMode
     Normal

@@ -106,6 +106,14 @@ Namespace BusinessLogic
 
         End Sub
 
+        ''' <summary>
+        ''' The logic whose method of the command's name a command of viewModel runs: this logic,
+        ''' unless it hands the commands of a child view model to that child's own logic.
+        ''' </summary>
+        Public Overridable Function GetCommandLogic(viewModel As ViewModel.AbstractViewModel) As AbstractBusinessLogic
+            Return Me
+        End Function
+
     End Class
 
 End Namespace

@@ -7,7 +7,7 @@ Imports RalroRixUtil.Util
 Namespace ViewModel
     ''' <summary>
     ''' 画面のViewModelの基底。処理はすべて対になるBusinessLogicが持つ。
-    ''' コマンドは自分を保持するプロパティと同じ名前のBusinessLogicのメソッドを実行し、
+    ''' コマンドは自分を保持するプロパティと同じ名前のBusinessLogic(GetCommandLogicが返すもの)のメソッドを実行し、
     ''' 依存関係プロパティの変更はBusinessLogic.DependencyPropertyChangedEventRedirectへ渡す。
     ''' </summary>
     Public MustInherit Class AbstractViewModel
@@ -97,7 +97,7 @@ Namespace ViewModel
             Public Sub Execute(parameter As Object) Implements ICommand.Execute
                 _execute?.Invoke(parameter)
                 Dim logic = _owner.BusinessLogic
-                ReflectionUtil.ExecuteSub(logic, GetName(), New Object() {parameter})
+                ReflectionUtil.ExecuteSub(logic.GetCommandLogic(_owner), GetName(), New Object() {parameter})
                 logic.ExecAfterProcess()
             End Sub
 

@@ -2,9 +2,9 @@ Imports System.Windows
 
 Namespace Archiver.Helper
     ''' <summary>
-    ''' 一覧の操作でなく、他から頼まれた実行(展開 Silent/Retry、フォルダー圧縮 ExternalSilent/External、
-    ''' ファイル圧縮 Finish/Continue)の終了を本体へ反映する。
-    ''' 画面なしの実行(Silent系)の後はプログラムを終え、それ以外の後はメイン画面を前に出す。
+    ''' 一覧からでない実行(展開 Silent/Retry、フォルダー圧縮 ExternalSilent/External、ファイル圧縮
+    ''' Finish/Continue)の終了を本体へ反映する: エラー一覧を出さない実行(Silent系)の後はプログラムを終え、
+    ''' それ以外の後はメイン画面を前に出す。
     ''' </summary>
     Public Class ArchiveStateManager
         Public Shared Sub NotifySilentCompleted()
