@@ -390,7 +390,7 @@ Partial Public NotInheritable Class CompressTabLogic
         Dim parentVM As MainWindowV2ViewModel = DirectCast(Me._viewModel.Parent, MainWindowV2ViewModel)
         Dim setting As SettingFileCompModel = SettingUtil.GetFileCompSetting()
 
-        Dim wnd As CompressionFormatDialog = DirectCast(Me.RaiseLegacyShowWindowEvent(GetType(CompressionFormatDialog), New Object() {firstSelected.dcFormat, setting.Formats}, parentVM.CompressGroup, parentVM.CompressFeature, parentVM.CompressSupportPassword, parentVM.CompressFormat), CompressionFormatDialog)
+        Dim wnd As CompressionFormatDialog = DirectCast(Me.RaiseLegacyShowWindowEvent(GetType(CompressionFormatDialog), firstSelected.dcFormat, parentVM.CompressGroup, parentVM.CompressFeature, parentVM.CompressSupportPassword, parentVM.CompressFormat), CompressionFormatDialog)
         If (True).Equals(wnd.DialogResult) Then
             ' dcPassword is left as it was when the format changes.
             firstSelected.dcFormat = wnd.GetInitialValue().Value
