@@ -194,7 +194,6 @@ Partial Public NotInheritable Class CompressTabBusinessLogic
                 ' with that row's password. Its text then goes to every supporting row.
                 If index = 0 Then
                     sb.Append(item.dcPassword)
-                    Dim vm = New PasswordDialog(sb)
                     Dim result = RaiseLegacyShowWindowEvent(GetType(PasswordDialog), sb)
                     ' Only rows without password support come before the first supporting row, so
                     ' a cancel here returns with no password changed.

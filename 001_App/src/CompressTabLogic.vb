@@ -143,7 +143,8 @@ Partial Public NotInheritable Class CompressTabLogic
     End Sub
 
     Public Sub CompressWebHelp(ByVal param As Object)
-
+        ' The same help page as the folder tab's, asked for the same way.
+        DirectCast(Me._viewModel.BusinessLogic, BusinessLogicHost).CompressLogic.CompressWebHelp(param)
     End Sub
 
     Public Sub CompressRemove(ByVal param As Object)
@@ -219,7 +220,6 @@ Partial Public NotInheritable Class CompressTabLogic
             ' result is applied to every later password-enabled checked row.
             If preePassword = 0 Then
                 password1.Append(item.dcPassword)
-                Dim dialog As New PasswordDialog(password1)
                 Dim isOK As Window = Me.RaiseLegacyShowWindowEvent(GetType(PasswordDialog), password1)
 
                 ' No result and False are both treated as cancel. Because the prompt comes before

@@ -1,6 +1,5 @@
 Imports System.Globalization
 Imports System.Windows.Data
-Imports RalroRixUtil.Util
 
 Namespace App.Presentation
 Public NotInheritable Class StockIconConverter

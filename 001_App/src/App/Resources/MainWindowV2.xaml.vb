@@ -33,6 +33,10 @@ Namespace App.Resources
 #Region "Window"
         Private Sub Window_Loaded(sender As Object, e As RoutedEventArgs) Handles Me.Loaded
             ViewModel.Loaded.Execute(e)
+        End Sub
+
+        ''' <summary>The association page reads the registry when it is shown, not at the start.</summary>
+        Private Sub AssociationPage_Loaded(sender As Object, e As RoutedEventArgs)
             ViewModel.Association.AssociationInitialize.Execute(e)
         End Sub
 
