@@ -37,6 +37,7 @@ Public NotInheritable Class BusinessLogicHost
     Public Sub New(viewModel As MainWindowV2ViewModel)
         _viewModel = viewModel
         SettingUtil.Initialize(RalroRix.MySettings.Default)
+        MultiLanguageUtil.Initialize()
         ExtractLogic = New ExtractBusinessLogic(viewModel.ExtractTab)
         CompressLogic = New CompressTabBusinessLogic(viewModel.CompressTab)
         FileCompLogic = New CompressTabLogic(viewModel.FileCompTab)

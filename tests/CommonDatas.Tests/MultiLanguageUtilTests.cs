@@ -15,6 +15,13 @@ namespace CommonDatas.Tests
         }
 
         [Fact]
+        public void ShortShiftJisNameIsDetectedThroughTheLanguageService()
+        {
+            MultiLanguageUtil.Initialize();
+            Assert.Equal("日本語.txt", MultiLanguageUtil.GetString(Encoding.GetEncoding(932).GetBytes("日本語.txt")));
+        }
+
+        [Fact]
         public void WindowTakesEndIndexBytesFromStartIndex()
         {
             MultiLanguageUtil.Initialize();

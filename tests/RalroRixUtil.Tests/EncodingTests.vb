@@ -23,6 +23,17 @@ Public Class EncodingTests
         Assert.Equal(name, MultiLanguageUtil.GetString(Encoding.GetEncoding(932).GetBytes(name)))
     End Sub
 
+    ''' <summary>
+    ''' Short names give the detector little to go on: EUC-JP kana also read as Shift_JIS
+    ''' half-width kana, and a Latin name also reads as Shift_JIS.
+    ''' </summary>
+    <Theory>
+    <InlineData("あいう.txt", 51932)>
+    <InlineData("école.txt", 1252)>
+    Public Sub ShortNameIsDetected(name As String, codePage As Integer)
+        Assert.Equal(name, MultiLanguageUtil.GetString(Encoding.GetEncoding(codePage).GetBytes(name)))
+    End Sub
+
     <Fact>
     Public Sub ChosenCodePageDecodesUpToTheFirstNul()
         Dim bytes As Byte() = Encoding.GetEncoding(932).GetBytes("日本語.txt" & ChrW(0) & "x")

@@ -29,6 +29,29 @@ Public Class FormatArchiveTests
         AssertSameFiles(Source, row.ExtractFolder)
     End Sub
 
+    ''' <summary>
+    ''' Names as ArchiveEntryHeper lists them, code page automatic: a Shift_JIS name without the
+    ''' UTF-8 flag, an ASCII name and a UTF-8-flagged name in one zip.
+    ''' </summary>
+    <Fact>
+    Public Sub ZipEntryNamesInTheirOwnEncodingsAreDetected()
+        Dim names = {"日本語.txt", "a.txt", "café.txt"}
+        Dim encodings = {Text.Encoding.GetEncoding(932), Text.Encoding.ASCII, Text.Encoding.UTF8}
+        Dim zipPath = Path.Combine(Work, "names.zip")
+        Using zip As New Ionic.Zip.ZipFile()
+            For i = 0 To names.Length - 1
+                Dim entry = zip.AddEntry(names(i), New Byte() {1})
+                entry.AlternateEncoding = encodings(i)
+                entry.AlternateEncodingUsage = Ionic.Zip.ZipOption.Always
+            Next
+            zip.Save(zipPath)
+        End Using
+
+        Using archive = DirectCast(ExtractModelFactory.Create(zipPath, Work, Nothing, True, False), AbstractArchiveModel)
+            Assert.Equal(names.OrderBy(Function(n) n), archive.GetEntries().Select(Function(e) e.FullPath).OrderBy(Function(n) n))
+        End Using
+    End Sub
+
     <Fact>
     Public Sub FileThatIsNoArchiveIsNotOpenedAsOne()
         Dim unknown = Path.Combine(Work, "notes.abc")

@@ -20,6 +20,8 @@ Public MustInherit Class FormatTestBase
     Protected ReadOnly Source As String = Path.Combine(Work, "src")
 
     Protected Sub New()
+        ' The program's start prepares the entry-name detection that the archivers use.
+        RalroRixUtil.Util.MultiLanguageUtil.Initialize()
         Directory.CreateDirectory(Path.Combine(Source, "sub"))
         File.WriteAllText(Path.Combine(Source, "a.txt"), "hello archive" & vbLf)
         File.WriteAllText(Path.Combine(Source, "sub", "b.txt"), "second file in a folder" & vbLf)

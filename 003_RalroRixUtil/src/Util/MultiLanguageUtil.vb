@@ -1,11 +1,11 @@
+Imports System.Runtime.InteropServices
 Imports System.Text
 Imports RalroRixUtil.Model.ExceptionModel
 
 Namespace Util
     ''' <summary>
-    ''' Decodes entry names stored as bytes. UTF-16 without byte order mark is recognised and
-    ''' decoded by CommonDatas; any other encoding is detected with Ude (Mozilla's charset
-    ''' detector), which needs no COM.
+    ''' Decodes entry names stored as bytes through CommonDatas' MultiLanguageUtil: UTF-16 without
+    ''' byte order mark through ReadJEnc, any other encoding through MLang's detection.
     ''' </summary>
     Public Class MultiLanguageUtil
         ''' <summary>Prepares the CommonDatas side (its shared lock).</summary>
@@ -18,24 +18,12 @@ Namespace Util
         ''' Throws DetectEncodingException when no encoding can be told.
         ''' </summary>
         Public Shared Function GetString(bytes As Byte()) As String
-            Dim utf16 = Hnx8.ReadJEnc.ReadJEnc.SeemsUTF16N(bytes, bytes.Length)
-            If utf16 IsNot Nothing Then
-                Return GetString(bytes, utf16.GetEncoding())
-            End If
-            Dim detector As New Ude.CharsetDetector()
-            detector.Feed(bytes, 0, bytes.Length)
-            detector.DataEnd()
-            If detector.Charset Is Nothing Then
-                Throw New DetectEncodingException()
-            End If
-            Dim detected As Encoding
             Try
-                detected = Encoding.GetEncoding(detector.Charset)
-            Catch ex As ArgumentException
-                ' a charset this system has no encoding for
+                Return CommonDatas.Util.MultiLanguageUtil.GetString(bytes)
+            Catch ex As COMException
+                ' MLang found no code page that fits the bytes
                 Throw New DetectEncodingException()
             End Try
-            Return GetString(bytes, detected)
         End Function
 
         ''' <summary>The text of the bytes in the given encoding, cut at the first NUL.</summary>

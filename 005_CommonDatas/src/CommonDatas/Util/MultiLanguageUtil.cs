@@ -108,8 +108,11 @@ namespace CommonDatas.Util
             finally
             {
                 // Releases the COM object even when detection throws, so no reference is left
-                // behind.
-                Marshal.FinalReleaseComObject(langauge);
+                // behind; the managed stand-in (stubs/MultiLanguage) holds none.
+                if (Marshal.IsComObject(langauge))
+                {
+                    Marshal.FinalReleaseComObject(langauge);
+                }
             }
 
             return Encoding.GetEncoding(Convert.ToInt32(info[0].nCodePage));
