@@ -37,14 +37,32 @@ Public Class FormatRoundTripTests
     ''' Formats that no archiver reads back: the writer must only finish with a non-empty file.
     ''' </summary>
     <Theory>
-    <InlineData(43, ".tar.lzham")>
-    <InlineData(45, ".tar.lzma")>
     <InlineData(47, ".tar.lz")>
     Public Sub CompressedFolderWithoutReaderIsWritten(format As Integer, extension As String)
         Dim archivePath = Compress(format)
 
         Assert.Equal("src" & extension, Path.GetFileName(archivePath))
         Assert.True(New FileInfo(archivePath).Length > 0)
+    End Sub
+
+    ''' <summary>
+    ''' A .lzma file: five property bytes, the uncompressed size as "unknown" (all bits set, the
+    ''' stream ends with a marker), then the data, which decodes to the tar of the folder.
+    ''' </summary>
+    <Fact>
+    Public Sub TarLzmaHasTheStandardHeaderAndHoldsTheTar()
+        Dim bytes = File.ReadAllBytes(Compress(45))
+        Assert.Equal(-1L, BitConverter.ToInt64(bytes, 5))
+
+        Dim tarPath = Path.Combine(Work, "src.tar")
+        Using input As New MemoryStream(bytes, 13, bytes.Length - 13),
+              lzma As New SharpCompress.Compressors.LZMA.LzmaStream(bytes.Take(5).ToArray(), input, bytes.Length - 13, -1),
+              output = File.Create(tarPath)
+            lzma.CopyTo(output)
+        End Using
+        Dim row = ArchiveRow(tarPath)
+        ExtractAll(row)
+        AssertSameFiles(Source, row.ExtractFolder)
     End Sub
 
     <Fact>

@@ -26,9 +26,10 @@ Namespace Archiver.Compress
                         ' decoder before the payload.
                         _lzmaStream.Write(lzStream.Properties, 0, 5)
 
-                        Dim lzma2Val As Byte = Convert.ToByte("10100001", 2)
+                        Dim lzma2Val As Byte = Convert.ToByte("11111111", 2)
                         ' Exactly eight bytes follow the properties, so compressed data starts at
-                        ' byte 13 (5 + 8).
+                        ' byte 13 (5 + 8). They hold the uncompressed size: all bits set says
+                        ' "unknown", as the stream ends with an end marker.
                         For i As Integer = 0 To 7
                             _lzmaStream.WriteByte(lzma2Val)
                         Next
