@@ -1,8 +1,7 @@
 // Plain stand-in for LzhamWrapper (a wrapper of the native LZHAM codec), which no registry serves;
 // no served package codes LZHAM. Only the members that LzhamCompressor in 003_RalroRixUtil calls.
-// It does NOT compress: LzhamStream writes the data through to the inner stream unchanged, so the
-// tar.lzham / lzham jobs run and their output holds the program's header followed by the data as it
-// is. The parameters are kept but change nothing.
+// It does NOT compress: creating an LzhamStream throws NotSupportedException naming the missing
+// native library, so a tar.lzham / lzham run ends in the program's own compress error report.
 using System;
 using System.IO;
 
@@ -29,40 +28,23 @@ namespace LzhamWrapper
         public Enums.TableUpdateRate UpdateRate { get; set; }
     }
 
-    /// <summary>Writes what it is given to the inner stream unchanged (see the top of this file).</summary>
+    /// <summary>Refuses to be created (see the top of this file).</summary>
     public class LzhamStream : Stream
     {
-        private readonly Stream _inner;
-        private readonly bool _leaveOpen;
-
         public LzhamStream(Stream stream, CompressionParameters parameters, bool leaveOpen)
         {
-            _inner = stream;
-            _leaveOpen = leaveOpen;
+            throw new NotSupportedException("LZHAM needs the native LZHAM codec library, which this build does not hold.");
         }
 
         public override bool CanRead => false;
         public override bool CanSeek => false;
-        public override bool CanWrite => true;
+        public override bool CanWrite => false;
         public override long Length => throw new NotSupportedException();
         public override long Position { get => throw new NotSupportedException(); set => throw new NotSupportedException(); }
-        public override void Flush() => _inner.Flush();
-        public override void Write(byte[] buffer, int offset, int count) => _inner.Write(buffer, offset, count);
+        public override void Flush() => throw new NotSupportedException();
+        public override void Write(byte[] buffer, int offset, int count) => throw new NotSupportedException();
         public override int Read(byte[] buffer, int offset, int count) => throw new NotSupportedException();
         public override long Seek(long offset, SeekOrigin origin) => throw new NotSupportedException();
         public override void SetLength(long value) => throw new NotSupportedException();
-
-        protected override void Dispose(bool disposing)
-        {
-            if (disposing)
-            {
-                _inner.Flush();
-                if (!_leaveOpen)
-                {
-                    _inner.Dispose();
-                }
-            }
-            base.Dispose(disposing);
-        }
     }
 }
