@@ -1,10 +1,9 @@
-// Plain stand-in for the SetupHelper classes of the DiscUtils.Transports, DiscUtils.Containers
-// and DiscUtils.FileSystems packages, which no registry serves. Only the calls that
-// VirtualDiskArchive in 003_RalroRixUtil makes. The real helpers register the assemblies of the
-// transports, disk containers (VHD, VHDX, VDI, VMDK) and file systems (NTFS, FAT...) with
-// DiscUtils.Core; none of those assemblies is served for DiscUtils.Core 0.16.13, so these register
-// nothing. VirtualDisk.OpenDisk then refuses .vhd/.vhdx/.vdi/.vmdk files (DiscUtils.Core throws
-// FileNotFoundException "Unable to parse path"), and VirtualDiskArchive is not created for them.
+// Stand-in for the SetupHelper classes of the DiscUtils.Transports, DiscUtils.Containers and
+// DiscUtils.FileSystems packages, which no registry serves. Only the calls that
+// VirtualDiskArchive in 003_RalroRixUtil makes. Each registers with DiscUtils.Core the served
+// assemblies of its kind: the VHD container, and the FAT, NTFS and ISO 9660 file systems. VHDX,
+// VDI and VMDK containers and the network transports are not served, so those disks stay refused
+// (VirtualDisk.OpenDisk does not know them); local files need no transport beyond DiscUtils.Core.
 
 namespace DiscUtils.Transports
 {
@@ -22,6 +21,7 @@ namespace DiscUtils.Containers
     {
         public static void SetupContainers()
         {
+            Setup.SetupHelper.RegisterAssembly(typeof(Vhd.Disk).Assembly);
         }
     }
 }
@@ -32,6 +32,9 @@ namespace DiscUtils.FileSystems
     {
         public static void SetupFileSystems()
         {
+            Setup.SetupHelper.RegisterAssembly(typeof(Fat.FatFileSystem).Assembly);
+            Setup.SetupHelper.RegisterAssembly(typeof(Ntfs.NtfsFileSystem).Assembly);
+            Setup.SetupHelper.RegisterAssembly(typeof(Iso9660.CDReader).Assembly);
         }
     }
 }

@@ -12,7 +12,7 @@ Imports SharpCompress.Common
 Imports SharpCompress.Writers.Tar
 
 ''' <summary>
-''' Archives the library only reads (7z, iso; rar too, but no tool here writes one), files the
+''' Archives the library only reads (7z, iso, vhd holding FAT; rar too, but no tool here writes one), files the
 ''' factory cannot open as archives, and an entry that climbs out of the extract folder.
 ''' </summary>
 Public Class FormatArchiveTests
@@ -21,6 +21,7 @@ Public Class FormatArchiveTests
     <Theory>
     <InlineData("sample.7z")>
     <InlineData("sample.iso")>
+    <InlineData("sample.vhd")>
     Public Sub SampleArchiveExtractsToTheFilesItWasMadeFrom(fileName As String)
         Dim row = ArchiveRow(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Data", fileName))
 
