@@ -22,11 +22,11 @@ namespace CommonDatas.Tests
         }
 
         [Fact]
-        public void WindowTakesEndIndexBytesFromStartIndex()
+        public void WindowTakesBytesFromStartIndexUpToEndIndex()
         {
             MultiLanguageUtil.Initialize();
             byte[] header = { 0xFF, 0xFF, 0x61, 0x00, 0x62, 0x00, 0x63, 0x00, 0xFF };
-            Assert.Equal("ab", MultiLanguageUtil.GetString(header, 2, 4));
+            Assert.Equal("ab", MultiLanguageUtil.GetString(header, 2, 6));
         }
     }
 }

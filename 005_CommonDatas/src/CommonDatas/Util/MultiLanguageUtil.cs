@@ -31,9 +31,9 @@ namespace CommonDatas.Util
 
             System.Collections.Generic.List<byte> enc_bytes = new System.Collections.Generic.List<byte>();
 
-            // The loop bound is startIndex + endIndex, so endIndex acts as a count: startIndex 4,
-            // endIndex 3 copies bytes 4, 5 and 6.
-            for (int i = startIndex; i < startIndex + endIndex; i++)
+            // The loop bound is endIndex, so endIndex acts as an end position: startIndex 4,
+            // endIndex 7 copies bytes 4, 5 and 6.
+            for (int i = startIndex; i < endIndex; i++)
             {
                 enc_bytes.Add(bytes[i]);
             }
