@@ -387,7 +387,7 @@ Public Class LogEntryModel
             ' none of them reads a half-filled table.
             SyncLock _lockObject
                 If _logKeys Is Nothing Then
-                    _logKeys = New Dictionary(Of LogId, hv)
+                    _logKeys = New Dictionary(Of LogId, LogKeyInfo)
                     SetValue(_logKeys)
                     _logLevelDictionary = New Dictionary(Of LogConstant.LogLevel, List(Of LogId))
                     For Each k In _logKeys.Keys
@@ -401,7 +401,7 @@ Public Class LogEntryModel
             End SyncLock
             ' An id with no table entry throws KeyNotFoundException here, including ids cast from
             ' a log file.
-            Dim result As hv = _logKeys(id)
+            Dim result As LogKeyInfo = _logKeys(id)
             level = result.GetLevel()
             ' The table holds a message key rather than text, and that key is what goes to
             ' XmlMessageUtil.GetMessageAsAid with params.
@@ -480,7 +480,7 @@ Public Class LogEntryModel
         ''' Shared by all entries. _lockObject guards the one-time build of both tables.
         ''' </summary>
         Private Shared _lockObject As New Object
-        Private Shared _logKeys As Dictionary(Of LogId, hv)
+        Private Shared _logKeys As Dictionary(Of LogId, LogKeyInfo)
         Private Shared _logLevelDictionary As Dictionary(Of LogConstant.LogLevel, List(Of LogId))
 
         ''' <summary>
@@ -488,181 +488,181 @@ Public Class LogEntryModel
         ''' duplicate id. Changing a level here changes the security code of every entry with that
         ''' id.
         ''' </summary>
-        Private Shared Sub SetValue(logKeys As Dictionary(Of LogId, hv))
-            logKeys.Add(LogId.ID_00000, New hv(LogConstant.LogLevel.Info, "ERP-M(S)-00000"))
-            logKeys.Add(LogId.ID_00001, New hv(LogConstant.LogLevel.Caution, "ERP-M(M)-00001"))
-            logKeys.Add(LogId.ID_00002, New hv(LogConstant.LogLevel.Warn, "ERP-M(M)-00002"))
+        Private Shared Sub SetValue(logKeys As Dictionary(Of LogId, LogKeyInfo))
+            logKeys.Add(LogId.ID_00000, New LogKeyInfo(LogConstant.LogLevel.Info, "ERP-M(S)-00000"))
+            logKeys.Add(LogId.ID_00001, New LogKeyInfo(LogConstant.LogLevel.Caution, "ERP-M(M)-00001"))
+            logKeys.Add(LogId.ID_00002, New LogKeyInfo(LogConstant.LogLevel.Warn, "ERP-M(M)-00002"))
 
-            logKeys.Add(LogId.ID_00003, New hv(LogConstant.LogLevel.Info, "ERP-M(S)-00003"))
-            logKeys.Add(LogId.ID_00004, New hv(LogConstant.LogLevel.Info, "ERP-M(S)-00004"))
-            logKeys.Add(LogId.ID_00005, New hv(LogConstant.LogLevel.Info, "ERP-M(S)-00005"))
+            logKeys.Add(LogId.ID_00003, New LogKeyInfo(LogConstant.LogLevel.Info, "ERP-M(S)-00003"))
+            logKeys.Add(LogId.ID_00004, New LogKeyInfo(LogConstant.LogLevel.Info, "ERP-M(S)-00004"))
+            logKeys.Add(LogId.ID_00005, New LogKeyInfo(LogConstant.LogLevel.Info, "ERP-M(S)-00005"))
 
-            logKeys.Add(LogId.ID_00010, New hv(LogConstant.LogLevel.Info, "ERP-M(S)-00010"))
-            logKeys.Add(LogId.ID_00011, New hv(LogConstant.LogLevel.Warn, "ERP-M(M)-00011"))
-            logKeys.Add(LogId.ID_00012, New hv(LogConstant.LogLevel.Info, "ERP-M(S)-00012"))
-            logKeys.Add(LogId.ID_00013, New hv(LogConstant.LogLevel.Info, "ERP-M(S)-00013"))
-            logKeys.Add(LogId.ID_00014, New hv(LogConstant.LogLevel.Info, "ERP-M(S)-00014"))
+            logKeys.Add(LogId.ID_00010, New LogKeyInfo(LogConstant.LogLevel.Info, "ERP-M(S)-00010"))
+            logKeys.Add(LogId.ID_00011, New LogKeyInfo(LogConstant.LogLevel.Warn, "ERP-M(M)-00011"))
+            logKeys.Add(LogId.ID_00012, New LogKeyInfo(LogConstant.LogLevel.Info, "ERP-M(S)-00012"))
+            logKeys.Add(LogId.ID_00013, New LogKeyInfo(LogConstant.LogLevel.Info, "ERP-M(S)-00013"))
+            logKeys.Add(LogId.ID_00014, New LogKeyInfo(LogConstant.LogLevel.Info, "ERP-M(S)-00014"))
 
-            logKeys.Add(LogId.ID_00020, New hv(LogConstant.LogLevel.Info, "ERP-M(S)-00020"))
-            logKeys.Add(LogId.ID_00021, New hv(LogConstant.LogLevel.Fatal, "ERP-M(L)-00021"))
+            logKeys.Add(LogId.ID_00020, New LogKeyInfo(LogConstant.LogLevel.Info, "ERP-M(S)-00020"))
+            logKeys.Add(LogId.ID_00021, New LogKeyInfo(LogConstant.LogLevel.Fatal, "ERP-M(L)-00021"))
 
-            logKeys.Add(LogId.ID_00022, New hv(LogConstant.LogLevel.Warn, "ERP-M(S)-00022"))
-            logKeys.Add(LogId.ID_00023, New hv(LogConstant.LogLevel.Warn, "ERP-M(S)-00023"))
-            logKeys.Add(LogId.ID_00024, New hv(LogConstant.LogLevel.Warn, "ERP-M(S)-00024"))
+            logKeys.Add(LogId.ID_00022, New LogKeyInfo(LogConstant.LogLevel.Warn, "ERP-M(S)-00022"))
+            logKeys.Add(LogId.ID_00023, New LogKeyInfo(LogConstant.LogLevel.Warn, "ERP-M(S)-00023"))
+            logKeys.Add(LogId.ID_00024, New LogKeyInfo(LogConstant.LogLevel.Warn, "ERP-M(S)-00024"))
 
-            logKeys.Add(LogId.ID_00030, New hv(LogConstant.LogLevel.Caution, "ERP-M(M)-00030"))
-            logKeys.Add(LogId.ID_00031, New hv(LogConstant.LogLevel.Caution, "ERP-M(M)-00031"))
-            logKeys.Add(LogId.ID_00040, New hv(LogConstant.LogLevel.Caution, "ERP-M(S)-00040"))
-            logKeys.Add(LogId.ID_00041, New hv(LogConstant.LogLevel.Fatal, "ERP-M(L)-00041"))
-            logKeys.Add(LogId.ID_00042, New hv(LogConstant.LogLevel.Warn, "ERP-M(S)-00042"))
-            logKeys.Add(LogId.ID_00043, New hv(LogConstant.LogLevel.Caution, "ERP-M(L)-00043"))
-            logKeys.Add(LogId.ID_00050, New hv(LogConstant.LogLevel.Warn, "ERP-M(S)-00050"))
-            logKeys.Add(LogId.ID_00060, New hv(LogConstant.LogLevel.Caution, "ERP-M(M)-00060"))
-            logKeys.Add(LogId.ID_00061, New hv(LogConstant.LogLevel.Info, "ERP-M(S)-00061"))
+            logKeys.Add(LogId.ID_00030, New LogKeyInfo(LogConstant.LogLevel.Caution, "ERP-M(M)-00030"))
+            logKeys.Add(LogId.ID_00031, New LogKeyInfo(LogConstant.LogLevel.Caution, "ERP-M(M)-00031"))
+            logKeys.Add(LogId.ID_00040, New LogKeyInfo(LogConstant.LogLevel.Caution, "ERP-M(S)-00040"))
+            logKeys.Add(LogId.ID_00041, New LogKeyInfo(LogConstant.LogLevel.Fatal, "ERP-M(L)-00041"))
+            logKeys.Add(LogId.ID_00042, New LogKeyInfo(LogConstant.LogLevel.Warn, "ERP-M(S)-00042"))
+            logKeys.Add(LogId.ID_00043, New LogKeyInfo(LogConstant.LogLevel.Caution, "ERP-M(L)-00043"))
+            logKeys.Add(LogId.ID_00050, New LogKeyInfo(LogConstant.LogLevel.Warn, "ERP-M(S)-00050"))
+            logKeys.Add(LogId.ID_00060, New LogKeyInfo(LogConstant.LogLevel.Caution, "ERP-M(M)-00060"))
+            logKeys.Add(LogId.ID_00061, New LogKeyInfo(LogConstant.LogLevel.Info, "ERP-M(S)-00061"))
 
-            logKeys.Add(LogId.ID_00070, New hv(LogConstant.LogLevel.Caution, "ERP-M(S)-00070"))
-            logKeys.Add(LogId.ID_00080, New hv(LogConstant.LogLevel.Caution, "ERP-M(M)-00080"))
-            logKeys.Add(LogId.ID_00081, New hv(LogConstant.LogLevel.Info, "ERP-M(S)-00081"))
+            logKeys.Add(LogId.ID_00070, New LogKeyInfo(LogConstant.LogLevel.Caution, "ERP-M(S)-00070"))
+            logKeys.Add(LogId.ID_00080, New LogKeyInfo(LogConstant.LogLevel.Caution, "ERP-M(M)-00080"))
+            logKeys.Add(LogId.ID_00081, New LogKeyInfo(LogConstant.LogLevel.Info, "ERP-M(S)-00081"))
 
-            logKeys.Add(LogId.ID_10000, New hv(LogConstant.LogLevel.Info, "ERP-M(S)-10000"))
-            logKeys.Add(LogId.ID_10001, New hv(LogConstant.LogLevel.Info, "ERP-M(S)-10001"))
-            logKeys.Add(LogId.ID_10002, New hv(LogConstant.LogLevel.Info, "ERP-M(S)-10002"))
-            logKeys.Add(LogId.ID_10003, New hv(LogConstant.LogLevel.Info, "ERP-M(S)-10003"))
-            logKeys.Add(LogId.ID_10004, New hv(LogConstant.LogLevel.Warn, "ERP-M(S)-10004"))
-            logKeys.Add(LogId.ID_10005, New hv(LogConstant.LogLevel.Warn, "ERP-M(S)-10005"))
-            logKeys.Add(LogId.ID_10006, New hv(LogConstant.LogLevel.Warn, "ERP-M(S)-10006"))
+            logKeys.Add(LogId.ID_10000, New LogKeyInfo(LogConstant.LogLevel.Info, "ERP-M(S)-10000"))
+            logKeys.Add(LogId.ID_10001, New LogKeyInfo(LogConstant.LogLevel.Info, "ERP-M(S)-10001"))
+            logKeys.Add(LogId.ID_10002, New LogKeyInfo(LogConstant.LogLevel.Info, "ERP-M(S)-10002"))
+            logKeys.Add(LogId.ID_10003, New LogKeyInfo(LogConstant.LogLevel.Info, "ERP-M(S)-10003"))
+            logKeys.Add(LogId.ID_10004, New LogKeyInfo(LogConstant.LogLevel.Warn, "ERP-M(S)-10004"))
+            logKeys.Add(LogId.ID_10005, New LogKeyInfo(LogConstant.LogLevel.Warn, "ERP-M(S)-10005"))
+            logKeys.Add(LogId.ID_10006, New LogKeyInfo(LogConstant.LogLevel.Warn, "ERP-M(S)-10006"))
 
-            logKeys.Add(LogId.ID_10010, New hv(LogConstant.LogLevel.Info, "ERP-M(S)-10010"))
-            logKeys.Add(LogId.ID_10011, New hv(LogConstant.LogLevel.Info, "ERP-M(S)-10011"))
-            logKeys.Add(LogId.ID_10012, New hv(LogConstant.LogLevel.Info, "ERP-M(S)-10012"))
-            logKeys.Add(LogId.ID_10013, New hv(LogConstant.LogLevel.Warn, "ERP-M(S)-10013"))
+            logKeys.Add(LogId.ID_10010, New LogKeyInfo(LogConstant.LogLevel.Info, "ERP-M(S)-10010"))
+            logKeys.Add(LogId.ID_10011, New LogKeyInfo(LogConstant.LogLevel.Info, "ERP-M(S)-10011"))
+            logKeys.Add(LogId.ID_10012, New LogKeyInfo(LogConstant.LogLevel.Info, "ERP-M(S)-10012"))
+            logKeys.Add(LogId.ID_10013, New LogKeyInfo(LogConstant.LogLevel.Warn, "ERP-M(S)-10013"))
 
-            logKeys.Add(LogId.ID_10020, New hv(LogConstant.LogLevel.Info, "ERP-M(S)-10020"))
-            logKeys.Add(LogId.ID_10021, New hv(LogConstant.LogLevel.Fatal, "ERP-M(L)-10021"))
-            logKeys.Add(LogId.ID_10022, New hv(LogConstant.LogLevel.Warn, "ERP-M(S)-10022"))
-            logKeys.Add(LogId.ID_10023, New hv(LogConstant.LogLevel.Warn, "ERP-M(S)-10023"))
-            logKeys.Add(LogId.ID_10024, New hv(LogConstant.LogLevel.Warn, "ERP-M(S)-10024"))
-            logKeys.Add(LogId.ID_10025, New hv(LogConstant.LogLevel.Warn, "ERP-M(S)-10025"))
+            logKeys.Add(LogId.ID_10020, New LogKeyInfo(LogConstant.LogLevel.Info, "ERP-M(S)-10020"))
+            logKeys.Add(LogId.ID_10021, New LogKeyInfo(LogConstant.LogLevel.Fatal, "ERP-M(L)-10021"))
+            logKeys.Add(LogId.ID_10022, New LogKeyInfo(LogConstant.LogLevel.Warn, "ERP-M(S)-10022"))
+            logKeys.Add(LogId.ID_10023, New LogKeyInfo(LogConstant.LogLevel.Warn, "ERP-M(S)-10023"))
+            logKeys.Add(LogId.ID_10024, New LogKeyInfo(LogConstant.LogLevel.Warn, "ERP-M(S)-10024"))
+            logKeys.Add(LogId.ID_10025, New LogKeyInfo(LogConstant.LogLevel.Warn, "ERP-M(S)-10025"))
 
-            logKeys.Add(LogId.ID_10030, New hv(LogConstant.LogLevel.Warn, "ERP-M(S)-10030"))
+            logKeys.Add(LogId.ID_10030, New LogKeyInfo(LogConstant.LogLevel.Warn, "ERP-M(S)-10030"))
 
             ' AbstractArchiver系
-            logKeys.Add(LogId.ID_20000, New hv(LogConstant.LogLevel.TraceInfo, "ERP-M(S)-20000"))
-            logKeys.Add(LogId.ID_20001, New hv(LogConstant.LogLevel.TraceInfo, "ERP-M(S)-20001"))
-            logKeys.Add(LogId.ID_20003, New hv(LogConstant.LogLevel.TraceInfo, "ERP-M(S)-20003"))
-            logKeys.Add(LogId.ID_20004, New hv(LogConstant.LogLevel.TraceInfo, "ERP-M(S)-20004"))
-            logKeys.Add(LogId.ID_20005, New hv(LogConstant.LogLevel.TraceInfo, "ERP-M(S)-20005"))
-            logKeys.Add(LogId.ID_20006, New hv(LogConstant.LogLevel.TraceInfo, "ERP-M(S)-20006"))
+            logKeys.Add(LogId.ID_20000, New LogKeyInfo(LogConstant.LogLevel.TraceInfo, "ERP-M(S)-20000"))
+            logKeys.Add(LogId.ID_20001, New LogKeyInfo(LogConstant.LogLevel.TraceInfo, "ERP-M(S)-20001"))
+            logKeys.Add(LogId.ID_20003, New LogKeyInfo(LogConstant.LogLevel.TraceInfo, "ERP-M(S)-20003"))
+            logKeys.Add(LogId.ID_20004, New LogKeyInfo(LogConstant.LogLevel.TraceInfo, "ERP-M(S)-20004"))
+            logKeys.Add(LogId.ID_20005, New LogKeyInfo(LogConstant.LogLevel.TraceInfo, "ERP-M(S)-20005"))
+            logKeys.Add(LogId.ID_20006, New LogKeyInfo(LogConstant.LogLevel.TraceInfo, "ERP-M(S)-20006"))
 
             ' sevenzip系
             ' ExtractArchive
-            logKeys.Add(LogId.ID_20010, New hv(LogConstant.LogLevel.TraceInfo, "ERP-M(S)-20010"))
-            logKeys.Add(LogId.ID_20011, New hv(LogConstant.LogLevel.TraceInfo, "ERP-M(S)-20011"))
+            logKeys.Add(LogId.ID_20010, New LogKeyInfo(LogConstant.LogLevel.TraceInfo, "ERP-M(S)-20010"))
+            logKeys.Add(LogId.ID_20011, New LogKeyInfo(LogConstant.LogLevel.TraceInfo, "ERP-M(S)-20011"))
             ' CreateArchive
-            logKeys.Add(LogId.ID_20012, New hv(LogConstant.LogLevel.TraceInfo, "ERP-M(S)-20012"))
-            logKeys.Add(LogId.ID_20013, New hv(LogConstant.LogLevel.TraceInfo, "ERP-M(S)-20013"))
+            logKeys.Add(LogId.ID_20012, New LogKeyInfo(LogConstant.LogLevel.TraceInfo, "ERP-M(S)-20012"))
+            logKeys.Add(LogId.ID_20013, New LogKeyInfo(LogConstant.LogLevel.TraceInfo, "ERP-M(S)-20013"))
 
             ' Bzip2
-            logKeys.Add(LogId.ID_20020, New hv(LogConstant.LogLevel.Warn, "ERP-M(S)-20020"))
-            logKeys.Add(LogId.ID_20021, New hv(LogConstant.LogLevel.Warn, "ERP-M(S)-20021"))
-            logKeys.Add(LogId.ID_20022, New hv(LogConstant.LogLevel.Warn, "ERP-M(S)-20022"))
+            logKeys.Add(LogId.ID_20020, New LogKeyInfo(LogConstant.LogLevel.Warn, "ERP-M(S)-20020"))
+            logKeys.Add(LogId.ID_20021, New LogKeyInfo(LogConstant.LogLevel.Warn, "ERP-M(S)-20021"))
+            logKeys.Add(LogId.ID_20022, New LogKeyInfo(LogConstant.LogLevel.Warn, "ERP-M(S)-20022"))
 
             ' Zip
-            logKeys.Add(LogId.ID_20030, New hv(LogConstant.LogLevel.Fatal, "ERP-M(S)-20030"))
+            logKeys.Add(LogId.ID_20030, New LogKeyInfo(LogConstant.LogLevel.Fatal, "ERP-M(S)-20030"))
 
             ' GZip
-            logKeys.Add(LogId.ID_20040, New hv(LogConstant.LogLevel.Warn, "ERP-M(S)-20040"))
+            logKeys.Add(LogId.ID_20040, New LogKeyInfo(LogConstant.LogLevel.Warn, "ERP-M(S)-20040"))
 
             ' TarXXX
-            logKeys.Add(LogId.ID_20050, New hv(LogConstant.LogLevel.Info, "ERP-M(S)-20050"))
-            logKeys.Add(LogId.ID_20051, New hv(LogConstant.LogLevel.Info, "ERP-M(S)-20051"))
-            logKeys.Add(LogId.ID_20052, New hv(LogConstant.LogLevel.Fatal, "ERP-M(S)-20052"))
+            logKeys.Add(LogId.ID_20050, New LogKeyInfo(LogConstant.LogLevel.Info, "ERP-M(S)-20050"))
+            logKeys.Add(LogId.ID_20051, New LogKeyInfo(LogConstant.LogLevel.Info, "ERP-M(S)-20051"))
+            logKeys.Add(LogId.ID_20052, New LogKeyInfo(LogConstant.LogLevel.Fatal, "ERP-M(S)-20052"))
 
             ' Zstandard
-            logKeys.Add(LogId.ID_20060, New hv(LogConstant.LogLevel.Warn, "ERP-M(S)-20060"))
+            logKeys.Add(LogId.ID_20060, New LogKeyInfo(LogConstant.LogLevel.Warn, "ERP-M(S)-20060"))
 
             ' ExtractEntries
-            logKeys.Add(LogId.ID_20070, New hv(LogConstant.LogLevel.TraceInfo, "ERP-M(S)-20070"))
-            logKeys.Add(LogId.ID_20071, New hv(LogConstant.LogLevel.Caution, "ERP-M(S)-20071"))
-            logKeys.Add(LogId.ID_20072, New hv(LogConstant.LogLevel.Caution, "ERP-M(S)-20072"))
-            logKeys.Add(LogId.ID_20073, New hv(LogConstant.LogLevel.Warn, "ERP-M(S)-20073"))
+            logKeys.Add(LogId.ID_20070, New LogKeyInfo(LogConstant.LogLevel.TraceInfo, "ERP-M(S)-20070"))
+            logKeys.Add(LogId.ID_20071, New LogKeyInfo(LogConstant.LogLevel.Caution, "ERP-M(S)-20071"))
+            logKeys.Add(LogId.ID_20072, New LogKeyInfo(LogConstant.LogLevel.Caution, "ERP-M(S)-20072"))
+            logKeys.Add(LogId.ID_20073, New LogKeyInfo(LogConstant.LogLevel.Warn, "ERP-M(S)-20073"))
 
             ' DirectoryScan
-            logKeys.Add(LogId.ID_20080, New hv(LogConstant.LogLevel.Info, "ERP-M(S)-20080"))
-            logKeys.Add(LogId.ID_20081, New hv(LogConstant.LogLevel.Warn, "ERP-M(S)-20081"))
+            logKeys.Add(LogId.ID_20080, New LogKeyInfo(LogConstant.LogLevel.Info, "ERP-M(S)-20080"))
+            logKeys.Add(LogId.ID_20081, New LogKeyInfo(LogConstant.LogLevel.Warn, "ERP-M(S)-20081"))
 
-            logKeys.Add(LogId.ID_20090, New hv(LogConstant.LogLevel.TraceInfo, "ERP-M(S)-20090"))
+            logKeys.Add(LogId.ID_20090, New LogKeyInfo(LogConstant.LogLevel.TraceInfo, "ERP-M(S)-20090"))
 
             ' アーカイブ作成系
             ' SevenZip
-            logKeys.Add(LogId.ID_20100, New hv(LogConstant.LogLevel.TraceInfo, "ERP-M(S)-20100"))
-            logKeys.Add(LogId.ID_20101, New hv(LogConstant.LogLevel.TraceInfo, "ERP-M(S)-20101"))
-            logKeys.Add(LogId.ID_20102, New hv(LogConstant.LogLevel.TraceInfo, "ERP-M(S)-20102"))
+            logKeys.Add(LogId.ID_20100, New LogKeyInfo(LogConstant.LogLevel.TraceInfo, "ERP-M(S)-20100"))
+            logKeys.Add(LogId.ID_20101, New LogKeyInfo(LogConstant.LogLevel.TraceInfo, "ERP-M(S)-20101"))
+            logKeys.Add(LogId.ID_20102, New LogKeyInfo(LogConstant.LogLevel.TraceInfo, "ERP-M(S)-20102"))
             ' Bzip2
-            logKeys.Add(LogId.ID_20110, New hv(LogConstant.LogLevel.Warn, "ERP-M(S)-20110"))
+            logKeys.Add(LogId.ID_20110, New LogKeyInfo(LogConstant.LogLevel.Warn, "ERP-M(S)-20110"))
             ' Zip
-            logKeys.Add(LogId.ID_20120, New hv(LogConstant.LogLevel.Info, "ERP-M(S)-20120"))
-            logKeys.Add(LogId.ID_20121, New hv(LogConstant.LogLevel.Info, "ERP-M(S)-20121"))
+            logKeys.Add(LogId.ID_20120, New LogKeyInfo(LogConstant.LogLevel.Info, "ERP-M(S)-20120"))
+            logKeys.Add(LogId.ID_20121, New LogKeyInfo(LogConstant.LogLevel.Info, "ERP-M(S)-20121"))
             ' TarXXX
-            logKeys.Add(LogId.ID_20130, New hv(LogConstant.LogLevel.Caution, "ERP-M(S)-20130"))
+            logKeys.Add(LogId.ID_20130, New LogKeyInfo(LogConstant.LogLevel.Caution, "ERP-M(S)-20130"))
             ' Ids named only by their callers: the message key is the id's name.
-            logKeys.Add(LogId.AbnormalProcessFinish, New hv(LogConstant.LogLevel.Fatal, "AbnormalProcessFinish"))
-            logKeys.Add(LogId.AddListEntry, New hv(LogConstant.LogLevel.Info, "AddListEntry"))
-            logKeys.Add(LogId.CancelExtract, New hv(LogConstant.LogLevel.Caution, "CancelExtract"))
-            logKeys.Add(LogId.CreateMultiThreading, New hv(LogConstant.LogLevel.TraceInfo, "CreateMultiThreading"))
-            logKeys.Add(LogId.DELETE_TEMPORARY_FILE_SUCCESS, New hv(LogConstant.LogLevel.TraceInfo, "DELETE_TEMPORARY_FILE_SUCCESS"))
-            logKeys.Add(LogId.DeleteTempFile, New hv(LogConstant.LogLevel.TraceInfo, "DeleteTempFile"))
-            logKeys.Add(LogId.DetailsReadFailedFileLongName, New hv(LogConstant.LogLevel.Warn, "DetailsReadFailedFileLongName"))
-            logKeys.Add(LogId.DoubleExtract_SUCCESS, New hv(LogConstant.LogLevel.Info, "DoubleExtract_SUCCESS"))
-            logKeys.Add(LogId.EXCLUDE_ENTRY, New hv(LogConstant.LogLevel.Info, "EXCLUDE_ENTRY"))
-            logKeys.Add(LogId.EXTRACT_CANCELED, New hv(LogConstant.LogLevel.Caution, "EXTRACT_CANCELED"))
-            logKeys.Add(LogId.EXTRACT_COMPLETED, New hv(LogConstant.LogLevel.Info, "EXTRACT_COMPLETED"))
-            logKeys.Add(LogId.EXTRACT_EXTRACTION_FAILED, New hv(LogConstant.LogLevel.Warn, "EXTRACT_EXTRACTION_FAILED"))
-            logKeys.Add(LogId.EXTRACT_EXTRACTION_UNEXPECTED, New hv(LogConstant.LogLevel.Fatal, "EXTRACT_EXTRACTION_UNEXPECTED"))
-            logKeys.Add(LogId.ErrMsg1, New hv(LogConstant.LogLevel.Warn, "ErrMsg1"))
-            logKeys.Add(LogId.ErrMsg3, New hv(LogConstant.LogLevel.Warn, "ErrMsg3"))
-            logKeys.Add(LogId.Exclamation_MarkGetEntriesFailedFileEntryInfoCorrect, New hv(LogConstant.LogLevel.Warn, "Exclamation_MarkGetEntriesFailedFileEntryInfoCorrect"))
-            logKeys.Add(LogId.ExcludeFileByExtractCondition, New hv(LogConstant.LogLevel.Info, "ExcludeFileByExtractCondition"))
-            logKeys.Add(LogId.ExcludeFileFaildGetImage, New hv(LogConstant.LogLevel.Warn, "ExcludeFileFaildGetImage"))
-            logKeys.Add(LogId.ExtractArchiveFinish, New hv(LogConstant.LogLevel.Info, "ExtractArchiveFinish"))
-            logKeys.Add(LogId.ExtractCanFelt, New hv(LogConstant.LogLevel.Caution, "ExtractCanFelt"))
-            logKeys.Add(LogId.ExtractCancel, New hv(LogConstant.LogLevel.Caution, "ExtractCancel"))
-            logKeys.Add(LogId.ExtractCanfeltNon, New hv(LogConstant.LogLevel.Caution, "ExtractCanfeltNon"))
-            logKeys.Add(LogId.ExtractFinish, New hv(LogConstant.LogLevel.Info, "ExtractFinish"))
-            logKeys.Add(LogId.ExtractFinishChangeName, New hv(LogConstant.LogLevel.Info, "ExtractFinishChangeName"))
-            logKeys.Add(LogId.ExtractFinishOverWrite, New hv(LogConstant.LogLevel.Info, "ExtractFinishOverWrite"))
-            logKeys.Add(LogId.ExtractMulti, New hv(LogConstant.LogLevel.TraceInfo, "ExtractMulti"))
-            logKeys.Add(LogId.ExtractingCanfeltNon, New hv(LogConstant.LogLevel.Caution, "ExtractingCanfeltNon"))
-            logKeys.Add(LogId.FileBusy, New hv(LogConstant.LogLevel.Warn, "FileBusy"))
-            logKeys.Add(LogId.FileDeletion, New hv(LogConstant.LogLevel.Info, "FileDeletion"))
-            logKeys.Add(LogId.FileDeletionFailed, New hv(LogConstant.LogLevel.Warn, "FileDeletionFailed"))
-            logKeys.Add(LogId.FileNotFound, New hv(LogConstant.LogLevel.Warn, "FileNotFound"))
-            logKeys.Add(LogId.MOVE_FILE_FAILED, New hv(LogConstant.LogLevel.Warn, "MOVE_FILE_FAILED"))
-            logKeys.Add(LogId.MOVE_FILE_SUCCESS, New hv(LogConstant.LogLevel.TraceInfo, "MOVE_FILE_SUCCESS"))
-            logKeys.Add(LogId.MOVE_FILE_SUCCESS_WITH_ADDNAME, New hv(LogConstant.LogLevel.TraceInfo, "MOVE_FILE_SUCCESS_WITH_ADDNAME"))
-            logKeys.Add(LogId.MOVE_FILE_SUCCESS_WITH_REPLACE, New hv(LogConstant.LogLevel.TraceInfo, "MOVE_FILE_SUCCESS_WITH_REPLACE"))
-            logKeys.Add(LogId.PrepareTempFile, New hv(LogConstant.LogLevel.TraceInfo, "PrepareTempFile"))
-            logKeys.Add(LogId.SKIP_THRESHOLD_IMAGE_OVERED, New hv(LogConstant.LogLevel.Info, "SKIP_THRESHOLD_IMAGE_OVERED"))
-            logKeys.Add(LogId.AboutExecTime, New hv(LogConstant.LogLevel.Info, "AboutExecTime"))
-            logKeys.Add(LogId.BeforeApp, New hv(LogConstant.LogLevel.Fatal, "BeforeApp"))
-            logKeys.Add(LogId.CompressAdd_ok_nodetail, New hv(LogConstant.LogLevel.Info, "CompressAdd_ok_nodetail"))
-            logKeys.Add(LogId.CompressRemove_ok_nodetail, New hv(LogConstant.LogLevel.Info, "CompressRemove_ok_nodetail"))
-            logKeys.Add(LogId.CompressResultError, New hv(LogConstant.LogLevel.Warn, "CompressResultError"))
-            logKeys.Add(LogId.Connection_UnhandledException, New hv(LogConstant.LogLevel.Fatal, "Connection_UnhandledException"))
-            logKeys.Add(LogId.EndCompress, New hv(LogConstant.LogLevel.Info, "EndCompress"))
-            logKeys.Add(LogId.M_ERR_COMPRESS, New hv(LogConstant.LogLevel.Warn, "M_ERR_COMPRESS"))
-            logKeys.Add(LogId.M_STA_COMPRESS_INIT, New hv(LogConstant.LogLevel.Info, "M_STA_COMPRESS_INIT"))
-            logKeys.Add(LogId.NotCompress_SameFolderName, New hv(LogConstant.LogLevel.Warn, "NotCompress_SameFolderName"))
-            logKeys.Add(LogId.RemoveTarget, New hv(LogConstant.LogLevel.Info, "RemoveTarget"))
-            logKeys.Add(LogId.StartCompress, New hv(LogConstant.LogLevel.Info, "StartCompress"))
-            logKeys.Add(LogId.WarningFolderNotFound, New hv(LogConstant.LogLevel.Warn, "WarningFolderNotFound"))
+            logKeys.Add(LogId.AbnormalProcessFinish, New LogKeyInfo(LogConstant.LogLevel.Fatal, "AbnormalProcessFinish"))
+            logKeys.Add(LogId.AddListEntry, New LogKeyInfo(LogConstant.LogLevel.Info, "AddListEntry"))
+            logKeys.Add(LogId.CancelExtract, New LogKeyInfo(LogConstant.LogLevel.Caution, "CancelExtract"))
+            logKeys.Add(LogId.CreateMultiThreading, New LogKeyInfo(LogConstant.LogLevel.TraceInfo, "CreateMultiThreading"))
+            logKeys.Add(LogId.DELETE_TEMPORARY_FILE_SUCCESS, New LogKeyInfo(LogConstant.LogLevel.TraceInfo, "DELETE_TEMPORARY_FILE_SUCCESS"))
+            logKeys.Add(LogId.DeleteTempFile, New LogKeyInfo(LogConstant.LogLevel.TraceInfo, "DeleteTempFile"))
+            logKeys.Add(LogId.DetailsReadFailedFileLongName, New LogKeyInfo(LogConstant.LogLevel.Warn, "DetailsReadFailedFileLongName"))
+            logKeys.Add(LogId.DoubleExtract_SUCCESS, New LogKeyInfo(LogConstant.LogLevel.Info, "DoubleExtract_SUCCESS"))
+            logKeys.Add(LogId.EXCLUDE_ENTRY, New LogKeyInfo(LogConstant.LogLevel.Info, "EXCLUDE_ENTRY"))
+            logKeys.Add(LogId.EXTRACT_CANCELED, New LogKeyInfo(LogConstant.LogLevel.Caution, "EXTRACT_CANCELED"))
+            logKeys.Add(LogId.EXTRACT_COMPLETED, New LogKeyInfo(LogConstant.LogLevel.Info, "EXTRACT_COMPLETED"))
+            logKeys.Add(LogId.EXTRACT_EXTRACTION_FAILED, New LogKeyInfo(LogConstant.LogLevel.Warn, "EXTRACT_EXTRACTION_FAILED"))
+            logKeys.Add(LogId.EXTRACT_EXTRACTION_UNEXPECTED, New LogKeyInfo(LogConstant.LogLevel.Fatal, "EXTRACT_EXTRACTION_UNEXPECTED"))
+            logKeys.Add(LogId.ErrMsg1, New LogKeyInfo(LogConstant.LogLevel.Warn, "ErrMsg1"))
+            logKeys.Add(LogId.ErrMsg3, New LogKeyInfo(LogConstant.LogLevel.Warn, "ErrMsg3"))
+            logKeys.Add(LogId.Exclamation_MarkGetEntriesFailedFileEntryInfoCorrect, New LogKeyInfo(LogConstant.LogLevel.Warn, "Exclamation_MarkGetEntriesFailedFileEntryInfoCorrect"))
+            logKeys.Add(LogId.ExcludeFileByExtractCondition, New LogKeyInfo(LogConstant.LogLevel.Info, "ExcludeFileByExtractCondition"))
+            logKeys.Add(LogId.ExcludeFileFaildGetImage, New LogKeyInfo(LogConstant.LogLevel.Warn, "ExcludeFileFaildGetImage"))
+            logKeys.Add(LogId.ExtractArchiveFinish, New LogKeyInfo(LogConstant.LogLevel.Info, "ExtractArchiveFinish"))
+            logKeys.Add(LogId.ExtractCanFelt, New LogKeyInfo(LogConstant.LogLevel.Caution, "ExtractCanFelt"))
+            logKeys.Add(LogId.ExtractCancel, New LogKeyInfo(LogConstant.LogLevel.Caution, "ExtractCancel"))
+            logKeys.Add(LogId.ExtractCanfeltNon, New LogKeyInfo(LogConstant.LogLevel.Caution, "ExtractCanfeltNon"))
+            logKeys.Add(LogId.ExtractFinish, New LogKeyInfo(LogConstant.LogLevel.Info, "ExtractFinish"))
+            logKeys.Add(LogId.ExtractFinishChangeName, New LogKeyInfo(LogConstant.LogLevel.Info, "ExtractFinishChangeName"))
+            logKeys.Add(LogId.ExtractFinishOverWrite, New LogKeyInfo(LogConstant.LogLevel.Info, "ExtractFinishOverWrite"))
+            logKeys.Add(LogId.ExtractMulti, New LogKeyInfo(LogConstant.LogLevel.TraceInfo, "ExtractMulti"))
+            logKeys.Add(LogId.ExtractingCanfeltNon, New LogKeyInfo(LogConstant.LogLevel.Caution, "ExtractingCanfeltNon"))
+            logKeys.Add(LogId.FileBusy, New LogKeyInfo(LogConstant.LogLevel.Warn, "FileBusy"))
+            logKeys.Add(LogId.FileDeletion, New LogKeyInfo(LogConstant.LogLevel.Info, "FileDeletion"))
+            logKeys.Add(LogId.FileDeletionFailed, New LogKeyInfo(LogConstant.LogLevel.Warn, "FileDeletionFailed"))
+            logKeys.Add(LogId.FileNotFound, New LogKeyInfo(LogConstant.LogLevel.Warn, "FileNotFound"))
+            logKeys.Add(LogId.MOVE_FILE_FAILED, New LogKeyInfo(LogConstant.LogLevel.Warn, "MOVE_FILE_FAILED"))
+            logKeys.Add(LogId.MOVE_FILE_SUCCESS, New LogKeyInfo(LogConstant.LogLevel.TraceInfo, "MOVE_FILE_SUCCESS"))
+            logKeys.Add(LogId.MOVE_FILE_SUCCESS_WITH_ADDNAME, New LogKeyInfo(LogConstant.LogLevel.TraceInfo, "MOVE_FILE_SUCCESS_WITH_ADDNAME"))
+            logKeys.Add(LogId.MOVE_FILE_SUCCESS_WITH_REPLACE, New LogKeyInfo(LogConstant.LogLevel.TraceInfo, "MOVE_FILE_SUCCESS_WITH_REPLACE"))
+            logKeys.Add(LogId.PrepareTempFile, New LogKeyInfo(LogConstant.LogLevel.TraceInfo, "PrepareTempFile"))
+            logKeys.Add(LogId.SKIP_THRESHOLD_IMAGE_OVERED, New LogKeyInfo(LogConstant.LogLevel.Info, "SKIP_THRESHOLD_IMAGE_OVERED"))
+            logKeys.Add(LogId.AboutExecTime, New LogKeyInfo(LogConstant.LogLevel.Info, "AboutExecTime"))
+            logKeys.Add(LogId.BeforeApp, New LogKeyInfo(LogConstant.LogLevel.Fatal, "BeforeApp"))
+            logKeys.Add(LogId.CompressAdd_ok_nodetail, New LogKeyInfo(LogConstant.LogLevel.Info, "CompressAdd_ok_nodetail"))
+            logKeys.Add(LogId.CompressRemove_ok_nodetail, New LogKeyInfo(LogConstant.LogLevel.Info, "CompressRemove_ok_nodetail"))
+            logKeys.Add(LogId.CompressResultError, New LogKeyInfo(LogConstant.LogLevel.Warn, "CompressResultError"))
+            logKeys.Add(LogId.Connection_UnhandledException, New LogKeyInfo(LogConstant.LogLevel.Fatal, "Connection_UnhandledException"))
+            logKeys.Add(LogId.EndCompress, New LogKeyInfo(LogConstant.LogLevel.Info, "EndCompress"))
+            logKeys.Add(LogId.M_ERR_COMPRESS, New LogKeyInfo(LogConstant.LogLevel.Warn, "M_ERR_COMPRESS"))
+            logKeys.Add(LogId.M_STA_COMPRESS_INIT, New LogKeyInfo(LogConstant.LogLevel.Info, "M_STA_COMPRESS_INIT"))
+            logKeys.Add(LogId.NotCompress_SameFolderName, New LogKeyInfo(LogConstant.LogLevel.Warn, "NotCompress_SameFolderName"))
+            logKeys.Add(LogId.RemoveTarget, New LogKeyInfo(LogConstant.LogLevel.Info, "RemoveTarget"))
+            logKeys.Add(LogId.StartCompress, New LogKeyInfo(LogConstant.LogLevel.Info, "StartCompress"))
+            logKeys.Add(LogId.WarningFolderNotFound, New LogKeyInfo(LogConstant.LogLevel.Warn, "WarningFolderNotFound"))
         End Sub
 
 
         ''' <summary>
         ''' A level and a message key, set only in the constructor and read through the two getters.
         ''' </summary>
-        Private NotInheritable Class hv
+        Private NotInheritable Class LogKeyInfo
             Private _Level As LogConstant.LogLevel
             Public Function GetLevel() As LogConstant.LogLevel
                 Return _Level
