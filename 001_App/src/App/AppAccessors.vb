@@ -30,7 +30,7 @@ End Namespace
 ''' The program's main window, or Nothing while none is shown.
 ''' </summary>
 Friend Module MainWindowHolder
-    Friend Function lm() As Window
+    Friend Function GetMainWindow() As Window
         Return System.Windows.Application.Current.MainWindow
     End Function
 End Module

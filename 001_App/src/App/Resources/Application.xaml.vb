@@ -31,8 +31,8 @@ Namespace App.Resources
 
             Dim view As New CopyableMessageWindow(exceptionMessage)
             ' The window gets an owner only when a main window exists.
-            If MainWindowHolder.lm() IsNot Nothing Then
-                view.Owner = MainWindowHolder.lm()
+            If MainWindowHolder.GetMainWindow() IsNot Nothing Then
+                view.Owner = MainWindowHolder.GetMainWindow()
             End If
             ' ShowDialog blocks until the user closes the window. Only then is the process ended
             ' with exit code -1.
