@@ -12,7 +12,7 @@ Public NotInheritable Class LauncherApp
     Sub New()
         ' Runs in the constructor so multicore JIT is on before resources and the start window
         ' load.
-        ThreadUtil.EnableMulticoreJit(AppInfo.cv().GetAssemblyInfo().AssemblyName)
+        ThreadUtil.EnableMulticoreJit(AppInfo.GetLauncherApp().GetAssemblyInfo().AssemblyName)
     End Sub
 
     <DebuggerHidden>

@@ -4,7 +4,7 @@ Imports System.Windows
 ''' The running LauncherApp, as MyAccessors.GetApplication gives the running StartupApplication.
 ''' </summary>
 Friend Module AppInfo
-    Friend Function cv() As App.Launcher.LauncherApp
+    Friend Function GetLauncherApp() As App.Launcher.LauncherApp
         Return CType(Application.Current, App.Launcher.LauncherApp)
     End Function
 End Module
