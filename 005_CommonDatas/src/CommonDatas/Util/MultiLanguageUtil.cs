@@ -100,18 +100,18 @@ namespace CommonDatas.Util
             // Room for exactly one detection result, matching max = 1 passed as the score count.
             tagDetectEncodingInfo[] info = new tagDetectEncodingInfo[max - 1 + 1];
 
-            IMultiLanguage3 langauge = (IMultiLanguage3)new CMultiLanguage();
+            IMultiLanguage3 language = (IMultiLanguage3)new CMultiLanguage();
             try
             {
-                langauge.DetectInputCodepage(0, 0, ref sb[0], ref size, out info[0], ref max);
+                language.DetectInputCodepage(0, 0, ref sb[0], ref size, out info[0], ref max);
             }
             finally
             {
                 // Releases the COM object even when detection throws, so no reference is left
                 // behind; the managed stand-in (stubs/MultiLanguage) holds none.
-                if (Marshal.IsComObject(langauge))
+                if (Marshal.IsComObject(language))
                 {
-                    Marshal.FinalReleaseComObject(langauge);
+                    Marshal.FinalReleaseComObject(language);
                 }
             }
 
