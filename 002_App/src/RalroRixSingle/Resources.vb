@@ -2,7 +2,7 @@ Option Strict On
 Option Explicit On
 
 
-Namespace a
+Namespace RalroRixSingle
 ''' <summary>
 ''' Strongly typed access to the display's localized texts and images. Every member is Shared and
 ''' reads through one ResourceManager and one culture setting, so a culture change made anywhere
