@@ -76,6 +76,7 @@ Public NotInheritable Class FormatSelectionDialog
             DataTableCopyUtil.CopyTable(_window.dtCompressGroup, _dgdsMain.dtCompressGroup)
             DataTableCopyUtil.CopyTable(_window.dtCompressFeature, _dgdsMain.dtCompressFeature)
             DataTableCopyUtil.CopyTable(_window.dtSupportPassword, _dgdsMain.dtSupportPassword)
+            _dtFormat = New DataGridDataSet.dtFormatDataTable()
             DataTableCopyUtil.CopyTable(_window.dtFormat, _dtFormat)
         Else
             DataTableCopyUtil.CopyTable(_dtCompressGroup, _dgdsMain.dtCompressGroup)
@@ -94,8 +95,12 @@ Public NotInheritable Class FormatSelectionDialog
 
     Private Sub contentRenderHandler(ByVal sender As Object, ByVal e As EventArgs) Handles Me.ContentRendered
 
-        ' Runs after Loaded, so the grid is already filled. Requires currentCompressFormat to have
-        ' a value that exists in _dtFormat.
+        ' Runs after Loaded, so the grid is already filled. When currentCompressFormat has a value,
+        ' it must exist in _dtFormat.
+        If Not currentCompressFormat.HasValue Then
+            GroupDataGrid.Focus()
+            Return
+        End If
         Dim compressGroupId As Integer = _dtFormat.FindBydcValue(currentCompressFormat.Value).dcCompressGroup
 
 
