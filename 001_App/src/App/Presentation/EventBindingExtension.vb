@@ -55,14 +55,11 @@ Public NotInheritable Class EventBindingExtension
             If eventHandlerType IsNot Nothing Then
                 Dim ob As FrameworkElement = TryCast(targetProvider.TargetObject, FrameworkElement)
                 Dim fce As FrameworkContentElement = TryCast(targetProvider.TargetObject, FrameworkContentElement)
-                ' Each branch makes a new bridge and rebinds on DataContextChanged, so the command
-                ' follows the data context.
+                ' Each branch makes a new bridge. Without an explicit Source, it rebinds on
+                ' DataContextChanged, so the command follows the data context.
                 If Me._source IsNot Nothing Then
                     Me._targetWrapper = New BindingBridge()
                     Me.BindingSource(Me._source)
-                    AddHandler ob.DataContextChanged, Sub(sender1, e1)
-                                                          Me.BindingSource(e1.NewValue)
-                                                      End Sub
                 ElseIf ob IsNot Nothing Then
                     Me._targetWrapper = New BindingBridge()
                     Me.BindingSource(ob.DataContext)
