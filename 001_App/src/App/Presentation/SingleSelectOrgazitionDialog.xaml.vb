@@ -41,6 +41,7 @@ Public NotInheritable Class SingleSelectOrgazitionDialog
     ' InitializeComponent() 呼び出しの後で初期化を追加します。
     Me.GroupId = group
     Me.dataset = ds
+    Me.adapter4 = New DataGridDataSet.dtFormatDataTable()
     VisibleGroup = False
   End Sub
 
