@@ -18,15 +18,8 @@ Namespace App.Resources
                 ' True gives a new brush in the system window color on every call.
                 Return New System.Windows.Media.SolidColorBrush(System.Windows.SystemColors.WindowColor)
             Else
-                Dim key = System.Windows.SystemColors.InactiveSelectionHighlightBrushKey
-                ' The brush is read through reflection, by name, from a property on the resource
-                ' key's own type, which may be non-public. The value must be a SolidColorBrush or
-                ' DirectCast throws.
-                Dim pi = key.GetType().GetProperty(
-                   "TypeInList", Reflection.BindingFlags.Static Or Reflection.BindingFlags.NonPublic Or
-                   Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance)
-                Dim brush = DirectCast(pi.GetValue(key), SolidColorBrush)
-                Return brush
+                ' The system brush behind InactiveSelectionHighlightBrushKey.
+                Return System.Windows.SystemColors.InactiveSelectionHighlightBrush
             End If
         End Function
 
