@@ -91,9 +91,11 @@ Partial Public NotInheritable Class CompressionFormatDialog
             , Sub(sender As Object _
                 , e As System.EventArgs)
 
-                ' Requires mp_oCompressFormatCode to have a value that exists in mp_aDtFormat.
+                ' Without a code, or with a code not in mp_aDtFormat, no grid row is selected.
                 ' This runs on ContentRendered so the grid already has its items.
-                Dim selectCompressGroupValue As Integer = Me.mp_aDtFormat.FindBydcValue(Me.mp_oCompressFormatCode.Value).dcCompressGroup
+                Dim selectCompressGroupValue As Integer? = Nothing
+                Dim selectFormatRow As RalroRixUtil.DataSet.DataGridDataSet.dtFormatRow = If(Me.mp_oCompressFormatCode Is Nothing, Nothing, Me.mp_aDtFormat.FindBydcValue(Me.mp_oCompressFormatCode.Value))
+                If selectFormatRow IsNot Nothing Then selectCompressGroupValue = selectFormatRow.dcCompressGroup
 
                 ' 圧縮形式拡張子をもとに選択されている圧縮拡張子を表示する
                 For Each rowview As DataRowView In Me.FormatGrid.Items
@@ -115,6 +117,7 @@ Partial Public NotInheritable Class CompressionFormatDialog
 
         Me.mp_oCompressFormatCode = ps_oCompressFormatCode
         Me.mp_oDsDataGrid = ps_oFormatData
+        Me.mp_aDtFormat = New RalroRixUtil.DataSet.DataGridDataSet.dtFormatDataTable()
 
         ' Password support stays False until a format is chosen in the combo.
         Me.mp_bIsSupportEncrypt = False
@@ -168,8 +171,10 @@ Partial Public NotInheritable Class CompressionFormatDialog
             , Sub(sender As Object _
                 , e As System.EventArgs)
 
-                ' Requires mp_oCompressFormatCode to have a value that exists in mp_aDtFormat.
-                Dim selectCompressGroupValue As Integer = Me.mp_aDtFormat.FindBydcValue(Me.mp_oCompressFormatCode.Value).dcCompressGroup
+                ' Without a code, or with a code not in mp_aDtFormat, no grid row is selected.
+                Dim selectCompressGroupValue As Integer? = Nothing
+                Dim selectFormatRow As RalroRixUtil.DataSet.DataGridDataSet.dtFormatRow = If(Me.mp_oCompressFormatCode Is Nothing, Nothing, Me.mp_aDtFormat.FindBydcValue(Me.mp_oCompressFormatCode.Value))
+                If selectFormatRow IsNot Nothing Then selectCompressGroupValue = selectFormatRow.dcCompressGroup
 
                 ' 圧縮形式拡張子をもとに選択されている圧縮拡張子を表示する
                 For Each rowview As DataRowView In Me.FormatGrid.Items
