@@ -70,9 +70,14 @@ Namespace App.Resources
             ' The value must be a System.Drawing.Image, and it is copied into a new Bitmap before
             ' the thumbnail is taken.
             Dim myCallback As New System.Drawing.Image.GetThumbnailImageAbort(AddressOf ShouldAbort)
-            Dim bmp = New System.Drawing.Bitmap(CType(value, System.Drawing.Image))
-            ' The thumbnail is always 64x64, whatever the source aspect ratio is.
-            Return RalroRixUtil.Util.NativeMethods.GetImageSource(New System.Drawing.Bitmap(bmp.GetThumbnailImage(64, 64, myCallback, System.IntPtr.Zero)))
+            Using bmp As New System.Drawing.Bitmap(CType(value, System.Drawing.Image))
+                ' The thumbnail is always 64x64, whatever the source aspect ratio is.
+                Using thumb As System.Drawing.Image = bmp.GetThumbnailImage(64, 64, myCallback, System.IntPtr.Zero)
+                    Using thumbBmp As New System.Drawing.Bitmap(thumb)
+                        Return RalroRixUtil.Util.NativeMethods.GetImageSource(thumbBmp)
+                    End Using
+                End Using
+            End Using
         End Function
         ''' <summary>
         ''' サムネイル作成中止の問い合わせ
