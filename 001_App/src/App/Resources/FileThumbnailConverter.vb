@@ -75,7 +75,7 @@ Namespace App.Resources
                             End Using
                         Else
                             'リサイズ不要
-                            Using clone = New Bitmap(New Bitmap(img))
+                            Using inner = New Bitmap(img), clone = New Bitmap(inner)
                                 imageSource = NativeMethods.GetImageSource(clone)
                             End Using
                         End If
@@ -92,7 +92,9 @@ Namespace App.Resources
                     ' The Icon constructor picks the image in the .ico closest to the requested
                     ' size.
                     Using s = entry.GetStream()
-                        imageSource = NativeMethods.GetImageSource(New Icon(s, imageSize, imageSize).ToBitmap())
+                        Using ico = New Icon(s, imageSize, imageSize), icoBitmap = ico.ToBitmap()
+                            imageSource = NativeMethods.GetImageSource(icoBitmap)
+                        End Using
                     End Using
                 Catch ae As ArgumentException
                     imageSource = GetDefaultIcon(entry, imageSize)
@@ -119,7 +121,9 @@ Namespace App.Resources
 
             ' The shell icon is looked up from the file name alone, so the entry's contents are
             ' not read here.
-            Return NativeMethods.GetImageSource(NativeMethods.GetIcon2(aEntry.FileName, iconSize).ToBitmap)
+            Using shellIcon = NativeMethods.GetIcon2(aEntry.FileName, iconSize), shellBitmap = shellIcon.ToBitmap
+                Return NativeMethods.GetImageSource(shellBitmap)
+            End Using
         End Function
 
     End Class
