@@ -47,6 +47,7 @@ Namespace App.Resources
             _blinkTimer.Interval = New TimeSpan(0, 0, 1)
             AddHandler _blinkTimer.Tick, AddressOf BlinkTimer_Tick
             StatusText.Foreground = _highlightBrush
+            _isHighlighted = True
         End Sub
 
         Private Async Sub Window_ContentRendered(ByVal sender As Object, ByVal e As EventArgs) Handles Me.ContentRendered
