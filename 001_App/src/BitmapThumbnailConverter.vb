@@ -55,7 +55,11 @@ Public NotInheritable Class BitmapThumbnailConverter
         End Using
 
         ' Width and height are both size, so non-square pictures are stretched to a square.
-        Return NativeMethods.GetImageSource(New Bitmap(bitmapL.GetThumbnailImage(size, size, Nothing, IntPtr.Zero)))
+        Using thumb As Image = bitmapL.GetThumbnailImage(size, size, Nothing, IntPtr.Zero)
+            Using copy As New Bitmap(thumb)
+                Return NativeMethods.GetImageSource(copy)
+            End Using
+        End Using
 
     End Function
 
