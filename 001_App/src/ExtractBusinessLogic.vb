@@ -953,9 +953,12 @@ Partial Public NotInheritable Class ExtractBusinessLogic
         '１レコード編集ウィンドウの表示
         Dim excludeEditorViewModel As ExtractExcludeEditorViewModel = DirectCast(RaiseShowWindowEvent(GetType(StartupWindow), excludeModel), ExtractExcludeEditorViewModel)
 
-        ' Each assignment raises RowChanged separately, so the setting is saved twice.
-        dataRow.dcKeyword = excludeEditorViewModel.ExcludeValue
-        dataRow.dcType = excludeEditorViewModel.ExcludeType.Value
+        'OKケースの場合のみ、データグリッドを更新
+        If excludeEditorViewModel.ReturnCode Then
+            ' Each assignment raises RowChanged separately, so the setting is saved twice.
+            dataRow.dcKeyword = excludeEditorViewModel.ExcludeValue
+            dataRow.dcType = excludeEditorViewModel.ExcludeType.Value
+        End If
 
     End Sub
     ''' <summary>
