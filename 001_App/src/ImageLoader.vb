@@ -25,7 +25,9 @@ Public NotInheritable Class ImageLoader
             Try
                 ' The image is copied into a new Bitmap because GDI+ needs its source stream open
                 ' for the image's lifetime, and the Using block closes the stream.
-                Return New System.Drawing.Bitmap(System.Drawing.Image.FromStream(dataStream))
+                Using sourceImage As System.Drawing.Image = System.Drawing.Image.FromStream(dataStream)
+                    Return New System.Drawing.Bitmap(sourceImage)
+                End Using
             Catch
                 Throw New NotPictureException(entry.FullPath)
             End Try
