@@ -10,6 +10,7 @@ Public NotInheritable Class KeyDownBroadcaster
             ' timestamp 0.
             Dim keyEventArg As New KeyEventArgs(Keyboard.PrimaryDevice, pSource, 0, Key)
             keyEventArg.RoutedEvent = UIElement.KeyDownEvent
+            InputManager.Current.ProcessInput(keyEventArg)
 
         Next
 
