@@ -118,6 +118,8 @@ Namespace RalroRix.ViewModel
         ''' </summary>
         Public Sub New()
 
+            SetValue(ExtractExcludeTypeKey, New RalroRixUtil.DataSet.DataGridDataSet.dtExtractExcludeTypeDataTable)
+
             '初期処理
             Initialize = New GenericCommand(Sub()
                                                 '処理無し
