@@ -85,7 +85,11 @@ Friend Module MyServices
                     _windowBeingCreated = New Global.System.Collections.Hashtable()
                 End If
                 _windowBeingCreated.Add(GetType(T), Nothing)
-                result = New T()
+                Try
+                    result = New T()
+                Finally
+                    _windowBeingCreated.Remove(GetType(T))
+                End Try
             Else
                 ' An existing instance is returned as is.
                 result = instance
