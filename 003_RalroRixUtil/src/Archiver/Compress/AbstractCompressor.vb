@@ -260,7 +260,7 @@ Namespace Archiver.Compress
                     Catch ex As Exception
                         LogUtil.AddLogSync(New LogEntryModel(LogEntryModel.LogId.C10004, New String() {CStr(Me._tempCompressedFilePath)}, New String() {ex.ToString}, True))
 
-                        Debugger.Break()
+                        If Debugger.IsAttached Then Debugger.Break()
                     End Try
                 End If
             End If
