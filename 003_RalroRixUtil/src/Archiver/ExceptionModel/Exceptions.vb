@@ -91,6 +91,7 @@ Namespace Archiver.ExceptionModel
 
         Public Sub New(fullPath As String, ex As Exception)
             MyBase.New(XmlMessageUtil.GetMessageAsAid("EXTRACT.ERROR.FAILED", Path.GetFileName(fullPath)))
+            ExtractException = ex
         End Sub
 
         Public Sub New(info As Runtime.Serialization.SerializationInfo, context As Runtime.Serialization.StreamingContext)
