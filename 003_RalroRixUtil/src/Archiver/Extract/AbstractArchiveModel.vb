@@ -73,6 +73,7 @@ Namespace Archiver.Extract
                 End If
                 biggestEntry = entry
             Next
+            If biggestEntry Is Nothing Then Return True
             Return biggestEntry.CheckPassword(password)
         End Function
 
