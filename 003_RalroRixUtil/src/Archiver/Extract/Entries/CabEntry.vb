@@ -112,11 +112,14 @@ Namespace Archiver.Extract.Entries
             ' CabExtractUtil extracts only to a file, so the entry goes through a temporary file
             ' that is copied into memory and then deleted.
             _entry.ExtractPath = IO.Path.GetTempFileName
-            CabExtractUtil.Extract(_archive.FilePath, _entry)
-            Using rfs As New IO.FileStream(_entry.ExtractPath, FileMode.OpenOrCreate, FileAccess.ReadWrite, FileShare.ReadWrite)
-                rfs.CopyTo(ms)
-            End Using
-            File.Delete(_entry.ExtractPath)
+            Try
+                CabExtractUtil.Extract(_archive.FilePath, _entry)
+                Using rfs As New IO.FileStream(_entry.ExtractPath, FileMode.OpenOrCreate, FileAccess.ReadWrite, FileShare.ReadWrite)
+                    rfs.CopyTo(ms)
+                End Using
+            Finally
+                File.Delete(_entry.ExtractPath)
+            End Try
             ' Rewound so callers read from the start.
             ms.Position = 0
             Return ms
