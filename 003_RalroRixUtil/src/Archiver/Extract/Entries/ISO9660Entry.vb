@@ -62,9 +62,18 @@ Namespace Archiver.Extract.Entries
                 ' Buffer of &H100000 = 1,048,576 bytes (1 MiB), the same size used for the copy
                 ' below.
                 Using writer As New IO.FileStream(filePath, IO.FileMode.OpenOrCreate, IO.FileAccess.Write, IO.FileShare.Write, &H100000)
-                    Using reader As IO.Stream = Me._discFile.OpenRead()
-                        Await reader.CopyToAsync(writer, &H100000, ct)
-                    End Using
+                    SyncLock Me._lock
+                        Using reader As IO.Stream = Me._discFile.OpenRead()
+                            Dim buffer(&H100000 - 1) As Byte
+                            ct.ThrowIfCancellationRequested()
+                            Dim readSize As Integer = reader.Read(buffer, 0, buffer.Length)
+                            Do While readSize > 0
+                                writer.Write(buffer, 0, readSize)
+                                ct.ThrowIfCancellationRequested()
+                                readSize = reader.Read(buffer, 0, buffer.Length)
+                            Loop
+                        End Using
+                    End SyncLock
                     Await writer.FlushAsync(ct)
                 End Using
             Catch ex As OperationCanceledException
