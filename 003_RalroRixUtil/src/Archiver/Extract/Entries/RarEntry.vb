@@ -157,12 +157,15 @@ Namespace Archiver.Extract.Entries
                 'テンポラリファイルでデータチェック(CRC数値が正しくない場合は個数合わせずに処理が終わる)
                 Dim temp As String = IO.Path.GetTempFileName()
                 Dim crc As UInteger = 0
-                Using writer As IO.FileStream = New IO.FileStream(temp, IO.FileMode.OpenOrCreate, IO.FileAccess.ReadWrite, IO.FileShare.ReadWrite)
-                    Me._entry.WriteTo(writer)
-                    writer.Position = 0
-                    crc = CryptUtil.CalcCRC32(writer)
-                End Using
-                System.IO.File.Delete(temp)
+                Try
+                    Using writer As IO.FileStream = New IO.FileStream(temp, IO.FileMode.OpenOrCreate, IO.FileAccess.ReadWrite, IO.FileShare.ReadWrite)
+                        Me._entry.WriteTo(writer)
+                        writer.Position = 0
+                        crc = CryptUtil.CalcCRC32(writer)
+                    End Using
+                Finally
+                    System.IO.File.Delete(temp)
+                End Try
 
                 ' Crc is a Long, so the UInteger result is widened before comparing.
                 Return Me._entry.Crc.Equals(CLng(crc))
