@@ -26,6 +26,7 @@ Namespace Archiver.Extract
         ''' </summary>
         Private _stream As Stream, _tarArchive As IArchive, _codePage As Integer
         Private _entries As List(Of AbstractEntry)
+        Private ReadOnly _replacedArchives As New List(Of IArchive)
 
         ''' <inheritdoc />
         Public Sub New(FilePath As String, currentPath As String, password As String, dataRow As ArchiveInfoModel,
@@ -82,6 +83,9 @@ Namespace Archiver.Extract
             ' The archive is disposed first; with LeaveStreamOpen set it does not close _stream,
             ' so the stream is closed here.
             _tarArchive.Dispose()
+            For Each replaced In _replacedArchives
+                replaced.Dispose()
+            Next
             _stream.Close()
             _stream.Dispose()
         End Sub
@@ -127,7 +131,9 @@ Namespace Archiver.Extract
                     }
                 options.ArchiveEncoding.CustomDecoder = AddressOf _decoderUtil.CustomDecoderFunction
                 ' Reopened from the path on every rebuild, replacing the instance that IsEnabled
-                ' reads.
+                ' reads. Entries of the earlier list may still read the replaced instance, so it
+                ' is disposed with this archiver.
+                _replacedArchives.Add(_tarArchive)
                 _tarArchive = TarArchive.Open(FilePath, options)
                 _entries = New List(Of AbstractEntry)
                 For Each item In _tarArchive.Entries
