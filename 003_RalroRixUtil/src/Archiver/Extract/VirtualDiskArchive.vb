@@ -16,7 +16,7 @@ Namespace Archiver.Extract
         Inherits AbstractArchiveModel
 
         Private _disk As VirtualDisk
-        Private Shared _setupObject As Object
+        Private Shared _setupObject As New Object
 
         ''' <summary>
         ''' A single object shared by every VirtualDiskEntry of this instance.
@@ -38,9 +38,6 @@ Namespace Archiver.Extract
                        execTest As Boolean, Optional useMemStm As Boolean = False)
             ' ReSharper disable once VirtualMemberCallInConstructor
             MyBase.New(FilePath, currentPath, dataRow, execTest, useMemStm)
-            If _setupObject Is Nothing Then
-                _setupObject = New Object
-            End If
             ' DiscUtils transports, containers and file systems must be registered before
             ' VirtualDisk.OpenDisk can open these formats. The flag is tested inside the lock, so
             ' concurrent callers register only once.
@@ -98,9 +95,6 @@ Namespace Archiver.Extract
         Protected Overrides Sub IsArchive(filePath As String)
             ' Same registration as in the constructor, so IsArchive does not depend on the
             ' constructor body having run first.
-            If _setupObject Is Nothing Then
-                _setupObject = New Object
-            End If
             SyncLock _setupObject
                 If Not _setupFlag Then
                     DiscUtils.Transports.SetupHelper.SetupTransports()
