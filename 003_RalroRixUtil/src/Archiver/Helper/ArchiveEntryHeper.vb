@@ -157,14 +157,16 @@ Namespace Archiver.Helper
                         ' here.
                         If item IsNot Nothing Then
                             Dim _out = v.ProcessInfo
-                            ' Example: 3 of 7 items gives 42.86, rounded up to 43.
-                            Dim currentPercent = CInt(Math.Ceiling(((v.ErrorCount) / v.Total) * 100))
-                            ' _prevPercent is shared by all workers, so an unchanged percentage is
-                            ' not reported again.
-                            If currentPercent <> _prevPercent Then
-                                _out.Invoke(currentPercent, _progressDesc, True)
-                                _prevPercent = currentPercent
-                            End If
+                            SyncLock v
+                                ' Example: 3 of 7 items gives 42.86, rounded up to 43.
+                                Dim currentPercent = CInt(Math.Ceiling(((v.ErrorCount) / v.Total) * 100))
+                                ' _prevPercent is shared by all workers, so an unchanged percentage is
+                                ' not reported again.
+                                If currentPercent <> _prevPercent Then
+                                    _out.Invoke(currentPercent, _progressDesc, True)
+                                    _prevPercent = currentPercent
+                                End If
+                            End SyncLock
                         End If
                     End Try
                 Loop
