@@ -79,7 +79,7 @@ Public Class CompressHelper
             Next
         Else
             Dim processStartInfo = New ProcessStartInfo(Path.Combine(My.Application.Info.DirectoryPath, "EmbeddedVM.exe"), Diagnostics.Process.GetCurrentProcess().Id.ToString())
-            For i = 0 To Math.Min(_items.Count, 0)
+            For i = 0 To Math.Min(_items.Count, 1) - 1
                 _processInfo.Processes.Add(Diagnostics.Process.Start(processStartInfo))
             Next
         End If
@@ -286,9 +286,14 @@ Public Class CompressHelper
     End Function
 
     ''' <summary>
-    ''' This only records that Dispose was called. No workers or handles are released here.
+    ''' This releases the started process objects. The workers themselves are not ended here.
     ''' </summary>
     Protected Overridable Sub Dispose(disposing As Boolean)
+        If Not _disposedValue AndAlso disposing Then
+            For Each process As Diagnostics.Process In _processInfo.Processes.ToArray()
+                process.Dispose()
+            Next
+        End If
         _disposedValue = True
     End Sub
 
@@ -372,9 +377,15 @@ Public Class CompressHelper
     ''' </summary>
     Private Async Sub CancellationEventProcess()
         For i = _processInfo.Processes.Count - 1 To 0 Step -1
+            If i >= _processInfo.Processes.Count Then
+                Continue For
+            End If
             Dim process = _processInfo.Processes(i)
             If Not process.HasExited Then
-                Await CopyDataStructUtil.ConnectProcess(process.MainWindowHandle, CopyDataStructUtil.DW_DATA_KIND.Cancel)
+                Try
+                    Await CopyDataStructUtil.ConnectProcess(process.MainWindowHandle, CopyDataStructUtil.DW_DATA_KIND.Cancel)
+                Catch ex As InvalidOperationException
+                End Try
             End If
         Next
     End Sub
@@ -402,9 +413,11 @@ Public Class CompressHelper
         ''' </summary>
         Protected Overrides Async Function PreProcess(finish As CompressFinish) As Task
             Await Task.Run(Sub()
-                               If _items(finish.Guid) IsNot Nothing Then
-                                   _processInfo.CompressedFileSize += _items(finish.Guid).GetFileSize()
-                               End If
+                               SyncLock _processInfo
+                                   If _items(finish.Guid) IsNot Nothing Then
+                                       _processInfo.CompressedFileSize += _items(finish.Guid).GetFileSize()
+                                   End If
+                               End SyncLock
                                If _processInfo.CompressedFileSize > 0L Then
                                    Dim percent = CInt(Math.Ceiling(_processInfo.CompressedFileSize / _processInfo.TotalFileSize * 100))
                                    _processInfo.SetInfo.Invoke(percent, Nothing, True)
@@ -418,7 +431,7 @@ Public Class CompressHelper
         ''' </summary>
         Protected Overrides Async Function PostProcess(finish As CompressFinish) As Task
             Await Task.Delay(5)
-            _processInfo.Compressing.TryTake(_items(finish.Guid))
+            RemoveCompressing(_processInfo.Compressing, _items(finish.Guid))
             If _processInfo.ProcessAlive(finish.PID) Then
                 Await CopyDataStructUtil.ConnectProcess(_process.MainWindowHandle, CopyDataStructUtil.DW_DATA_KIND.CompleteOk)
             End If
@@ -509,7 +522,7 @@ Public Class CompressHelper
         ''' </summary>
         Protected Overrides Async Function PostProcess(finish As CompressFinish) As Task
             Await Task.Delay(5)
-            _processInfo.Compressing.TryTake(_items(finish.Guid))
+            RemoveCompressing(_processInfo.Compressing, _items(finish.Guid))
             If TypeOf finish.Exception Is Model.ExceptionModel.NonFatalErrorException Then
                 _processInfo.Errors.Add(DirectCast(finish.Exception, Model.ExceptionModel.NonFatalErrorException))
                 Await CopyDataStructUtil.ConnectProcess(_process.MainWindowHandle, CopyDataStructUtil.DW_DATA_KIND.ExceptionOccurrenceOk, _data)
@@ -607,7 +620,7 @@ Public Class CompressHelper
         End Sub
 
         Protected Overrides Async Function PostProcess(finish As CompressFinish) As Task
-            _processInfo.Compressing.TryTake(_items(finish.Guid))
+            RemoveCompressing(_processInfo.Compressing, _items(finish.Guid))
             For i = _processInfo.Processes.Count - 1 To 0 Step -1
                 Dim target = _processInfo.Processes(i)
                 If Not target.HasExited Then
@@ -634,6 +647,25 @@ Public Class CompressHelper
         Protected _result As CompressResultDictionary
 
         Protected MustOverride Function PostProcess(finish As CompressFinish) As Task
+
+        ''' <summary>
+        ''' Takes target out of the bag and puts the other items back. TryTake alone takes any item.
+        ''' </summary>
+        Protected Shared Sub RemoveCompressing(compressing As ConcurrentBag(Of ItemModel.AbstractCompressItemModel), target As ItemModel.AbstractCompressItemModel)
+            SyncLock compressing
+                Dim kept As New List(Of ItemModel.AbstractCompressItemModel)()
+                Dim taken As ItemModel.AbstractCompressItemModel = Nothing
+                While compressing.TryTake(taken)
+                    If taken Is target Then
+                        Exit While
+                    End If
+                    kept.Add(taken)
+                End While
+                For Each keptItem In kept
+                    compressing.Add(keptItem)
+                Next
+            End SyncLock
+        End Sub
 
         Public Sub New(processInfo As ProcessInfo, result As CompressResultDictionary, items As ConcurrentDictionary(Of Guid, ItemModel.AbstractCompressItemModel), process As Diagnostics.Process)
             _processInfo = processInfo
