@@ -72,8 +72,8 @@ Namespace Archiver.Process
                             cbs.CancelCB()(finish)
                         End If
                     Catch ex As Exception
-                        ' Wait() in the single-compress branch wraps failures, including
-                        ' cancellation, in AggregateException, and Activator.CreateInstance wraps
+                        ' Failures, including cancellation, can arrive wrapped in
+                        ' AggregateException, and Activator.CreateInstance wraps
                         ' constructor failures in TargetInvocationException. Both are unwrapped so
                         ' the checks below see the real exception.
                         If TypeOf ex Is AggregateException Then
@@ -161,7 +161,7 @@ Namespace Archiver.Process
                                              fileInfo.SourceSize = compressor.GetTargetsSize
                                              compressor.Execute(token)
                                          End Using
-                                     End Sub).Wait()
+                                     End Sub).GetAwaiter().GetResult()
                         End SyncLock
                     End If
 
@@ -230,7 +230,9 @@ Namespace Archiver.Process
                         Dim progress As New CompressProgress
                         progress.Logs.AddRange(entries)
                         list.Add(progress)
-                        callback(list)
+                        If callback IsNot Nothing Then
+                            callback(list)
+                        End If
                     End Sub)
             End Sub
 
