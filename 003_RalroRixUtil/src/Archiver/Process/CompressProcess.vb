@@ -204,7 +204,7 @@ Namespace Archiver.Process
                                         totalsize = c1.GetTargetsSize
                                         c1.Execute(ct)
                                     End Using
-                                End Sub).Wait()
+                                End Sub).GetAwaiter().GetResult()
                         End SyncLock
                     Else
                         Await Task.Run(
