@@ -7,6 +7,7 @@ Imports RalroRixUtil.Archiver.ExceptionModel
 Imports RalroRixUtil.Archiver.Process
 Imports RalroRixUtil.Model.Extract
 Imports RalroRixUtil.Model.Extract.ItemModel
+Imports RalroRixUtil.Model.Setting
 Imports RalroRixUtil.Util
 Imports SharpCompress.Common
 Imports SharpCompress.Writers.Tar
@@ -93,5 +94,27 @@ Public Class FormatArchiveTests
         Assert.IsType(Of Model.ExceptionModel.ExtractProcessingFailException)(results.Single().Exception)
         Assert.Equal(New String() {tarPath}, Directory.GetFiles(Work))
         Assert.Empty(Directory.GetFileSystemEntries(row.ExtractFolder))
+    End Sub
+
+    ''' <summary>
+    ''' A size rule of 4096 MB lies past the Integer range in bytes; a small entry still passes it.
+    ''' The rule test runs alone: writing the entry reports to the WPF task list.
+    ''' </summary>
+    <Fact>
+    Public Sub EntryUnderALargeMegabyteRuleIsNotExcluded()
+        Dim tarPath = Path.Combine(Work, "small.tar")
+        Using fs = File.Create(tarPath), writer As New TarWriter(fs, New TarWriterOptions(CompressionType.None, True))
+            writer.Write("small.txt", New MemoryStream(New Byte() {1, 2, 3}), Date.Now)
+        End Using
+        Dim row = ArchiveRow(tarPath)
+        row.ExcludeFiles.Add(New SettingExtractExcludeFileModel With {
+            .TargetType = SettingExtractExcludeFileModel.TargetKind.FILE_SIZE_MB_LARGER, .Keyword = "4096"})
+
+        Using archive = DirectCast(ExtractModelFactory.Create(row, True, True), AbstractArchiveModel)
+            Dim isExtractTarget = GetType(ExtractProcess).GetMethod("IsExtractTarget", BindingFlags.NonPublic Or BindingFlags.Instance)
+            Dim arguments = New Object() {archive.GetEntries(row.CodePage).Single(), Nothing}
+            Assert.True(CBool(isExtractTarget.Invoke(New ExtractProcess(New ConcurrentBag(Of Task)), arguments)))
+            Assert.Null(arguments(1))
+        End Using
     End Sub
 End Class

@@ -59,50 +59,53 @@ Public Class ExtractProcess
                                         ' the constructor before it is awaited.
                                         Me.runningTasks.Add(doubleExtractTask)
                                         Dim tempResults = Await doubleExtractTask
-                                        ' Only the first result of the first pass is used. If that
-                                        ' pass yields no entries, nothing is extracted and
-                                        ' tempFilePath stays Nothing. File.Exists returns False
-                                        ' for it, and the archive still ends as EXTRACTED.
-                                        If tempResults.Count > 0 Then
-                                            ' An error recorded for the temporary entry, including
-                                            ' a non-fatal one, fails the whole archive through the
-                                            ' outer Catch.
-                                            If tempResults(0).Exception IsNot Nothing Then
-                                                Throw tempResults(0).Exception
-                                            End If
-                                            tempFilePath = tempResults(0).ExtractFilePath
-                                            extractFinish.Logs.Add(New LogEntryModel(LogEntryModel.LogId.DoubleExtract_SUCCESS, {archive.FileName, tempFilePath}, False))
-
-                                            Using innerModel As AbstractFileModel = ExtractModelFactory.Create(tempFilePath, Path.GetDirectoryName(tempResults(0).ExtractFilePath), archiveInfo, True, True)
-                                                If Not TypeOf innerModel Is AbstractArchiveModel Then
-                                                    Throw New Model.ExceptionModel.NotArchiverException(innerModel.FilePath)
-                                                End If
-                                                Dim innerArchive = CType(innerModel, AbstractArchiveModel)
-                                                ' Setting ArchiverParent makes the inner entries use
-                                                ' the outer archive's extract folder and base-folder
-                                                ' check.
-                                                innerArchive.ArchiverParent = archive
-                                                Dim innerTask = Me.ExtractEntriesAsync(innerArchive, archiveInfo, ct, cbs.ProgressCB, False)
-                                                Me.runningTasks.Add(innerTask)
-                                                Dim innerResults = Await innerTask
-                                                For Each progress In innerResults
-                                                    If progress.Result = DefineDataSetCode.ExtractStatus.ERR Then
-                                                        hasError = True
-                                                    End If
-                                                Next
-                                            End Using
-                                        End If
-
-                                        ' This runs after the inner Using has ended, so the inner
-                                        ' model is disposed before its file is deleted. A failed
-                                        ' delete does not change the result.
                                         Try
-                                            If File.Exists(tempFilePath) Then
-                                                File.Delete(tempFilePath)
-                                                extractFinish.Logs.Add(New LogEntryModel(LogEntryModel.LogId.DELETE_TEMPORARY_FILE_SUCCESS, {tempFilePath}, False))
+                                            ' Only the first result of the first pass is used. If that
+                                            ' pass yields no entries, nothing is extracted and
+                                            ' tempFilePath stays Nothing. File.Exists returns False
+                                            ' for it, and the archive still ends as EXTRACTED.
+                                            If tempResults.Count > 0 Then
+                                                ' An error recorded for the temporary entry, including
+                                                ' a non-fatal one, fails the whole archive through the
+                                                ' outer Catch.
+                                                If tempResults(0).Exception IsNot Nothing Then
+                                                    Throw tempResults(0).Exception
+                                                End If
+                                                tempFilePath = tempResults(0).ExtractFilePath
+                                                extractFinish.Logs.Add(New LogEntryModel(LogEntryModel.LogId.DoubleExtract_SUCCESS, {archive.FileName, tempFilePath}, False))
+
+                                                Using innerModel As AbstractFileModel = ExtractModelFactory.Create(tempFilePath, Path.GetDirectoryName(tempResults(0).ExtractFilePath), archiveInfo, True, True)
+                                                    If Not TypeOf innerModel Is AbstractArchiveModel Then
+                                                        Throw New Model.ExceptionModel.NotArchiverException(innerModel.FilePath)
+                                                    End If
+                                                    Dim innerArchive = CType(innerModel, AbstractArchiveModel)
+                                                    ' Setting ArchiverParent makes the inner entries use
+                                                    ' the outer archive's extract folder and base-folder
+                                                    ' check.
+                                                    innerArchive.ArchiverParent = archive
+                                                    Dim innerTask = Me.ExtractEntriesAsync(innerArchive, archiveInfo, ct, cbs.ProgressCB, False)
+                                                    Me.runningTasks.Add(innerTask)
+                                                    Dim innerResults = Await innerTask
+                                                    For Each progress In innerResults
+                                                        If progress.Result = DefineDataSetCode.ExtractStatus.ERR Then
+                                                            hasError = True
+                                                        End If
+                                                    Next
+                                                End Using
                                             End If
-                                        Catch ex As Exception
-                                            Debugger.Break()
+                                        Finally
+
+                                            ' This runs after the inner Using has ended, so the inner
+                                            ' model is disposed before its file is deleted. A failed
+                                            ' delete does not change the result.
+                                            Try
+                                                If File.Exists(tempFilePath) Then
+                                                    File.Delete(tempFilePath)
+                                                    extractFinish.Logs.Add(New LogEntryModel(LogEntryModel.LogId.DELETE_TEMPORARY_FILE_SUCCESS, {tempFilePath}, False))
+                                                End If
+                                            Catch ex As Exception
+                                                If Debugger.IsAttached Then Debugger.Break()
+                                            End Try
                                         End Try
                                     Else
                                         Dim extractTask = Me.ExtractEntriesAsync(archive, archiveInfo, ct, cbs.ProgressCB, False)
@@ -445,8 +448,7 @@ Public Class ExtractProcess
                 'OverWriteType.REPLACE
                 Try
                     If File.Exists(destinationPath) Then
-                        File.Delete(destinationPath)
-                        File.Move(temporaryExtPath, destinationPath)
+                        File.Replace(temporaryExtPath, destinationPath, Nothing)
                         movedLog = New LogEntryModel(LogEntryModel.LogId.MOVE_FILE_SUCCESS_WITH_REPLACE, {destinationPath, archiveFile.GetModel().FileName}, False)
                     Else
                         File.Move(temporaryExtPath, destinationPath)
@@ -550,14 +552,14 @@ Public Class ExtractProcess
 
                     Case SettingExtractExcludeFileModel.TargetKind.FILE_SIZE_KB_SMALLER
                         ' Example: Keyword "10" gives 10 * 1024 = 10240 bytes.
-                        If entry.ExtractSize < CInt(it.Keyword) * 1024 Then
+                        If entry.ExtractSize < CLng(it.Keyword) * 1024L Then
                             Dim extnName As String = XmlMessageUtil.GetMessageAsAid(My.Resources.ExcludeKind_filesizesmall)
                             Dim logobj() As String = {entry.FullPath, extnName, it.Keyword}
                             log = New LogEntryModel(LogEntryModel.LogId.EXCLUDE_ENTRY, logobj, True)
                             Return False
                         End If
                     Case SettingExtractExcludeFileModel.TargetKind.FILE_SIZE_KB_LARGER
-                        If entry.ExtractSize >= CInt(it.Keyword) * 1024 Then
+                        If entry.ExtractSize >= CLng(it.Keyword) * 1024L Then
                             Dim extnName As String = XmlMessageUtil.GetMessageAsAid(My.Resources.ExcludeKind_filesizelarge)
                             Dim logobj() As String = {entry.FullPath, extnName, it.Keyword}
                             log = New LogEntryModel(LogEntryModel.LogId.EXCLUDE_ENTRY, logobj, True)
@@ -565,14 +567,14 @@ Public Class ExtractProcess
                         End If
                     Case SettingExtractExcludeFileModel.TargetKind.FILE_SIZE_MB_SMALLER
                         ' Example: Keyword "5" gives 5 * 1048576 = 5242880 bytes.
-                        If entry.ExtractSize < CInt(it.Keyword) * 1048576 Then
+                        If entry.ExtractSize < CLng(it.Keyword) * 1048576L Then
                             Dim extnName As String = XmlMessageUtil.GetMessageAsAid(My.Resources.ExcludeKind_filesizesmall)
                             Dim logobj() As String = {entry.FullPath, extnName, it.Keyword}
                             log = New LogEntryModel(LogEntryModel.LogId.EXCLUDE_ENTRY, logobj, True)
                             Return False
                         End If
                     Case SettingExtractExcludeFileModel.TargetKind.FILE_SIZE_MB_LARGER
-                        If entry.ExtractSize >= CInt(it.Keyword) * 1048576 Then
+                        If entry.ExtractSize >= CLng(it.Keyword) * 1048576L Then
                             Dim extnName As String = XmlMessageUtil.GetMessageAsAid(My.Resources.ExcludeKind_filesizelarge)
                             Dim logobj() As String = {entry.FullPath, extnName, it.Keyword}
                             log = New LogEntryModel(LogEntryModel.LogId.EXCLUDE_ENTRY, logobj, True)
