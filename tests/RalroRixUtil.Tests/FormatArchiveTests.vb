@@ -117,4 +117,33 @@ Public Class FormatArchiveTests
             Assert.Null(arguments(1))
         End Using
     End Sub
+
+    ''' <summary>
+    ''' The worker's extract step (ExtractProcessV2, as MainBusinessLogic starts it) finishes an
+    ''' entry that a rule leaves out instead of failing it.
+    ''' </summary>
+    <Fact>
+    Public Sub EntryLeftOutByARuleFinishesTheWorkersExtract()
+        Dim tarPath = Path.Combine(Work, "skip.tar")
+        Using fs = File.Create(tarPath), writer As New TarWriter(fs, New TarWriterOptions(CompressionType.None, True))
+            writer.Write("skip.txt", New MemoryStream(New Byte() {1}), Date.Now)
+        End Using
+        Dim row = ArchiveRow(tarPath)
+        row.ExcludeFiles.Add(New SettingExtractExcludeFileModel With {
+            .TargetType = SettingExtractExcludeFileModel.TargetKind.FILE_NAME_HEAD, .Keyword = "skip"})
+        Dim item As New ArchiveItemModel With {.TaskID = Guid.NewGuid(), .Row = row, .ExtractKey = "skip.txt"}
+
+        Dim finished As Model.CommunicationDataModel = Nothing
+        Using archive = DirectCast(ExtractModelFactory.Create(row, True, True), AbstractArchiveModel)
+            Dim table As New ConcurrentDictionary(Of Guid, AbstractArchiveModel)
+            table(item.TaskID) = archive
+            Dim callbacks As New ProcessCallback With {.FinishCB = Sub(data) finished = data}
+            Dim extract As New ExtractProcessV2(table, New ConcurrentBag(Of Task))
+            extract.Work(item, CancellationToken.None, callbacks).Wait()
+        End Using
+
+        Assert.Same(item, finished)
+        Assert.Equal(DefineDataSetCode.ExtractStatus.EXTRACTED, item.Result)
+        Assert.False(Directory.Exists(row.ExtractFolder))
+    End Sub
 End Class

@@ -44,7 +44,7 @@ Public Class ExtractProcessV2 : Implements IProcessAsync
                 ' item.TaskID must be a key in archiveTable. This lookup runs before the Try, so a
                 ' missing key is not reported through ErrCB.
                 Dim arcInfo As AbstractArchiveModel = archiveTable(item.TaskID)
-                Threading.Thread.CurrentThread.Name = item.TaskID.ToString
+                If Threading.Thread.CurrentThread.Name Is Nothing Then Threading.Thread.CurrentThread.Name = item.TaskID.ToString
                 item.Logs = New List(Of LogEntryModel)
 
                 Try
@@ -55,7 +55,7 @@ Public Class ExtractProcessV2 : Implements IProcessAsync
                     taskBag.Add(extractTask)
                     Dim results As List(Of ExtractProgress) = Await extractTask
 
-                    If results.Count > 0 Then
+                    If results.Count > 0 AndAlso results(0).Result <> DefineDataSetCode.ExtractStatus.NO_EXTRACT Then
                         ' Exception is set here only for a NonFatalErrorException, because fatal
                         ' errors and cancels are rethrown inside ExtractEntryAsync. Rethrowing
                         ' sends it to the error branch below, where it is kept as is rather than
@@ -266,24 +266,26 @@ Public Class ExtractProcessV2 : Implements IProcessAsync
                 ' example, Photos.zip with every entry under "Photos\..." extracts without an
                 ' extra folder. The first mismatch, including an entry at the archive root, stores
                 ' False and ends the scan.
-                If Not rootFolderJudge.ContainsKey(archive) AndAlso archive.GetEntries.Count > 0 Then
-                    Dim archiveName As String = item.GetFileNameWithoutExtension.ToUpper
-                    '条件カウンターがなければ作成
-                    For Each archiveEntry In archive.GetEntries
-                        If GetRootFolderName(archiveEntry.FolderName).ToUpper.Equals(archiveName) Then
-                            If rootFolderJudge.ContainsKey(archive) Then rootFolderJudge(archive) = True Else rootFolderJudge.Add(archive, True)
-                        Else
-                            If rootFolderJudge.ContainsKey(archive) Then
-                                rootFolderJudge(archive) = False
-                                Exit For
+                SyncLock rootFolderJudge
+                    If Not rootFolderJudge.ContainsKey(archive) AndAlso archive.GetEntries.Count > 0 Then
+                        Dim archiveName As String = item.GetFileNameWithoutExtension.ToUpper
+                        '条件カウンターがなければ作成
+                        For Each archiveEntry In archive.GetEntries
+                            If GetRootFolderName(archiveEntry.FolderName).ToUpper.Equals(archiveName) Then
+                                If rootFolderJudge.ContainsKey(archive) Then rootFolderJudge(archive) = True Else rootFolderJudge.Add(archive, True)
                             Else
-                                rootFolderJudge.Add(archive, False)
-                                Exit For
+                                If rootFolderJudge.ContainsKey(archive) Then
+                                    rootFolderJudge(archive) = False
+                                    Exit For
+                                Else
+                                    rootFolderJudge.Add(archive, False)
+                                    Exit For
+                                End If
                             End If
-                        End If
-                    Next
-                End If
-                If Not rootFolderJudge(archive) Then folder = Path.Combine(folder, item.GetFileNameWithoutExtension)
+                        Next
+                    End If
+                    If Not rootFolderJudge(archive) Then folder = Path.Combine(folder, item.GetFileNameWithoutExtension)
+                End SyncLock
             Case DefineDataSetCode.CreateFolderMode.NO_WRITE
         End Select
 
@@ -385,12 +387,11 @@ Public Class ExtractProcessV2 : Implements IProcessAsync
                 End Try
             Case Else
                 Try
-                    ' File.Move on .NET Framework cannot overwrite, so the existing file is
-                    ' deleted first. If destPath is a folder, File.Exists is False, and the Move
-                    ' throws into the catch below.
+                    ' File.Move on .NET Framework cannot overwrite, so an existing file is
+                    ' replaced in one step, and it is kept when that fails. If destPath is a
+                    ' folder, File.Exists is False, and the Move throws into the catch below.
                     If File.Exists(destPath) Then
-                        File.Delete(destPath)
-                        File.Move(sourcePath, destPath)
+                        File.Replace(sourcePath, destPath, Nothing)
                         resultLog = New LogEntryModel(LogId.ExtractFinishOverWrite, New String() {destPath, archive.GetModel.FileName}, False)
                     Else
                         File.Move(sourcePath, destPath)
