@@ -49,6 +49,10 @@ Public Class LoadArchiveProcessV2 : Implements IProcessAsync
                     _loadedArchives(fmx.TaskID) = CType(item, AbstractArchiveModel)
                 Else
                     While Not _loadedArchives.TryAdd(fmx.TaskID, CType(item, AbstractArchiveModel))
+                        If _loadedArchives.ContainsKey(fmx.TaskID) Then
+                            _loadedArchives(fmx.TaskID) = CType(item, AbstractArchiveModel)
+                            Exit While
+                        End If
                         Await Task.Delay(5)
                     End While
                 End If
