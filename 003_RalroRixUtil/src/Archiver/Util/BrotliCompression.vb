@@ -156,23 +156,26 @@ Public NotInheritable Class BrotliCompression
         If output Is Nothing Then Throw New System.ArgumentNullException(y.lm(-1419900021))
         Dim state As IntPtr = CreateDecompressState(), ptr_in As IntPtr = Marshal.AllocHGlobal(BrotliCompression.BufferSize), ptr_out As IntPtr = Marshal.AllocHGlobal(BrotliCompression.BufferSize),
             totalOut = 0, inData As Byte(), result As DecompressResult, availableIn As Integer, lastTotalOut = 0
+        If testMode Then output = Stream.Null
         Try
             ' Starting at NeedsMoreInput makes the first pass read a chunk before any native call.
             ' availableOut stays 0 until the first FlushOutput.
             result = DecompressResult.NeedsMoreInput
             Dim in_ptr As IntPtr = IntPtr.Zero, out_ptr As IntPtr = IntPtr.Zero
             Dim availableOut As Integer = 0
-            ' With testMode the body runs only once, reading one chunk, making one native call and
-            ' writing nothing. Otherwise it runs until Finish exits or an error throws.
+            ' With testMode the output goes to Stream.Null, so nothing is written. The body runs
+            ' until Finish exits or an error throws.
             Do
                 Select Case result
                     Case DecompressResult.Error
                         Throw New BrotliException()
                     Case DecompressResult.NeedsMoreInput    'we have not yet submitted any input - do that now.
+                        BrotliCompression.FlushOutput(totalOut, lastTotalOut, ptr_out, input, output, availableIn, availableOut)
                         ReDim inData(BrotliCompression.BufferSize - 1)
                         ' Read may return fewer bytes than asked, and 0 at end of stream;
                         ' availableIn carries the actual count.
                         availableIn = input.Read(inData, 0, inData.Count)
+                        If availableIn = 0 Then Throw New BrotliException()
                         Marshal.Copy(inData, 0, ptr_in, availableIn)
                     Case DecompressResult.NeedsMoreOutput
                         ' Writes what was produced, then rewinds the input by the unconsumed bytes
@@ -186,7 +189,7 @@ Public NotInheritable Class BrotliCompression
                         Throw New BrotliException()
                 End Select
                 result = BrotliCompression.DecompressChunk(state, availableIn, ptr_in, availableOut, ptr_out, totalOut)
-            Loop Until testMode
+            Loop
         Finally
             NativeDestroyDecompressState(state)
             Marshal.FreeHGlobal(ptr_in)
