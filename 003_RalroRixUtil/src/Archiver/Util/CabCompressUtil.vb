@@ -100,7 +100,7 @@ Namespace Archiver.Util
         ''' <remarks></remarks>
         <DllImport("Cabinet.dll", SetLastError:=True, CharSet:=CharSet.Ansi, CallingConvention:=CallingConvention.Cdecl)>
         Private Shared Function FCICreate(
-                                        ByRef perf As FCI_Constructor,
+                                        perf As IntPtr,
                                         pfnFilePlaced As FCIFilePlace,
                                         pfnMemAlloc As FCIMemAlloc,
                                         pfnMemFree As FCIMemFree,
@@ -323,9 +323,12 @@ Namespace Archiver.Util
 #Region "Define Field/Property"
 
         ''' <summary>
-        ''' Passed ByRef to FCICreate, which writes its error state into it.
+        ''' Copy of the error state that FCICreate writes into _erfPtr.
         ''' </summary>
         Private _erf As New FCI_Constructor
+
+        ' FCI keeps this error buffer until FCIDestroy, so it is freed there.
+        Private _erfPtr As IntPtr
 
         'Define delegate instance
         Private _fp As New FCIFilePlace(Function(pccab As IntPtr, pszFile As String, cbFile As Integer, fContinuation As Boolean, pv As IntPtr) 0)
@@ -409,8 +412,8 @@ Namespace Archiver.Util
         End Sub
 
         ''' <summary>
-        ''' oflag and pmode are ignored. Every file is opened read/write, created when missing, not
-        ''' truncated when present, and not shared.
+        ''' pmode is ignored, and oflag is used only for truncation. Every file is opened read/write,
+        ''' created when missing, truncated when _O_TRUNC is set, and not shared.
         ''' </summary>
         Private Function fciOpen(pszFile As StringBuilder, oflag As OpenFlags, pmode As Integer, lpErr As IntPtr, lpContext As IntPtr) As IntPtr
 
@@ -422,7 +425,7 @@ Namespace Archiver.Util
                 ret = New IntPtr(_rnd.Next(Integer.MinValue, Integer.MaxValue))
             End SyncLock
 
-            Dim fs As New FileStream(pszFile.ToString, FileMode.OpenOrCreate, FileAccess.ReadWrite, FileShare.None)
+            Dim fs As New FileStream(pszFile.ToString, If((oflag And OpenFlags._O_TRUNC) <> 0, FileMode.Create, FileMode.OpenOrCreate), FileAccess.ReadWrite, FileShare.None)
             _streams.Add(ret, fs)
 
             Return ret
@@ -523,7 +526,7 @@ Namespace Archiver.Util
 
             ' Source files are opened read-only and shared for reading. They are registered in the
             ' same map, so later fciRead and fciClose calls find them.
-            Dim fs As New FileStream(pszName.ToString, FileMode.OpenOrCreate, FileAccess.Read, FileShare.Read)
+            Dim fs As New FileStream(pszName.ToString, FileMode.Open, FileAccess.Read, FileShare.Read)
             _streams.Add(hf, fs)
 
             Dim lastWriteTime As New FILETIME
@@ -561,17 +564,24 @@ Namespace Archiver.Util
             _cabCtl.szDisk = String.Empty
 
             ' FCI joins szCabPath and szCab, so the path must end with a separator. Example:
-            ' "C:\out\a.cab" gives "C:\out\" and "a.cab"; a bare "a.cab" gives "\".
-            _cabCtl.szCabPath = Path.GetDirectoryName(cabFile) + CType(Path.DirectorySeparatorChar, String)
+            ' "C:\out\a.cab" gives "C:\out\" and "a.cab"; a bare "a.cab" gives an empty path.
+            Dim cabDir = Path.GetDirectoryName(cabFile)
+            _cabCtl.szCabPath = If(String.IsNullOrEmpty(cabDir), String.Empty, cabDir + CType(Path.DirectorySeparatorChar, String))
 
             _cabCtl.szCab = Path.GetFileName(cabFile)
 
-            Dim ctxInstance = FCICreate(_erf, _fp,
+            _erfPtr = Marshal.AllocHGlobal(Marshal.SizeOf(GetType(FCI_Constructor)))
+            Marshal.StructureToPtr(_erf, _erfPtr, False)
+
+            Dim ctxInstance = FCICreate(_erfPtr, _fp,
               _ap, _fp2, _op, _gp, _wp, _cp,
               _sp, _dp, _tfp, _cabCtl, IntPtr.Zero)
+            _erf = CType(Marshal.PtrToStructure(_erfPtr, GetType(FCI_Constructor)), FCI_Constructor)
 
             ' Failure is read from _erf, not from the returned handle.
             If _erf.fError Then
+                Marshal.FreeHGlobal(_erfPtr)
+                _erfPtr = IntPtr.Zero
                 Throw New CabCompressException(_cabFullPath, [CabCompressException].ProcessType.CREATE_HFCI)
             End If
 
@@ -587,6 +597,8 @@ Namespace Archiver.Util
             End If
 
             _fciInstance = IntPtr.Zero
+            Marshal.FreeHGlobal(_erfPtr)
+            _erfPtr = IntPtr.Zero
 
         End Sub
 
