@@ -50,8 +50,13 @@ Namespace Archiver.Util
 
             'バイト配列にコピー
             Dim byteHeaderArr(structureSize - 1) As Byte
-            ' The Read result is ignored, so a short stream leaves the remaining bytes zero.
-            input.Read(byteHeaderArr, 0, structureSize)
+            ' Read until the structure is filled; a stream that ends early raises an error.
+            Dim totalRead = 0
+            Do While totalRead < structureSize
+                Dim readCount = input.Read(byteHeaderArr, totalRead, structureSize - totalRead)
+                If readCount = 0 Then Throw New EndOfStreamException()
+                totalRead += readCount
+            Loop
 
             'アンマネージメモリを確保
             Dim ptr As IntPtr = Marshal.AllocHGlobal(structureSize)
