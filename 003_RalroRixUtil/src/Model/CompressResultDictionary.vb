@@ -27,36 +27,38 @@ Public Class CompressResultDictionary
         ' Returns True only when the stored state changed. Passing the current state again returns
         ' False.
         Dim result = False
+        Dim current As CompressStatus
         ' The indexer throws KeyNotFoundException for a key never added, so each item must be
         ' registered before it is updated.
-        Select Case Me.Item(key)
-            Case CompressStatus.CANCEL
-                If status = CompressStatus.ERR Then
-                    'キャンセルの次にくることができるのはエラーだけ
-                    Me.Item(key) = status
-                    result = True
-                End If
-            ' Example: COMPRESSED then CANCEL is accepted, but CANCEL then COMPRESSED returns
-            ' False and CANCEL is kept.
-            Case CompressStatus.COMPRESSED
-                If status = CompressStatus.ERR _
-                    OrElse status = CompressStatus.CANCEL Then
-                    'キャンセル、エラーの次にくることができる
-                    Me.Item(key) = status
-                    result = True
-                End If
-            Case CompressStatus.NO_COMPRESS
-                If status = CompressStatus.ERR _
-                    OrElse status = CompressStatus.CANCEL _
-                    OrElse status = CompressStatus.COMPRESSED Then
-                    '圧縮済、キャンセル、エラーの次にくることができる
-                    Me.Item(key) = status
-                    result = True
-                End If
-            ' ERR is final, and every later status is ignored.
-            Case CompressStatus.ERR
-                'エラーに上書きするものは何もない
-        End Select
+        Do
+            result = False
+            current = Me.Item(key)
+            Select Case current
+                Case CompressStatus.CANCEL
+                    If status = CompressStatus.ERR Then
+                        'キャンセルの次にくることができるのはエラーだけ
+                        result = True
+                    End If
+                ' Example: COMPRESSED then CANCEL is accepted, but CANCEL then COMPRESSED returns
+                ' False and CANCEL is kept.
+                Case CompressStatus.COMPRESSED
+                    If status = CompressStatus.ERR _
+                        OrElse status = CompressStatus.CANCEL Then
+                        'キャンセル、エラーの次にくることができる
+                        result = True
+                    End If
+                Case CompressStatus.NO_COMPRESS
+                    If status = CompressStatus.ERR _
+                        OrElse status = CompressStatus.CANCEL _
+                        OrElse status = CompressStatus.COMPRESSED Then
+                        '圧縮済、キャンセル、エラーの次にくることができる
+                        result = True
+                    End If
+                ' ERR is final, and every later status is ignored.
+                Case CompressStatus.ERR
+                    'エラーに上書きするものは何もない
+            End Select
+        Loop While result AndAlso Not Me.TryUpdate(key, status, current)
         Return result
     End Function
 
