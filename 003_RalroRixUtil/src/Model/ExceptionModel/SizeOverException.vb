@@ -19,6 +19,14 @@ Namespace Model.ExceptionModel
 
         Public Sub New(ByVal info As System.Runtime.Serialization.SerializationInfo, ByVal context As System.Runtime.Serialization.StreamingContext)
             MyBase.New(info, context)
+            _size = info.GetInt64("Size")
+            _maxSize = info.GetInt32("MaxSize")
+        End Sub
+
+        Public Overrides Sub GetObjectData(ByVal info As System.Runtime.Serialization.SerializationInfo, ByVal context As System.Runtime.Serialization.StreamingContext)
+            MyBase.GetObjectData(info, context)
+            info.AddValue("Size", _size)
+            info.AddValue("MaxSize", _maxSize)
         End Sub
 
         Private _size As Long
