@@ -34,7 +34,7 @@ Namespace Model
         Public Sub OutputTask(task As TaskOneModel)
             '如果是后台,则不输出
             If Setting.ExecuteFileConfig.GetInstance().IsWindowStatusMin = True Then Return
-            SyncLock TaskList
+            SyncLock lockObj
                 '判断是输出还是修改
                 If _outputTaskID.Contains(task.TaskId.ToString()) Then
                     '则看是否需要修改
@@ -68,16 +68,14 @@ Namespace Model
             End SyncLock
         End Sub
         Public Sub RemoveOutputTask(task As TaskOneModel)
-            If _outputTaskID.Contains(task.TaskId.ToString) Then
-
-                SyncLock TaskList '移除
+            SyncLock lockObj '移除
+                If _outputTaskID.Contains(task.TaskId.ToString) Then
                     ' Remove matches by instance, since TaskOneModel does not override Equals;
                     ' pass the object that was added.
                     _taskList.Remove(task)
                     _outputTaskID.Remove(task.TaskId.ToString())
-                End SyncLock
-
-            End If
+                End If
+            End SyncLock
         End Sub
     End Class
 End Namespace
