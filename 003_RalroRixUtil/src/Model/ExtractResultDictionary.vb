@@ -21,30 +21,33 @@ Namespace Model
         Public Overloads Function ChallengingUpdate(key As AbstractFileModel, status As ExtractStatus) As Boolean
             Dim result As Boolean = False
             Dim beforeStatus As ExtractStatus = ExtractStatus.NO_EXTRACT
-            If ContainsKey(key) = True Then
-                beforeStatus = Me(key)
-                Select Case beforeStatus
-                    Case ExtractStatus.NO_EXTRACT
-                        If status = ExtractStatus.ERR OrElse
-                                        status = ExtractStatus.CANCEL OrElse
-                                        status = ExtractStatus.EXTRACTED Then
-                            Me(key) = status
-                            result = True
-                        End If
-                    Case ExtractStatus.CANCEL
-                        If status = ExtractStatus.ERR Then
-                            Me(key) = status
-                            result = True
-                        End If
-                    Case ExtractStatus.EXTRACTED
-                        If status = ExtractStatus.ERR OrElse
-                           status = ExtractStatus.CANCEL Then
-                            Me(key) = status
-                            result = True
-                        End If
-                    Case ExtractStatus.ERR
-                End Select
-            End If
+            Dim retry As Boolean
+            Do
+                retry = False
+                If TryGetValue(key, beforeStatus) = True Then
+                    Select Case beforeStatus
+                        Case ExtractStatus.NO_EXTRACT
+                            If status = ExtractStatus.ERR OrElse
+                                            status = ExtractStatus.CANCEL OrElse
+                                            status = ExtractStatus.EXTRACTED Then
+                                result = TryUpdate(key, status, beforeStatus)
+                                retry = Not result
+                            End If
+                        Case ExtractStatus.CANCEL
+                            If status = ExtractStatus.ERR Then
+                                result = TryUpdate(key, status, beforeStatus)
+                                retry = Not result
+                            End If
+                        Case ExtractStatus.EXTRACTED
+                            If status = ExtractStatus.ERR OrElse
+                               status = ExtractStatus.CANCEL Then
+                                result = TryUpdate(key, status, beforeStatus)
+                                retry = Not result
+                            End If
+                        Case ExtractStatus.ERR
+                    End Select
+                End If
+            Loop While retry
             Return result
         End Function
 
