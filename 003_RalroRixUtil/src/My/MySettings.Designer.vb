@@ -22,7 +22,7 @@ Namespace My
             Dim localPath As String() = {Environment.GetFolderPath(Environment.SpecialFolder.LocalApplicationData), My.Application.Info.CompanyName, "", version, ""}
             Dim roamingPath As String() = {Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData), My.Application.Info.CompanyName, "", version, ""}
             Global.System.Configuration.ConfigurationManager.OpenMappedExeConfiguration(New Global.System.Configuration.ExeConfigurationFileMap() With {.MachineConfigFilename = "", .ExeConfigFilename = "", .LocalUserConfigFilename = IO.Path.Combine(localPath), .RoamingUserConfigFilename = ""}, Global.System.Configuration.ConfigurationUserLevel.PerUserRoamingAndLocal)
-            Debugger.Break()
+            If Debugger.IsAttached Then Debugger.Break()
         End Sub
     End Class
 End Namespace
