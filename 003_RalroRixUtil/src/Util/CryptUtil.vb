@@ -31,7 +31,9 @@ Public Class CryptUtil
         Dim crc32Result As UInteger = &HFFFFFFFFUI
 
         For i As Integer = 0 To CInt(buff.Length - 1)
-            Dim ThisByte As Byte = CByte((crc32Result And 255UL) Xor CByte(buff.ReadByte))
+            Dim value As Integer = buff.ReadByte
+            If value < 0 Then Exit For
+            Dim ThisByte As Byte = CByte((crc32Result And 255UL) Xor CByte(value))
 
             crc32Result = TABLE(ThisByte) Xor (crc32Result >> 8)
         Next
@@ -82,7 +84,12 @@ Public Class CryptUtil
 
             Dim buf(n - 1) As Byte
 
-            input.Read(buf, 0, n)
+            Dim readTotal As Integer = 0
+            While readTotal < n
+                Dim readNow As Integer = input.Read(buf, readTotal, n - readTotal)
+                If readNow <= 0 Then Exit While
+                readTotal += readNow
+            End While
 
             For Each b In buf
                 s1 = (s1 + b) Mod 65521
@@ -116,6 +123,7 @@ Public Class CryptUtil
         '加密结果字节数组
         Dim encryptBytes As Byte() = encryptor.TransformFinalBlock(sourceBytes, 0, sourceBytes.Length)
         encryptor.Dispose()
+        myRijndael.Dispose()
         Return Convert.ToBase64String(encryptBytes)
     End Function
 
@@ -151,6 +159,7 @@ Public Class CryptUtil
         rfc.IterationCount = 1000
         key = rfc.GetBytes(keySize \ 8)
         iv = rfc.GetBytes(blockSize \ 8)
+        rfc.Dispose()
     End Sub
 End Class
 End Namespace
