@@ -64,7 +64,12 @@ Namespace Util
 			' Reads Marshal.SizeOf bytes, which is the unmanaged size. T's marshalled layout must
 			' match the bytes in the stream.
 			Dim data As Byte() = New Byte(Marshal.SizeOf(Of T)() - 1) {}
-			stm.Read(data, 0, data.Length)
+			Dim total As Integer = 0
+			Do While total < data.Length
+				Dim n As Integer = stm.Read(data, total, data.Length - total)
+				If n <= 0 Then Exit Do
+				total += n
+			Loop
 			Dim datap As IntPtr = Ptrizeby(data)
 			Try
 				Return CType(Marshal.PtrToStructure(Of T)(datap), T)
