@@ -43,13 +43,17 @@ Public NotInheritable Class MainBusinessLogic
         ' The lock serializes only concurrent prunes. Add calls elsewhere do not take it.
         SyncLock singletonLockObject
             Dim delTask As Task
+            Dim keepTasks As New List(Of Task)
             For i = 0 To taskBag.Count - 1
                 delTask = Nothing
                 If taskBag.TryTake(delTask) Then
                     If Not delTask.IsCanceled AndAlso Not delTask.IsCompleted AndAlso Not delTask.IsFaulted Then
-                        taskBag.Add(delTask)
+                        keepTasks.Add(delTask)
                     End If
                 End If
+            Next
+            For Each keepTask In keepTasks
+                taskBag.Add(keepTask)
             Next
         End SyncLock
     End Sub
@@ -330,9 +334,9 @@ Public NotInheritable Class MainBusinessLogic
                     responseResult = RESPONSE_CODE.OKAY
 
                 Case DW_DATA_KIND.GUI_CANCEL_ALL_MISSION
-                    ' WndProc runs on the UI thread, so Wait holds that thread until every tracked
-                    ' task has left the bag and the archives are disposed. The window gets no
-                    ' further messages until then.
+                    ' WndProc runs on the UI thread, so this handler does not wait here. The close
+                    ' follows once every tracked task has left the bag and the archives are
+                    ' disposed.
                     Task.Run(
                         Async Function()
                             Await Task.Run(
@@ -359,12 +363,11 @@ Public NotInheritable Class MainBusinessLogic
                             ' The host is told to close before this window raises its own close
                             ' event.
                             Await ConnectProcess(handle, DW_DATA_KIND.GUI_CLOSE_WINDOW)
-                            ' BeginInvoke queues the close instead of waiting for it, because the
-                            ' UI thread is still held by the Wait. The close event runs only after
-                            ' this handler has returned.
+                            ' BeginInvoke queues the close instead of waiting for it. The close
+                            ' event runs on the UI thread after this handler has returned.
                             _viewModel.WindowInstance.Dispatcher.BeginInvoke(New ActionCallback(Sub() RaiseCloseWindowEvent()))
                         End Function
-                   ).Wait()
+                   )
 
                     responseResult = RESPONSE_CODE.OKAY
 
@@ -393,7 +396,7 @@ Public NotInheritable Class MainBusinessLogic
                             sendTask = ConnectProcess(handle, kind, DirectCast(result.Data, CommunicationDataModel))
                             taskBag.Add(sendTask)
                             Await sendTask
-                            taskBag.TryTake(sendTask)
+                            CheckAllTaskStatus()
                         End Function)
                     taskBag.Add(resultTask)
 
