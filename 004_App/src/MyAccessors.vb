@@ -64,7 +64,11 @@ Friend Module MyAccessors
                 ' The type is recorded before New T() runs, so a nested request during
                 ' construction hits the check above.
                 windowsBeingCreated.Add(GetType(T), Nothing)
-                result = New T()
+                Try
+                    result = New T()
+                Finally
+                    windowsBeingCreated.Remove(GetType(T))
+                End Try
             Else
                 result = instance
             End If
