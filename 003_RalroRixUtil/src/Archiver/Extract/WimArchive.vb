@@ -69,7 +69,7 @@ Namespace Archiver.Extract
                         Try
                             Dim dir = wimFile.GetImage(index).Root
                         Catch ex As Exception
-                            Debugger.Break()
+                            If Debugger.IsAttached Then Debugger.Break()
                         End Try
                     Next
                 Catch ex As Exception
@@ -92,7 +92,7 @@ Namespace Archiver.Extract
                         Dim entry As DiscUtils.DiscDirectoryInfo = m_WimFile.GetImage(i).Root
                         _entries.AddRange(GetEntries(entry))
                     Catch ex As Exception
-                        Debugger.Break()
+                        If Debugger.IsAttached Then Debugger.Break()
                     End Try
                 Next
             End If
