@@ -95,7 +95,7 @@ Public NotInheritable Class EventBindingExtension
             .Source = obj,
             .Path = Me.GetPath()
         }
-        BindingOperations.SetBinding(Me._targetWrapper, BindingBridge.ahx, myBinding)
+        BindingOperations.SetBinding(Me._targetWrapper, BindingBridge.TargetValueProperty, myBinding)
     End Sub
 
     ''' <summary>
