@@ -452,7 +452,7 @@ Namespace Util
         ''' Holds the last set passed to CreateMastaerData. It stays Nothing until that method
         ''' completes.
         ''' </summary>
-        Private Shared cda As DataGridDataSet
+        Private Shared masterDataSet As DataGridDataSet
         ''' <summary>マスターデータ生成</summary>
         Public Shared Sub CreateMastaerData(dataSet As DataGridDataSet)
 
@@ -931,7 +931,7 @@ Namespace Util
             dtSP.AdddtSupportPasswordRow(CODE_NOTSUPPORTED, GetMessage("Not support password"))
 
             '値キャッシュ
-            cda = dataSet
+            masterDataSet = dataSet
 
         End Sub
 
@@ -942,7 +942,7 @@ Namespace Util
             ' field is assigned only as the last step there. If that call throws part way, the
             ' field keeps whatever it held before. Callers get the same DataGridDataSet instance
             ' that was filled, not a copy, so a change made through one caller is seen by all.
-            Return cda
+            Return masterDataSet
 
         End Function
 
