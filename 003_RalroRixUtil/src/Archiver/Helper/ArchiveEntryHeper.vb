@@ -89,10 +89,10 @@ Namespace Archiver.Helper
                         ' This is only an early exit. TryAdd below decides when two threads race
                         ' on the same path.
                         If _entryDict.ContainsKey(arc.FilePath) Then Throw New DuplicationEntryException(arc.FilePath)
-                        Dim aaArc As AbstractArchiveModel = arc
+                        Dim archive As AbstractArchiveModel = arc
                         Dim settingExtract = SettingUtil.GetExtraxtSetting()
-                        Dim needPassword = aaArc.IsRequestPassword
-                        If _entryDict.TryAdd(arc.FilePath, aaArc) Then
+                        Dim needPassword = archive.IsRequestPassword
+                        If _entryDict.TryAdd(arc.FilePath, archive) Then
                             LogUtil.AddLog(New LogEntryModel(LogEntryModel.LogId.AddListEntry, {arc.FilePath}, True))
                         Else
                             Throw New DuplicationEntryException(arc.FilePath)
@@ -116,7 +116,7 @@ Namespace Archiver.Helper
                                 .dcGridEditing = False
                                 .dcPassword = String.Empty
                                 .dcNeedPassword = needPassword
-                                .dcNeedCodePage = aaArc.IsNeedCodePage
+                                .dcNeedCodePage = archive.IsNeedCodePage
                                 .dcRecycle = settingExtract.Recycle
                                 .dcStatus = 0
                                 .dcShowErrorMsg = String.Empty
@@ -129,7 +129,7 @@ Namespace Archiver.Helper
                         _context.Send(Sub()
                                           Try
                                               _table.AdddtExtractTableRow(archiveEntry)
-                                              aaArc.DataRow = CopyModelUtil.CreateModel(Of ArchiveInfoModel)(archiveEntry)
+                                              archive.DataRow = CopyModelUtil.CreateModel(Of ArchiveInfoModel)(archiveEntry)
                                           Catch
                                               task.Ex = New EntryErrorException(arc.FilePath)
                                           End Try
@@ -138,16 +138,16 @@ Namespace Archiver.Helper
                         ' Non-fatal problems found while reading the archive are kept even though
                         ' the entry was added.
                         SyncLock DirectCast(_errorItems, ICollection).SyncRoot
-                            _errorItems.AddRange(aaArc.NonFatalErrorExceptionGetEntries)
+                            _errorItems.AddRange(archive.NonFatalErrorExceptionGetEntries)
                         End SyncLock
                         SyncLock v
                             ' ErrorCount grows for every finished item, successful or not, so it
                             ' is the processed count behind the progress percentage.
                             v.ErrorCount += 1
                         End SyncLock
-                    Catch cute As NonFatalErrorException
+                    Catch nonFatal As NonFatalErrorException
                         SyncLock DirectCast(_errorItems, ICollection).SyncRoot
-                            _errorItems.Add(cute)
+                            _errorItems.Add(nonFatal)
                         End SyncLock
                         SyncLock v
                             v.ErrorCount += 1
