@@ -168,7 +168,7 @@ Public Class CompressHelper
         Dim returnCode As CopyDataStructUtil.RESPONSE_CODE = CopyDataStructUtil.RESPONSE_CODE.RES_TRUE
         Dim progressInfo As ReadObjectResult(Of CommunicationDataModel)
         Dim process As Diagnostics.Process
-        If msg = &H4A Then 'WM_COPYDATA
+        If msg = CopyDataStructUtil.WM_COPYDATA Then
             ' WM_COPYDATA data is valid only while this message is being handled, so the payload
             ' is read here on the window thread before any task is started.
             progressInfo = CopyDataStructUtil.ReadObject(Of CommunicationDataModel)(lp, True)

@@ -311,7 +311,7 @@ Namespace Archiver.Helper
         ''' </summary>
         Private Function ExecuteWndProc(ByVal hWnd As IntPtr, ByVal msg As Integer, ByVal wp As IntPtr, ByVal lp As IntPtr, ByRef isHandle As Boolean) As IntPtr
             Dim res As CopyDataStructUtil.RESPONSE_CODE = CopyDataStructUtil.RESPONSE_CODE.RES_TRUE
-            If msg = &H4A Then
+            If msg = CopyDataStructUtil.WM_COPYDATA Then
                 Dim comm = CopyDataStructUtil.ReadObject(Of CommunicationDataModel)(lp, True)
                 ' GetProcessById throws ArgumentException if the sender is no longer running.
                 Dim sender = System.Diagnostics.Process.GetProcessById(comm.Data.PID)

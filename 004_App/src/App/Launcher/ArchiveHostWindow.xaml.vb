@@ -78,9 +78,9 @@ Namespace App.Launcher
 
         Private Function DaemonWndProc(hwnd As IntPtr, msg As Integer, wParam As IntPtr, lParam As IntPtr, ByRef handled As Boolean) As IntPtr
 
-            ' 74 is WM_COPYDATA. Every request from the main process arrives this way, and the
-            ' response code returned below becomes that SendMessage call's result.
-            If msg.Equals(74) Then
+            ' Every request from the main process arrives as WM_COPYDATA, and the response code
+            ' returned below becomes that SendMessage call's result.
+            If msg = Util.CopyDataStructUtil.WM_COPYDATA Then
                 handled = True
 
                 Dim rwParam As Model.ReadObjectResult(Of Object) = Util.CopyDataStructUtil.ReadObject(Of Object)(lParam, True)
