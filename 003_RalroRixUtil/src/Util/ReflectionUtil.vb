@@ -60,7 +60,7 @@ Namespace Util
 			obj.[GetType]().GetMethod(name, BindingFlags.Instance Or BindingFlags.[Public] Or BindingFlags.NonPublic).Invoke(obj, values)
 		End Sub
 
-		Public Shared Function GetValyType(Of T)(stm As Stream) As T
+		Public Shared Function ReadValue(Of T)(stm As Stream) As T
 			' Reads Marshal.SizeOf bytes, which is the unmanaged size. T's marshalled layout must
 			' match the bytes in the stream.
 			Dim data As Byte() = New Byte(Marshal.SizeOf(Of T)() - 1) {}
@@ -70,7 +70,7 @@ Namespace Util
 				If n <= 0 Then Exit Do
 				total += n
 			Loop
-			Dim datap As IntPtr = Ptrizeby(data)
+			Dim datap As IntPtr = CopyToUnmanaged(data)
 			Try
 				Return CType(Marshal.PtrToStructure(Of T)(datap), T)
 			Finally
@@ -78,7 +78,7 @@ Namespace Util
 			End Try
 		End Function
 
-		Private Shared Function Ptrizeby(data As Byte()) As IntPtr
+		Private Shared Function CopyToUnmanaged(data As Byte()) As IntPtr
 			' The caller owns this memory and must release it with FreeHGlobal.
 			Dim result As IntPtr = Marshal.AllocHGlobal(data.Length)
 			Marshal.Copy(data, 0, result, data.Length)
@@ -104,7 +104,7 @@ Namespace Util
 		''' least 4 elements.
 		''' </summary>
 		Public Shared Function ConvertBytesToInteger(bytes As Byte()) As Integer
-			Dim bytesptr As IntPtr = Ptrizeby(bytes)
+			Dim bytesptr As IntPtr = CopyToUnmanaged(bytes)
 			Dim ints(1) As Integer
 			Try
 				Marshal.Copy(bytesptr, ints, 0, 1)

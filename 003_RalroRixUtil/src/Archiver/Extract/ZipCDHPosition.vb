@@ -30,9 +30,9 @@ Namespace Archiver.Extract
         ''' </summary>
         Public Sub CalcNextHeaderPosition()
             _stream.Position = StreamPosition + 28
-            Dim nameLength = ReflectionUtil.GetValyType(Of UShort)(_stream)
-            Dim extraLength = ReflectionUtil.GetValyType(Of UShort)(_stream)
-            Dim commentLength = ReflectionUtil.GetValyType(Of UShort)(_stream)
+            Dim nameLength = ReflectionUtil.ReadValue(Of UShort)(_stream)
+            Dim extraLength = ReflectionUtil.ReadValue(Of UShort)(_stream)
+            Dim commentLength = ReflectionUtil.ReadValue(Of UShort)(_stream)
             StreamPosition += 46L + nameLength + extraLength + commentLength
         End Sub
     End Class

@@ -66,8 +66,8 @@ Namespace Archiver.Extract.Entries
                             ReadMsVariableInteger(fs)
                             ' Bits 2 and 4 of file_flags each add a UInteger field that is read
                             ' and discarded.
-                            If (file_flags And 2) = 2 Then ReflectionUtil.GetValyType(Of UInteger)(fs)
-                            If (file_flags And 4) = 4 Then ReflectionUtil.GetValyType(Of UInteger)(fs)
+                            If (file_flags And 2) = 2 Then ReflectionUtil.ReadValue(Of UInteger)(fs)
+                            If (file_flags And 4) = 4 Then ReflectionUtil.ReadValue(Of UInteger)(fs)
                             ReadMsVariableInteger(fs)
                             ReadMsVariableInteger(fs)
                             ' Name length in bytes.

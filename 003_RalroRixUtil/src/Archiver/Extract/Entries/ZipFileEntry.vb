@@ -54,7 +54,7 @@ Namespace Archiver.Extract.Entries
                     ' Offsets are relative to StreamPosition, as in a zip central directory
                     ' header: the two-byte name length is at 28 and the name bytes start at 46.
                     stream.Position = headPos + 28
-                    Dim fileNameLen = ReflectionUtil.GetValyType(Of Short)(stream)
+                    Dim fileNameLen = ReflectionUtil.ReadValue(Of Short)(stream)
                     stream.Position = headPos + 46
                     ' A name length of zero gives an empty buffer.
                     Dim buffer(fileNameLen - 1) As Byte
