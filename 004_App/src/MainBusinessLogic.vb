@@ -40,20 +40,27 @@ Public NotInheritable Class MainBusinessLogic
     ''' times, measured at the start, so items added during the pass may not be examined.
     ''' </summary>
     Private Sub CheckAllTaskStatus()
+        CheckAllTaskStatus(taskBag)
+    End Sub
+
+    ''' <summary>
+    ''' The same pass over any bag of tasks; the launcher window prunes its own bag with it.
+    ''' </summary>
+    Friend Shared Sub CheckAllTaskStatus(bag As Concurrent.ConcurrentBag(Of Task))
         ' The lock serializes only concurrent prunes. Add calls elsewhere do not take it.
         SyncLock singletonLockObject
             Dim delTask As Task
             Dim keepTasks As New List(Of Task)
-            For i = 0 To taskBag.Count - 1
+            For i = 0 To bag.Count - 1
                 delTask = Nothing
-                If taskBag.TryTake(delTask) Then
+                If bag.TryTake(delTask) Then
                     If Not delTask.IsCanceled AndAlso Not delTask.IsCompleted AndAlso Not delTask.IsFaulted Then
                         keepTasks.Add(delTask)
                     End If
                 End If
             Next
             For Each keepTask In keepTasks
-                taskBag.Add(keepTask)
+                bag.Add(keepTask)
             Next
         End SyncLock
     End Sub

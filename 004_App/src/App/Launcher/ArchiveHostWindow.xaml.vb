@@ -127,7 +127,7 @@ Namespace App.Launcher
                                                        Dim compressTask As Task = CopyDataStructUtil.ConnectProcess(Me.compressProcessHwnd, CopyDataStructUtil.DW_DATA_KIND.DW_DATA_PROCESS_CANCEL_NOTICE, newState)
                                                        allTasks.Add(compressTask)
                                                        Await compressTask
-                                                       TakeIfFinished()
+                                                       MainBusinessLogic.CheckAllTaskStatus(allTasks)
                                                    End Sub
 
                         'エラーが起きたときは通知する
@@ -135,7 +135,7 @@ Namespace App.Launcher
                                                     Dim compressTask As Task = CopyDataStructUtil.ConnectProcess(Me.compressProcessHwnd, CopyDataStructUtil.DW_DATA_KIND.DW_DATA_PROCESS_ERR_NOTICE, errState)
                                                     allTasks.Add(compressTask)
                                                     Await compressTask
-                                                    TakeIfFinished()
+                                                    MainBusinessLogic.CheckAllTaskStatus(allTasks)
                                                 End Sub
 
                         '終わったときに通知する
@@ -143,7 +143,7 @@ Namespace App.Launcher
                                                        Dim compressTask As Task = CopyDataStructUtil.ConnectProcess(Me.compressProcessHwnd, CopyDataStructUtil.DW_DATA_KIND.DW_DATA_COMPRESS_PROCESS_FINISH_NOTICE, finState)
                                                        allTasks.Add(compressTask)
                                                        Await compressTask
-                                                       TakeIfFinished()
+                                                       MainBusinessLogic.CheckAllTaskStatus(allTasks)
                                                    End Sub
 
                         ' 進捗率が変わったときに通知する
@@ -151,7 +151,7 @@ Namespace App.Launcher
                                                          Dim compressTask As Task = CopyDataStructUtil.ConnectProcess(Me.compressProcessHwnd, CopyDataStructUtil.DW_DATA_KIND.DW_DATA_COMPRESS_PROCESS_PROGRESS_NOTICE, prgState)
                                                          allTasks.Add(compressTask)
                                                          Await compressTask
-                                                         TakeIfFinished()
+                                                         MainBusinessLogic.CheckAllTaskStatus(allTasks)
                                                      End Sub
 
                         '非同期で圧縮コマンド
@@ -182,7 +182,7 @@ Namespace App.Launcher
                                                        Dim compressTask As Task = CopyDataStructUtil.ConnectProcess(Me.compressProcessHwnd, CopyDataStructUtil.DW_DATA_KIND.DW_DATA_PROCESS_CANCEL_NOTICE, newState)
                                                        allTasks.Add(compressTask)
                                                        Await compressTask
-                                                       TakeIfFinished()
+                                                       MainBusinessLogic.CheckAllTaskStatus(allTasks)
                                                    End Sub
 
                         'エラーが起きたときは通知する
@@ -190,7 +190,7 @@ Namespace App.Launcher
                                                     Dim compressTask As Task = CopyDataStructUtil.ConnectProcess(Me.compressProcessHwnd, CopyDataStructUtil.DW_DATA_KIND.DW_DATA_PROCESS_ERR_NOTICE, errState)
                                                     allTasks.Add(compressTask)
                                                     Await compressTask
-                                                    TakeIfFinished()
+                                                    MainBusinessLogic.CheckAllTaskStatus(allTasks)
                                                 End Sub
 
                         '終わったときに通知する
@@ -198,7 +198,7 @@ Namespace App.Launcher
                                                        Dim compressTask As Task = CopyDataStructUtil.ConnectProcess(Me.compressProcessHwnd, CopyDataStructUtil.DW_DATA_KIND.DW_DATA_COMPRESS_PROCESS_FINISH_NOTICE, finState)
                                                        allTasks.Add(compressTask)
                                                        Await compressTask
-                                                       TakeIfFinished()
+                                                       MainBusinessLogic.CheckAllTaskStatus(allTasks)
                                                    End Sub
 
                         ' 進捗率が変わったときに通知する
@@ -206,7 +206,7 @@ Namespace App.Launcher
                                                          Dim compressTask As Task = CopyDataStructUtil.ConnectProcess(Me.compressProcessHwnd, CopyDataStructUtil.DW_DATA_KIND.DW_DATA_COMPRESS_PROCESS_PROGRESS_NOTICE, prgState)
                                                          allTasks.Add(compressTask)
                                                          Await compressTask
-                                                         TakeIfFinished()
+                                                         MainBusinessLogic.CheckAllTaskStatus(allTasks)
                                                      End Sub
 
                         '非同期で圧縮コマンド
@@ -234,7 +234,7 @@ Namespace App.Launcher
                                                        Dim compressTask As Task = CopyDataStructUtil.ConnectProcess(Me.compressProcessHwnd, CopyDataStructUtil.DW_DATA_KIND.DW_DATA_PROCESS_CANCEL_NOTICE, newState)
                                                        allTasks.Add(compressTask)
                                                        Await compressTask
-                                                       TakeIfFinished()
+                                                       MainBusinessLogic.CheckAllTaskStatus(allTasks)
                                                    End Sub
 
                         'エラーが起きたときは通知する
@@ -242,7 +242,7 @@ Namespace App.Launcher
                                                     Dim compressTask As Task = CopyDataStructUtil.ConnectProcess(Me.compressProcessHwnd, CopyDataStructUtil.DW_DATA_KIND.DW_DATA_PROCESS_ERR_NOTICE, errState)
                                                     allTasks.Add(compressTask)
                                                     Await compressTask
-                                                    TakeIfFinished()
+                                                    MainBusinessLogic.CheckAllTaskStatus(allTasks)
                                                 End Sub
 
                         '終わったときに通知する
@@ -253,7 +253,7 @@ Namespace App.Launcher
                                                        Dim compressTask As Task = CopyDataStructUtil.ConnectProcess(Me.compressProcessHwnd, CopyDataStructUtil.DW_DATA_KIND.DW_DATA_EXTRACT_PROCESS_FINISH_NOTICE, finState)
                                                        allTasks.Add(compressTask)
                                                        Await compressTask
-                                                       TakeIfFinished()
+                                                       MainBusinessLogic.CheckAllTaskStatus(allTasks)
                                                    End Sub
 
                         ' 進捗率が変わったときに通知する
@@ -261,7 +261,7 @@ Namespace App.Launcher
                                                          Dim compressTask As Task = CopyDataStructUtil.ConnectProcess(Me.compressProcessHwnd, CopyDataStructUtil.DW_DATA_KIND.DW_DATA_EXTRACT_PROCESS_PROGRESS_NOTICE, prgState)
                                                          allTasks.Add(compressTask)
                                                          Await compressTask
-                                                         TakeIfFinished()
+                                                         MainBusinessLogic.CheckAllTaskStatus(allTasks)
                                                      End Sub
 
                         '非同期で解凍コマンド
@@ -351,7 +351,7 @@ Namespace App.Launcher
                                 Dim notifyTask As Task = CopyDataStructUtil.ConnectProcess(Me.compressProcessHwnd, dataKind, DirectCast(rwParam.Data, Model.CommunicationDataModel))
                                 allTasks.Add(notifyTask)
                                 Await notifyTask
-                                TakeIfFinished()
+                                MainBusinessLogic.CheckAllTaskStatus(allTasks)
                             End Function
                         )
 
@@ -384,10 +384,10 @@ Namespace App.Launcher
 
                     '要素が取り出せたものから削除する
                     If target Is Nothing Then
-                        TakeIfFinished()
+                        MainBusinessLogic.CheckAllTaskStatus(allTasks)
                     Else
                         If target.IsCanceled OrElse target.IsCompleted OrElse target.IsFaulted Then
-                            TakeIfFinished()
+                            MainBusinessLogic.CheckAllTaskStatus(allTasks)
                         End If
 
                     End If
@@ -397,16 +397,6 @@ Namespace App.Launcher
             Loop
 
         End Function
-
-        ''' <summary>
-        ''' Takes one task from the bag and puts it back if it has not finished yet.
-        ''' </summary>
-        Private Sub TakeIfFinished()
-            Dim taken As Task = Nothing
-            If allTasks.TryTake(taken) AndAlso taken IsNot Nothing AndAlso Not taken.IsCompleted Then
-                allTasks.Add(taken)
-            End If
-        End Sub
 
         ''' <summary>
         ''' Applies the settings message to ExecuteFileConfig and starts logging.
