@@ -431,7 +431,7 @@ Public Class CompressHelper
         ''' </summary>
         Protected Overrides Async Function PostProcess(finish As CompressFinish) As Task
             Await Task.Delay(5)
-            RemoveCompressing(_processInfo.Compressing, _items(finish.Guid))
+            RemoveCompressing(_items(finish.Guid))
             If _processInfo.ProcessAlive(finish.PID) Then
                 Await CopyDataStructUtil.ConnectProcess(_process.MainWindowHandle, CopyDataStructUtil.DW_DATA_KIND.CompleteOk)
             End If
@@ -522,7 +522,7 @@ Public Class CompressHelper
         ''' </summary>
         Protected Overrides Async Function PostProcess(finish As CompressFinish) As Task
             Await Task.Delay(5)
-            RemoveCompressing(_processInfo.Compressing, _items(finish.Guid))
+            RemoveCompressing(_items(finish.Guid))
             If TypeOf finish.Exception Is Model.ExceptionModel.NonFatalErrorException Then
                 _processInfo.Errors.Add(DirectCast(finish.Exception, Model.ExceptionModel.NonFatalErrorException))
                 Await CopyDataStructUtil.ConnectProcess(_process.MainWindowHandle, CopyDataStructUtil.DW_DATA_KIND.ExceptionOccurrenceOk, _data)
@@ -620,7 +620,7 @@ Public Class CompressHelper
         End Sub
 
         Protected Overrides Async Function PostProcess(finish As CompressFinish) As Task
-            RemoveCompressing(_processInfo.Compressing, _items(finish.Guid))
+            RemoveCompressing(_items(finish.Guid))
             For i = _processInfo.Processes.Count - 1 To 0 Step -1
                 Dim target = _processInfo.Processes(i)
                 If Not target.HasExited Then
@@ -649,9 +649,11 @@ Public Class CompressHelper
         Protected MustOverride Function PostProcess(finish As CompressFinish) As Task
 
         ''' <summary>
-        ''' Takes target out of the bag and puts the other items back. TryTake alone takes any item.
+        ''' Takes target out of Compressing and puts the other items back. TryTake alone takes any
+        ''' item.
         ''' </summary>
-        Protected Shared Sub RemoveCompressing(compressing As ConcurrentBag(Of ItemModel.AbstractCompressItemModel), target As ItemModel.AbstractCompressItemModel)
+        Protected Sub RemoveCompressing(target As ItemModel.AbstractCompressItemModel)
+            Dim compressing = _processInfo.Compressing
             SyncLock compressing
                 Dim kept As New List(Of ItemModel.AbstractCompressItemModel)()
                 Dim taken As ItemModel.AbstractCompressItemModel = Nothing
