@@ -74,10 +74,7 @@ Public Class FormatArchiveTests
     ''' </summary>
     <Fact>
     Public Sub EntryClimbingOutOfTheExtractFolderIsRefused()
-        Dim tarPath = Path.Combine(Work, "evil.tar")
-        Using fs = File.Create(tarPath), writer As New TarWriter(fs, New TarWriterOptions(CompressionType.None, True))
-            writer.Write("../evil.txt", New MemoryStream(New Byte() {1, 2, 3}), Date.Now)
-        End Using
+        Dim tarPath = WriteOneEntryTar("evil.tar", "../evil.txt")
         Dim row = ArchiveRow(tarPath)
         Directory.CreateDirectory(row.ExtractFolder)
 
@@ -102,10 +99,7 @@ Public Class FormatArchiveTests
     ''' </summary>
     <Fact>
     Public Sub EntryUnderALargeMegabyteRuleIsNotExcluded()
-        Dim tarPath = Path.Combine(Work, "small.tar")
-        Using fs = File.Create(tarPath), writer As New TarWriter(fs, New TarWriterOptions(CompressionType.None, True))
-            writer.Write("small.txt", New MemoryStream(New Byte() {1, 2, 3}), Date.Now)
-        End Using
+        Dim tarPath = WriteOneEntryTar("small.tar", "small.txt")
         Dim row = ArchiveRow(tarPath)
         row.ExcludeFiles.Add(New SettingExtractExcludeFileModel With {
             .TargetType = SettingExtractExcludeFileModel.TargetKind.FILE_SIZE_MB_LARGER, .Keyword = "4096"})
@@ -124,10 +118,7 @@ Public Class FormatArchiveTests
     ''' </summary>
     <Fact>
     Public Sub EntryLeftOutByARuleFinishesTheWorkersExtract()
-        Dim tarPath = Path.Combine(Work, "skip.tar")
-        Using fs = File.Create(tarPath), writer As New TarWriter(fs, New TarWriterOptions(CompressionType.None, True))
-            writer.Write("skip.txt", New MemoryStream(New Byte() {1}), Date.Now)
-        End Using
+        Dim tarPath = WriteOneEntryTar("skip.tar", "skip.txt")
         Dim row = ArchiveRow(tarPath)
         row.ExcludeFiles.Add(New SettingExtractExcludeFileModel With {
             .TargetType = SettingExtractExcludeFileModel.TargetKind.FILE_NAME_HEAD, .Keyword = "skip"})
@@ -146,4 +137,13 @@ Public Class FormatArchiveTests
         Assert.Equal(DefineDataSetCode.ExtractStatus.EXTRACTED, item.Result)
         Assert.False(Directory.Exists(row.ExtractFolder))
     End Sub
+
+    ''' <summary>A tar in Work holding one three-byte entry.</summary>
+    Private Function WriteOneEntryTar(tarName As String, entryName As String) As String
+        Dim tarPath = Path.Combine(Work, tarName)
+        Using fs = File.Create(tarPath), writer As New TarWriter(fs, New TarWriterOptions(CompressionType.None, True))
+            writer.Write(entryName, New MemoryStream(New Byte() {1, 2, 3}), Date.Now)
+        End Using
+        Return tarPath
+    End Function
 End Class
