@@ -1,6 +1,7 @@
 Imports RalroRixUtil.Archiver.Process
 Imports System.IO
 Imports System.IO.Compression
+Imports System.Runtime.Serialization
 Imports System.Runtime.Serialization.Formatters.Binary
 Imports System.Runtime.InteropServices
 Imports System.Threading
@@ -160,7 +161,7 @@ Namespace Util
                         End Using
                     End If
                     stream.Position = 0
-                    Dim bf As New BinaryFormatter()
+                    Dim bf As New BinaryFormatter() With {.Binder = New MessageBinder()}
                     result.Data = DirectCast(bf.Deserialize(stream), T)
                     Return result
                 End Using
@@ -194,7 +195,7 @@ Namespace Util
                                                  End Using
                                              End If
                                              stream.Position = 0
-                                             Dim bf As New BinaryFormatter()
+                                             Dim bf As New BinaryFormatter() With {.Binder = New MessageBinder()}
                                              result.Data = DirectCast(bf.Deserialize(stream), T)
                                              Return result
                                          End Using
@@ -230,6 +231,35 @@ Namespace Util
         Public Shared Function ConvertIntPtrToResponseCode(ptr As IntPtr) As RESPONSE_CODE
             Return DirectCast(ptr.ToInt32(), RESPONSE_CODE)
         End Function
+
+        ''' <summary>
+        ''' Lets ReadObject build only what these messages carry: this library's models, plain values,
+        ''' their lists, arrays and nullables, and exceptions. Any other type fails the read with a
+        ''' SerializationException.
+        ''' </summary>
+        Private NotInheritable Class MessageBinder
+            Inherits SerializationBinder
+
+            Public Overrides Function BindToType(assemblyName As String, typeName As String) As Type
+                Dim found As Type = Type.GetType(typeName & ", " & assemblyName, True)
+                If Not IsMessageType(found) Then
+                    Throw New SerializationException(found.FullName)
+                End If
+                Return found
+            End Function
+
+            Private Shared Function IsMessageType(t As Type) As Boolean
+                If t.IsArray Then Return IsMessageType(t.GetElementType())
+                If t.IsGenericType Then
+                    Dim definition As Type = t.GetGenericTypeDefinition()
+                    Return (definition Is GetType(List(Of )) OrElse definition Is GetType(Nullable(Of )) OrElse definition.Assembly Is GetType(MessageBinder).Assembly) AndAlso
+                        t.GetGenericArguments().All(AddressOf IsMessageType)
+                End If
+                Return t.Assembly Is GetType(MessageBinder).Assembly OrElse t.IsPrimitive OrElse t.IsEnum OrElse t.IsInterface OrElse
+                    t Is GetType(String) OrElse t Is GetType(Decimal) OrElse t Is GetType(DateTime) OrElse t Is GetType(TimeSpan) OrElse t Is GetType(Guid) OrElse
+                    GetType(Exception).IsAssignableFrom(t)
+            End Function
+        End Class
 
 
     End Class
