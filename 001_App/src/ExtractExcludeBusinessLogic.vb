@@ -109,9 +109,12 @@ Public NotInheritable Class ExtractExcludeBusinessLogic
 
         Dim result = DirectCast(RaiseShowWindowEvent(GetType(App.StartupWindow), prm), ExtractExcludeEditorViewModel)
 
-        dr.dcKeyword = result.ExcludeValue
-        ' As when adding, ExcludeType must have a value.
-        dr.dcType = result.ExcludeType.Value
+        ' As when adding, the row changes only when the editor's ReturnCode is True.
+        If result.ReturnCode Then
+            dr.dcKeyword = result.ExcludeValue
+            ' As when adding, ExcludeType must have a value.
+            dr.dcType = result.ExcludeType.Value
+        End If
 
     End Sub
 
