@@ -3,7 +3,8 @@ Imports RalroRixUtil.Model.Extract.ItemModel
 Imports RalroRixUtil.Util
 
 ''' <summary>
-''' A row of the extract list and its archive model, copied through their RelateDataColumn pairs.
+''' A row of the extract list and its archive model, copied through their RelateDataColumn pairs,
+''' and the same-named properties of two objects, copied by ReflectionUtil.CopyProperty.
 ''' </summary>
 Public Class CopyModelTests
 
@@ -34,4 +35,22 @@ Public Class CopyModelTests
         Assert.Equal(2, copy.dcStatus)
         Assert.Equal("failed", copy.dcShowErrorMsg)
     End Sub
+
+    <Fact>
+    Public Sub PropertiesCopyPastAReadOnlyTargetProperty()
+        Dim target As New NamedEntry
+        ReflectionUtil.CopyProperty(New Entry With {.Name = "a.txt", .Size = 5}, target)
+        Assert.Equal("fixed", target.Name)
+        Assert.Equal(5L, target.Size)
+    End Sub
+
+    Public Class Entry
+        Public Property Name As String
+        Public Property Size As Long
+    End Class
+
+    Public Class NamedEntry
+        Public ReadOnly Property Name As String = "fixed"
+        Public Property Size As Long
+    End Class
 End Class

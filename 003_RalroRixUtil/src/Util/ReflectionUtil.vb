@@ -89,9 +89,9 @@ Namespace Util
 			Dim type As Type = source.[GetType]()
 			Dim target_type As Type = target.[GetType]()
 			For Each info As PropertyInfo In type.GetProperties()
-				' Writability is checked on the source property. The target is matched by name
-				' only, so its type must accept the value.
-				If Not info.CanRead OrElse Not info.CanWrite OrElse target_type.GetProperty(info.Name) Is Nothing Then
+				' The target is matched by name, and one that cannot be written is skipped. Its type
+				' must accept the value.
+				If Not info.CanRead OrElse Not info.CanWrite OrElse target_type.GetProperty(info.Name) Is Nothing OrElse Not target_type.GetProperty(info.Name).CanWrite Then
 					Continue For
 				End If
 				Dim val = info.GetValue(source)
