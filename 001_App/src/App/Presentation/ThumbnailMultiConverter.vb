@@ -68,7 +68,7 @@ Public NotInheritable Class ThumbnailMultiConverter
 							img = RalroRixUtil.Util.NativeMethods.GetImageSource(ent)
 						End Using
 					Else
-						Using ent As Bitmap = New Bitmap(New Bitmap(baseImg))
+						Using ent As Bitmap = New Bitmap(baseImg)
 							img = RalroRixUtil.Util.NativeMethods.GetImageSource(ent)
 						End Using
 					End If
@@ -106,7 +106,9 @@ Public NotInheritable Class ThumbnailMultiConverter
 			Try
 				' The image is copied into a new Bitmap because an image from FromStream needs its
 				' stream open, and this stream is closed when the function returns.
-				Return New Drawing.Bitmap(Image.FromStream(stream))
+				Using source As Image = Image.FromStream(stream)
+					Return New Drawing.Bitmap(source)
+				End Using
 			Catch
 				'変換できない画像
 				Throw New NotPictureException(e.FullPath)
