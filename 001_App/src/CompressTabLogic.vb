@@ -65,9 +65,10 @@ Partial Public NotInheritable Class CompressTabLogic
 #Region " Button Click Events "
 
     Public Sub CompressInitialize(ByVal param As Object)
-        ' Rows are added from a pool thread in SetCompressFileAsync. Registering the collection
-        ' lets bound views take changes raised off the UI thread.
-        BindingOperations.EnableCollectionSynchronization(Me._viewModel.CompressFiles, New Object)
+        ' Rows are added from a pool thread in SetCompressFileAsync, under a lock on the table.
+        ' Registering the collection with that lock lets bound views take changes raised off the UI
+        ' thread.
+        BindingOperations.EnableCollectionSynchronization(Me._viewModel.CompressFiles, Me._viewModel.CompressFiles)
         Dim setting As SettingFileCompModel = SettingUtil.GetFileCompSetting()
 
         If setting.CompressFolder = SettingFileCompModel.CompressFolderType.SpecifiedFolder Then
@@ -523,10 +524,12 @@ Partial Public NotInheritable Class CompressTabLogic
                                            .dcCompressEfficiency = 0
                                            .dcSelected = True
                                        End With
-                                       dataGridDT.AdddtFileCompressTableRow(newRow)
-                                       ' AcceptChanges leaves the new row Unchanged rather than
-                                       ' Added.
-                                       newRow.AcceptChanges()
+                                       SyncLock dataGridDT
+                                           dataGridDT.AdddtFileCompressTableRow(newRow)
+                                           ' AcceptChanges leaves the new row Unchanged rather than
+                                           ' Added.
+                                           newRow.AcceptChanges()
+                                       End SyncLock
                                        ' The model is built from the row as it stands now. Later
                                        ' grid edits reach it only through the update in Compress.
                                        Dim itemModel As New CompressItemFileModel(CopyModelUtil.CreateModel(Of FileInfoModel)(newRow), isFirst)
