@@ -13,6 +13,14 @@ Namespace App.Resources
         Private taAbstractArchiveModel As New ConcurrentDictionary(Of String, AbstractArchiveModel)
 
         ''' <summary>
+        ''' ds holds the lookup tables and, in dtExtractTable, the settings row that Loaded shows.
+        ''' </summary>
+        Public Sub New(ds As DataGridDataSet)
+            InitializeComponent()
+            dtCollectively = ds
+        End Sub
+
+        ''' <summary>
         ''' Fills the lookup tables, then shows the stored extract settings in the controls.
         ''' </summary>
         Sub ExtractSettingsWindow_Loaded(sender As Object, e As RoutedEventArgs) Handles Me.Loaded
