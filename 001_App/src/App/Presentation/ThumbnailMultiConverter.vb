@@ -38,7 +38,7 @@ Public NotInheritable Class ThumbnailMultiConverter
 		Dim img As System.Windows.Media.ImageSource = Nothing
 		If allowExtension.Contains(Path.GetExtension(entry.FileName).ToLower) Then
 			Try
-				Using baseImg As Image = loadImage(entry)
+				Using baseImg As Image = ImageLoader.LoadBitmap(entry)
 					' Images that already fit in the box are copied at their own size, not
 					' enlarged.
 					If baseImg.Width > imageBorder OrElse baseImg.Height > imageBorder Then
@@ -98,23 +98,6 @@ Public NotInheritable Class ThumbnailMultiConverter
 		End If
 
 		Return img
-	End Function
-
-	Private Shared Function loadImage(e As AbstractEntry) As Image
-
-		Using stream As Stream = e.GetStream
-			Try
-				' The image is copied into a new Bitmap because an image from FromStream needs its
-				' stream open, and this stream is closed when the function returns.
-				Using source As Image = Image.FromStream(stream)
-					Return New Drawing.Bitmap(source)
-				End Using
-			Catch
-				'変換できない画像
-				Throw New NotPictureException(e.FullPath)
-			End Try
-		End Using
-
 	End Function
 
 	Private Shared Function loadIcon(e As AbstractEntry, size As Integer) As System.Windows.Media.ImageSource
