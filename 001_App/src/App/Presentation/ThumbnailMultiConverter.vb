@@ -85,7 +85,9 @@ Public NotInheritable Class ThumbnailMultiConverter
 			Try
 				Using iconStream As Stream = entry.GetStream
 					' The icon is asked for the image size closest to the box.
-					img = RalroRixUtil.Util.NativeMethods.GetImageSource(New Drawing.Icon(iconStream, imageBorder, imageBorder).ToBitmap())
+					Using ico As New Drawing.Icon(iconStream, imageBorder, imageBorder), icoBitmap As Bitmap = ico.ToBitmap()
+						img = RalroRixUtil.Util.NativeMethods.GetImageSource(icoBitmap)
+					End Using
 				End Using
 			Catch ex As ArgumentException
 				img = loadIcon(entry, imageBorder)
@@ -106,7 +108,9 @@ Public NotInheritable Class ThumbnailMultiConverter
 		If size > 48 OrElse size > 48 Then
 			iconType = RalroRixUtil.Util.NativeMethods.SHIL_ICONSIZE.SHIL_JUMBO
 		End If
-		Return RalroRixUtil.Util.NativeMethods.GetImageSource(RalroRixUtil.Util.NativeMethods.GetIcon2(e.FileName, iconType).ToBitmap)
+		Using shellIcon As Icon = RalroRixUtil.Util.NativeMethods.GetIcon2(e.FileName, iconType), shellBitmap As Bitmap = shellIcon.ToBitmap
+			Return RalroRixUtil.Util.NativeMethods.GetImageSource(shellBitmap)
+		End Using
 	End Function
 
 	Public Function ConvertBack(value As Object, targetTypes() As Type, parameter As Object, culture As CultureInfo) As Object() Implements IMultiValueConverter.ConvertBack
