@@ -75,7 +75,7 @@ Namespace App.Resources
                             End Using
                         Else
                             'リサイズ不要
-                            Using inner = New Bitmap(img), clone = New Bitmap(inner)
+                            Using clone = New Bitmap(img)
                                 imageSource = NativeMethods.GetImageSource(clone)
                             End Using
                         End If
