@@ -91,11 +91,12 @@ Namespace Util
 			For Each info As PropertyInfo In type.GetProperties()
 				' The target is matched by name, and one that cannot be written is skipped. Its type
 				' must accept the value.
-				If Not info.CanRead OrElse Not info.CanWrite OrElse target_type.GetProperty(info.Name) Is Nothing OrElse Not target_type.GetProperty(info.Name).CanWrite Then
+				Dim target_info As PropertyInfo = target_type.GetProperty(info.Name)
+				If Not info.CanRead OrElse Not info.CanWrite OrElse target_info Is Nothing OrElse Not target_info.CanWrite Then
 					Continue For
 				End If
 				Dim val = info.GetValue(source)
-				target_type.GetProperty(info.Name).SetValue(target, val)
+				target_info.SetValue(target, val)
 			Next
 		End Sub
 
